@@ -1,0 +1,299 @@
+Imports UserInterface.PimCommon
+Imports DevExpress.XtraEditors
+
+Partial Public Class RegistrationWizard
+  Inherits DevExpress.XtraEditors.XtraUserControl
+  Implements PimView.IView
+
+  Friend WithEvents questionsButton As DevExpress.XtraEditors.SimpleButton
+  Friend WithEvents statusLabel As DevExpress.XtraEditors.LabelControl
+  Friend WithEvents usingHelpGroup As DevExpress.XtraEditors.GroupControl
+  Friend WithEvents usingHelpLabel As DevExpress.XtraEditors.LabelControl
+  Friend WithEvents hintsTipsPictureBox As System.Windows.Forms.PictureBox
+  Friend WithEvents onlineHelpPictureBox As System.Windows.Forms.PictureBox
+  Friend WithEvents exitingGroup As DevExpress.XtraEditors.GroupControl
+  Friend WithEvents exitingLabel As DevExpress.XtraEditors.LabelControl
+  Friend WithEvents loggingOffGroup As DevExpress.XtraEditors.GroupControl
+  Friend WithEvents loggingLabel As DevExpress.XtraEditors.LabelControl
+  Friend WithEvents exitPictureBox As System.Windows.Forms.PictureBox
+  Friend WithEvents autoLogoutLabel As DevExpress.XtraEditors.LabelControl
+  Friend WithEvents logoffPictureBox As System.Windows.Forms.PictureBox
+  Friend WithEvents purchaseButton As DevExpress.XtraEditors.SimpleButton
+  Friend WithEvents purchaseLabel As DevExpress.XtraEditors.LabelControl
+  Friend WithEvents folderLocationDialog As System.Windows.Forms.FolderBrowserDialog
+  Friend WithEvents passwordErrorProvider As DevExpress.XtraEditors.DXErrorProvider.DXErrorProvider
+
+  Private _isLoading As Boolean = False
+
+  Private _isValidated As Boolean = False
+
+  Public Sub New()
+    InitializeComponent()
+    ' Fill docking makes the page take up its whole host panel.
+    Me.Dock = System.Windows.Forms.DockStyle.Fill
+    _securitySettingsRow = PimCommon.SecurityInfo.Instance().SettingsRow
+    _browserLink = New DevExpress.XtraEditors.HyperLinkEdit()
+  End Sub
+
+  Public Sub New(ByVal dsXML As DataDictionary.XMLData)
+    Me.New()
+    _xmlData = dsXML
+  End Sub
+
+  Private Sub OnFormLoad(ByVal e As Object, ByVal o As System.EventArgs) Handles MyBase.Load
+    LoadSettingsIntoControls()
+  End Sub
+
+  Public Sub PrintPreview() Implements PimView.IView.PrintPreview
+  End Sub
+
+  Public Sub SaveData() Implements PimView.IView.SaveData
+  End Sub
+
+  Public Sub ChangeFamilyMember(ByVal familyMemberID As Integer) Implements PimView.IView.ChangeFamilyMember
+  End Sub
+
+  ''' <summary>
+  ''' If the chosen skin differs from the stored one, the stored skin is reapplied. Then the menu
+  ''' panel is shown and My Information is selected.
+  ''' </summary>
+  Private Sub OnSkinPageValidating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Try
+      Dim oHost As Startup.AppHost = ClientApp.MyShortcuts.Host
+
+      If oHost.GetUserData().SkinName <> ddlSkinList.Text Then
+        oHost.ApplySkin(oHost.GetUserData().SkinName)
+      End If
+
+      oHost.GetMainForm().pnlMenu.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Both
+
+      oHost.GetMainForm().SelectMenuNodeItem(InfoItemDef.My_Information)
+
+      oHost = Nothing
+    Catch ex As Exception
+      Framework.IPLServices.WriteEvent(ex, "")
+    End Try
+  End Sub
+
+
+  ''' <summary>
+  '''  For the USERNAME & PWD from wizard form save the USERNAME & PWD
+  ''' 
+  ''' 
+  ''' </summary>
+  ''' <param name="sender">The sender.</param>
+  ''' <param name="e">The <see cref="System.ComponentModel.CancelEventArgs"/> instance containing the event data.</param>
+  ''' <remarks></remarks>
+  Private Sub OnRegistrationPageValidating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+
+    Dim lsUserName As String
+
+
+    Try
+
+      passwordErrorProvider.ClearErrors()
+      ' Registration runs only while _isLoading is False and at least one of name, surname or
+      ' alternate PC username has text. Leaving all three blank skips this block entirely.
+      If Not _isLoading And (txtName.Text.Trim <> String.Empty Or txtSurname.Text.Trim <> String.Empty Or txtAlternatePC.Text.Trim <> String.Empty) Then
+        If txtName.Text.Trim = String.Empty Then
+          passwordErrorProvider.SetError(txtName, "Name must be entered.")
+        End If
+        If txtSurname.Text.Trim = String.Empty Then
+          passwordErrorProvider.SetError(txtSurname, "Surname must be entered.")
+        End If
+        If txtAlternatePC.Text.Trim = String.Empty Then
+          passwordErrorProvider.SetError(txtAlternatePC, "Alternate PC Username must be entered.")
+        End If
+        If Not passwordErrorProvider.HasErrors Then
+          Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+          If RegisterUser(txtName.Text.Trim, txtSurname.Text.Trim, txtAlternatePC.Text.Trim, ckMainUser.Checked) Then
+            ' For example, "Ann" and "Lee" give "Ann Lee". This combined name goes to the security
+            ' row, the family default name and the main form.
+            lsUserName = txtName.Text.Trim & " " & txtSurname.Text.Trim
+            _securitySettingsRow.BeginEdit()
+            _securitySettingsRow.UserName = lsUserName
+            ' AcceptChanges marks the row unchanged in memory. SecurityInfo.Instance().Save is
+            ' only called later, in SaveSettingsFromControls.
+            _securitySettingsRow.AcceptChanges()
+
+            MyFamilyData.Instance.SetDefaultName(lsUserName)
+
+            ClientApp.MyShortcuts.Host.GetMainForm().SelectedName = lsUserName
+            ' Setting _isLoading here stops this registration block from running again on a later
+            ' validation of the page.
+            _isLoading = True
+            Framework.IPLServices.MessageBox("User Added Successfully.  Please check EMAIL for MAIN USERNAME & PASSWORD.", "User Added Successfully", MessageBoxButtons.OK, MessageBoxIcon.Information)
+          Else
+            ' The outer Catch only logs this, so the password and save steps below are skipped and
+            ' e.Cancel stays unset.
+            Throw New Exception("Failed to add new user")
+          End If
+          ''reset cursor 
+          Me.Cursor = Me.DefaultCursor
+        Else
+          wizardControl1.SelectedPage = pageUserDetails
+        End If
+      End If
+      ' The password changes only when either box has text, so both blank keeps the current one.
+      ' The comparison uses untrimmed text, so trailing spaces must match too.
+      If txtPassword.Text.Trim <> String.Empty Or txtConfirm.Text.Trim <> String.Empty Then
+        If txtPassword.Text = txtConfirm.Text Then
+
+          _securitySettingsRow.BeginEdit()
+          _securitySettingsRow.Password = txtPassword.Text
+          _securitySettingsRow.AcceptChanges()
+
+        Else
+          passwordErrorProvider.SetError(txtConfirm, "Password & Confirm Password do not match", DevExpress.XtraEditors.DXErrorProvider.ErrorType.Critical)
+          wizardControl1.SelectedPage = pageUserDetails
+        End If
+      End If
+
+      ' An error from either the name checks or the password check cancels the page change.
+      ' Otherwise the settings are saved and My Information is opened.
+      If Not passwordErrorProvider.HasErrors Then
+        SaveSettingsFromControls()
+        With ClientApp.MyShortcuts.Host
+          .GetMainForm().pnlMenu.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Both
+          .GetMainForm().SelectMenuNodeItem(InfoItemDef.My_Information)
+        End With
+
+      Else
+        Framework.IPLServices.MessageBox("Please correct ERRORS.", "Problems/Errors Exists", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        e.Cancel = True
+      End If
+    Catch ex As Exception
+      Framework.IPLServices.WriteEvent(ex, "")
+    End Try
+  End Sub
+
+  Private Sub OnWizardCommandButtonClick(sender As System.Object, e As DevExpress.XtraWizard.WizardCommandButtonClickEventArgs)
+    Dim WizardName As String = CType(sender, DevExpress.XtraWizard.WizardControl).SelectedPage.Name
+
+    ''have we finished
+    If WizardName = "Finish" Then
+    End If
+
+  End Sub
+
+  Private Function RegisterUser(ByVal lsName As String, ByVal lsSurname As String, ByVal sADPC As String, ByVal lsMainUser As Boolean) As Boolean
+    Return True
+  End Function
+
+  Private Sub LoadSettingsIntoControls()
+    Try
+
+      ' Skins are appended on every load. The list is filled before EditValue is set from the
+      ' stored SkinName.
+      For Each scTemp As DevExpress.Skins.SkinContainer In DevExpress.Skins.SkinManager.Default.Skins
+        ddlSkinList.Properties.Items.Add(scTemp.SkinName)
+      Next
+
+      With ClientApp.MyShortcuts.Host.GetUserData()
+
+        ddlSkinList.EditValue = .SkinName
+        chkAutoLogout.EditValue = .LogoutActive
+        spinLogout.EditValue = .LogOutDelay
+        chkMenuRight.EditValue = .MenuOnLHS
+
+        ' These are point sizes. SaveSettingsFromControls reads the choice back with CSng.
+        cbFontSize.Properties.Items.AddRange(New Object() {8.25, 9.0, 9.75, 11.25, 12.0, 14.25, 15.75})
+        cbFontSize.EditValue = .FontSize
+
+        BrowseEdit.EditValue = .BackupDataPath
+        PathEdit.EditValue = .LiveDataPath
+        AcceptCheck.EditValue = .AutoBackupOnExit
+        ckRunOnStartup.Checked = .AutoStart
+        colReminderDue.Color = .ReminderDueColour
+        colReminderOverdue.Color = .ReminderOverDueColour
+
+      End With
+
+      RefreshDriveList()
+      LoadRestrictedItems()
+
+      With _securitySettingsRow
+        ' The image is decrypted only when the column is non-null and non-empty. The EncryptedItem
+        ' kept in Tag is what SaveSettingsFromControls later reads.
+        If Not .IsImageFileNull() AndAlso .ImageFile.Length <> 0 Then
+          Try
+            Dim eiUserImage As SecureData.SecureItem.EncryptedItem = UserStorage.Storage.GetFileSystemDecryptedItem(.ImageFile)
+            Me.pbPersonal.Tag = eiUserImage
+            Me.pbPersonal.Image = eiUserImage.GetImage
+
+          Catch ex1 As System.IO.FileNotFoundException
+            DevExpress.XtraEditors.XtraMessageBox.Show("Could not retrieve image for user '" + _securitySettingsRow.ImageFile, "Error Loading Image", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+
+            Framework.IPLServices.WriteEvent(ex1, "")
+          Catch ex2 As Exception
+            Framework.IPLServices.WriteEvent(ex2, "")
+          Finally
+
+          End Try
+        End If
+      End With
+
+      ' FirstTimeRun is cleared only when every step above finished without an exception.
+      ClientApp.MyShortcuts.Host.GetUserData().FirstTimeRun = False
+    Catch ex As Exception
+      Framework.IPLServices.WriteEvent(ex, "")
+    End Try
+  End Sub
+
+
+  Private Sub SaveSettingsFromControls()
+    Try
+      If _isValidated Then
+        CommitPendingChanges()
+      End If
+
+      With _securitySettingsRow
+        .BeginEdit()
+        ' With a picture shown, Tag has to hold an EncryptedItem, because its File becomes the
+        ' stored ImageFile.
+        If pbPersonal.Image Is Nothing Then
+          .SetImageFileNull()
+        Else
+          Dim eiImageToSave As SecureData.SecureItem.EncryptedItem = CType(Me.pbPersonal.Tag, SecureData.SecureItem.EncryptedItem)
+          .ImageFile = eiImageToSave.File
+        End If
+        .EndEdit()
+
+        ' The security row is saved before the user data. An exception in either step skips
+        ' everything after it and is only logged.
+        PimCommon.SecurityInfo.Instance().Save()
+      End With
+
+      With ClientApp.MyShortcuts.Host.GetUserData()
+        .SkinName = ddlSkinList.EditValue.ToString
+        .LogoutActive = chkAutoLogout.Checked
+        ' Value is Decimal and CInt rounds halves to even, so 2.5 gives 2 and 3.5 gives 4.
+        .LogOutDelay = CInt(spinLogout.Value)
+        .MenuOnLHS = chkMenuRight.Checked
+        .FontSize = CSng(cbFontSize.EditValue)
+        .AutoBackupOnExit = AcceptCheck.Checked
+        .BackupDataPath = BrowseEdit.Text
+        .LiveDataPath = PathEdit.Text
+        .AutoStart = ckRunOnStartup.Checked
+        .ReminderDueColour = colReminderDue.Color
+        .ReminderOverDueColour = colReminderOverdue.Color
+        .Save()
+      End With
+
+
+      ' The skin, auto-logout and menu side are applied only after the user data has been saved.
+      ClientApp.MyShortcuts.Host.ApplySkin(ddlSkinList.EditValue.ToString)
+
+      ClientApp.MyShortcuts.Host.GetMainForm().SetupAutoLogout()
+
+      ClientApp.MyShortcuts.Host.GetMainForm().MenuOnRight = chkMenuRight.Checked
+      ClientApp.MyShortcuts.Host.GetMainForm().LoadPanel(PanelDisplayName.PIM_Services, InfoItemDef.Unknown, "", False)
+      SetStartupShortcut(ckRunOnStartup.Checked)
+
+      _sideBarRestrictedHandler.SaveRestrictions(OptionsList.Items)
+    Catch ex As Exception
+      Framework.IPLServices.WriteEvent(ex, "")
+    End Try
+  End Sub
+
+End Class

@@ -1,0 +1,282 @@
+Imports DevExpress.XtraBars.Docking
+Imports UserInterface.UserStorage
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraTreeList
+Imports DevExpress.XtraTreeList.Nodes
+Imports DevExpress.XtraBars
+Imports DevExpress.Utils
+Imports DevExpress.XtraEditors.Repository
+Imports DordeLix
+Imports Framework
+
+Imports DevExpress.XtraScheduler
+Imports DevExpress.XtraWizard
+Imports DevExpress
+Imports UserInterface.GedcomViewer
+Imports UserInterface.PimCommon
+
+Partial Public Class frmMain
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents HyperLinkEditor As DevExpress.XtraEditors.Repository.RepositoryItemHyperLinkEdit
+    Friend WithEvents MainButtonItem As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents SecondButtonItem As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ThirdButtonItem As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents SubMenuItem As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents ListMenuItem As DevExpress.XtraBars.BarListItem
+    Friend WithEvents FourthButtonItem As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents FirstEditItem As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents FirstTextEditor As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents SecondEditItem As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents FirstComboBox As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents ThirdEditItem As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents SecondTextEditor As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents FourthEditItem As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents ThirdTextEditor As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents FifthEditItem As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents FourthTextEditor As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents SixthEditItem As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents SecondComboBox As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents FifthButtonItem As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ImageCollection As DevExpress.Utils.ImageCollection
+    Friend WithEvents SixthButtonItem As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents TreeListColumn As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents ListBox As DevExpress.XtraEditors.ListBoxControl = New DevExpress.XtraEditors.ListBoxControl()
+
+#Region "Variables"
+
+    Dim _familyData As MyFamilyData = MyFamilyData.Instance
+
+#End Region
+
+    Public Sub New()
+        MyBase.New()
+
+        InitializeComponent()
+
+        ' Add any initialization after the InitializeComponent() call.
+        InitDevExpress()
+
+        ' Runs after InitDevExpress, which sets the user's preferred font on the form and Panel1.
+        My.Application.PostFonts(Me)
+
+    End Sub
+
+    Private Sub InitDevExpress()
+        Dim objFont As Font
+        objFont = My.Application.UserPreferences().Font
+        Me.Appearance.Font = objFont
+        Me.Appearance.Options.UseFont = True
+        Me.Panel1.Appearance.Font = objFont
+        Me.Panel1.Appearance.Options.UseFont = True
+
+    End Sub
+
+    Public Sub SetHeading()
+        Dim strTitle As String = My.Settings.ApplicationName + " - " + PimCommon.SecurityInfo.Instance().SettingsRow.UserName
+        ' Both registered cases show RegisteredToDate. The wording changes only when the
+        ' registration is no longer current.
+        If My.Application.IsRegistered() Then
+            If My.Application.IsRegistrationCurrent() Then
+                Me.Text = strTitle + " Registered to " + CStr(PimCommon.SecurityInfo.Instance().SettingsRow.RegisteredToDate)
+            Else
+                Me.Text = strTitle + " was Registered to " + CStr(PimCommon.SecurityInfo.Instance().SettingsRow.RegisteredToDate)
+            End If
+        Else
+            Me.Text = strTitle
+        End If
+        ' The server problem note is added whatever the registration state.
+        If My.Application.HasRegistrationServerProblem() Then
+            Me.Text += " - Registration Server Problem "
+        End If
+
+    End Sub
+#Region "Menu handling"
+
+    ''' <summary>
+    ''' The value is kept in _isBusy. Setting it also updates the menu item's check mark and
+    ''' caption.
+    ''' </summary>
+    Public Property MenuOnRight() As Boolean
+        Get
+            Return _isBusy
+        End Get
+        Set(ByVal Value As Boolean)
+            _isBusy = Value
+            UpdateMenuOnRightCaption()
+        End Set
+    End Property
+
+    Private Sub UpdateMenuOnRightCaption()
+        With MenuOnRightMenuItem()
+            .Checked = _isBusy
+            If (.Checked = True) Then
+                ' The caption names the side the menu would move to, the opposite of the current
+                ' one.
+                .Text = "&Navigation menu on the left"
+            Else
+                .Text = "&Navigation menu on the right"
+            End If
+        End With
+    End Sub
+#End Region
+
+
+#Region "Group Header Checkbox"
+    Private Property FirstSplitPanel As DevExpress.XtraEditors.SplitGroupPanel
+    Private Property SecondSplitPanel As DevExpress.XtraEditors.SplitGroupPanel
+
+#End Region
+
+#Region "Security"
+
+    Private _loginState As LoginState = LoginState.NotLoggedIn
+    Public Property LoggedIn As LoginState
+        Set(ByVal Value As LoginState)
+            ' The new state is stored before setup runs, so the getter returns it even if setup
+            ' fails part way.
+            _loginState = Value
+            Try
+                ' Only FirstLogin loads data and builds the side bars, menus, panels and
+                ' reminders. ReturningLogin only updates the login state.
+                If _loginState = LoginState.FirstLogin Then
+                    LoadPimData()
+                    LoadSideBars()
+                    BuildServicesMenu()
+                    RearrangeMainPanels(Nothing, Nothing)
+
+                    NavigationPanel.Visible = True
+                    MainSplitContainer.PanelVisibility = SplitPanelVisibility.Both
+                    SetMainMenuEnabled(True)
+
+                    SelectMenuNodeItem(InfoItemDef.My_Information)
+
+                    If My.Application.UserPreferences().FirstTimeRun Then
+                        ' On the first run the menus are disabled while the video tutorials are
+                        ' shown.
+                        My.Application.MenuManager().ToggleMenuEnabled(False)
+
+                        Me.ShowVideoTutorials()
+                    End If
+                ElseIf _loginState = LoginState.ReturningLogin Then
+                    UpdateLoginState(LoginState.ReturningLogin)
+                End If
+                If _loginState = LoginState.FirstLogin Or _loginState = LoginState.ReturningLogin Then
+                    Me.Icon = My.Resources.openIcon
+                    Me.myReminderDock.Visibility = DockVisibility.AutoHide
+                    ' Make sure Reminders are set up properly
+                    If _loginState = LoginState.FirstLogin Then
+                        Dim ctlReminders As New MyReminders(TaskData(), AppointmentData())
+                        With Me.myReminderDock.ControlContainer
+                            .Controls.Add(ctlReminders)
+                        End With
+                        ctlReminders.Dock = DockStyle.Fill
+
+                    End If
+                End If
+
+                ' This runs for every state, NotLoggedIn included.
+                SetMainMenuBarEnabled(True)
+                ShowMainMenuBar(True)
+
+            Catch ex As Exception
+                ELNEDORServices.WriteEvent(ex, "")
+
+
+            End Try
+
+        End Set
+        Get
+            Return _loginState
+        End Get
+    End Property
+    Private _isExiting As Boolean = False
+    Public Sub ShowReminderStatus(ByVal Overdue As Boolean)
+        Try
+            ' Acts only when the overdue state changes, so the sound plays once per switch to
+            ' overdue and not on every call. _isExiting starts False, so a first call with False
+            ' leaves the image unchanged.
+            If _isExiting = Overdue Then Exit Sub
+            _isExiting = Overdue
+            If Overdue Then
+                myReminderDock.ImageIndex = 1
+                ' A missing overdue.wav is skipped without error; the dock image still switches to
+                ' the overdue one.
+                Dim clipFile As String = My.Computer.FileSystem.CombinePath(UserUtil.AppStartPath(), "overdue.wav")
+                If My.Computer.FileSystem.FileExists(clipFile) Then
+                    Using clipPlayer As New System.Media.SoundPlayer(clipFile)
+                        clipPlayer.Play()
+                    End Using
+                End If
+
+            Else
+                myReminderDock.ImageIndex = 2
+            End If
+
+
+        Catch ex As Exception
+            ELNEDORServices.WriteEvent(ex, "")
+
+
+        End Try
+
+    End Sub
+#End Region
+
+    Private Sub SetMainMenuEnabled(ByVal Enable As Boolean)
+        mMyInfo_SubItem.Enabled = Enable
+
+    End Sub
+    Private Sub SetSecondaryMenuEnabled(e As Boolean)
+        cmdLinkParent.Enabled = e
+    End Sub
+    Private Sub SetMainMenuBarEnabled(e As Boolean)
+        SpreadsheetBarButtonItem1.Enabled = e
+        BarNavigatorButtonItem.Enabled = e
+        SearchButtonBarItem.Enabled = e
+        BarButtonViewMedia.Enabled = e
+    End Sub
+
+    Private Sub SetFifthButtonEnabled(e As Boolean)
+        FifthButtonItem.Enabled = e
+    End Sub
+#Region "AutoLogout"
+
+    Public Sub SetupAutoLogout()
+        Try
+            LogoutTimer.Enabled = False
+            ' LogOutDelay is in minutes and Interval is in milliseconds, so a delay of 15 gives
+            ' 900000. The timer is disabled first, so if anything here throws, auto logout stays
+            ' off.
+            LogoutTimer.Interval = My.Application.UserPreferences().LogOutDelay * 60000
+            If My.Application.UserPreferences().LogoutActive Then
+                LogoutTimer.Enabled = True
+                ' ResetAutoLogoutTimer restarts the timer only while this flag is True.
+                _isLoading = True
+            Else
+                _isLoading = False
+            End If
+
+        Catch ex As Exception
+            ELNEDORServices.WriteEvent(ex, "")
+        End Try
+
+    End Sub
+
+    Private Sub ResetAutoLogoutTimer()
+        If _isLoading Then
+            With LogoutTimer
+                ' Turning the timer off and on again restarts the countdown from the full
+                ' interval. Before SetupAutoLogout has run, the flag is False and nothing happens.
+                .Enabled = False
+                .Enabled = True
+            End With
+
+        End If
+
+    End Sub
+
+#End Region
+
+
+End Class

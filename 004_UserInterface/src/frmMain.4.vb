@@ -1,0 +1,468 @@
+Imports IPLWIhost
+Imports UserInterface.PimView
+Imports DataDictionary
+Imports UserInterface.PimCommon
+Imports DevExpress.Utils
+Imports DevExpress.XtraScheduler
+Imports DataAccess
+Imports Framework
+
+Partial Public Class frmMain
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Public ReadOnly Property CurrentPanel() As PanelDisplayName
+        Get
+            Return _currentPanel
+        End Get
+    End Property
+
+    Public Property AllowChangeMember() As Boolean
+        Get
+            Return _allowMemberChange
+        End Get
+        Set(ByVal Value As Boolean)
+            _allowMemberChange = Value
+            Me.bbiSelectedMember.Enabled = Value
+        End Set
+    End Property
+
+    Private mCurrentTreeNode As DevExpress.XtraTreeList.Nodes.TreeListNode
+
+#Region "Form Event Handlers"
+    Private Sub OnMainFormLoad(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+    Private Sub HandleFormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+        If Me.LoggedIn <> LoginState.NotLoggedIn Then
+            If Me.GetData.Tables.Contains(TableNames.MeasurementData) Then
+                Me.SaveCurrentPanel()
+            Else
+                Me.SaveData(Nothing)
+            End If
+        End If
+        ' Size is stored only in the Normal state, so a maximized window does not overwrite the
+        ' restored size.
+        If Me.WindowState = FormWindowState.Normal Then
+            My.Settings.UserScreenSize = Me.Size
+        End If
+        My.Settings.UserWindowState = Me.WindowState
+        ' The timer is stopped so it cannot fire while the form closes.
+        Me.AutoLogoutTimer.Enabled = False
+    End Sub
+    Private Sub RefreshMenuOnKey(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        If Me._isLoading Then
+            ' Turning the timer off and on again restarts its countdown.
+            Me.AutoLogoutTimer.Enabled = False
+            Me.AutoLogoutTimer.Enabled = True
+        End If
+    End Sub
+    Private Sub HandleLogout(ByVal sender As Object, ByVal e As System.EventArgs)
+        Me.AutoLogoutTimer.Enabled = False
+        If Me._isLoading Then
+            ' Data is saved and the logout state is set only when a known panel item is open.
+            If (_currentInfoItem <> InfoItemDef.Unknown) Then
+                Me._pimView.SaveData()
+                Me.UpdateLoginState(LoginState.LoggingOut)
+            End If
+        End If
+    End Sub
+
+    Private Sub InitializeOnLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            Dim oDlg As New frmSplashScreen
+            oDlg.ShowDialog(Me)
+            oDlg.Dispose()
+            _isLoading = False
+            Me.SetHeading()
+            ' The saved size is applied before maximizing, so restoring from maximized returns to
+            ' that size.
+            Me.Size = My.Settings.UserScreenSize
+            If My.Settings.UserWindowState = FormWindowState.Maximized Then
+                Me.WindowState = FormWindowState.Maximized
+            End If
+            ' If the top-left corner is outside the working area, for example after a monitor is
+            ' removed, the window moves to 0,0.
+            If Not (My.Computer.Screen.WorkingArea.Contains(Me.Location.X, Me.Location.Y)) Then
+                Me.Location = New System.Drawing.Point(0, 0)
+            End If
+            MenuOnRight = UserPreferences.Instance.MenuOnLHS
+            RearrangeMainPanels(Nothing, Nothing)
+            Me.navMain.Visible = False
+            SetMainMenuEnabled(False)
+            SetSecondaryMenuEnabled(False)
+            SetMainMenuBarEnabled(False)
+            SetFifthButtonEnabled(False)
+            ShowTutorialMenu(False)
+            ShowMainMenuBar(False)
+            Me.UpdateLoginState(LoginState.NotLoggedIn)
+            Dim stream As System.IO.MemoryStream = UserPreferences.Instance.GetLayout(PimCommon.FORMLAYOUT)
+            ' An empty stream means no layout was saved, and the designer layout is kept.
+            If stream.Length > 0 Then
+                Me.dockManager1.RestoreLayoutFromStream(stream)
+                stream.Close()
+            End If
+            ' The side navigation is hidden after the restore, so a saved layout cannot make it
+            ' visible.
+            dockSideNav.Visibility = DevExpress.XtraBars.Docking.DockVisibility.Hidden
+            _familyData.SetData(Me.PimData)
+
+            If UserPreferences.FirstTimeInProgram Then
+                Me.LoadPanel(PanelDisplayName.Registration_Wizard, InfoItemDef.Unknown, DevExpress.XtraBars.Docking.DockVisibility.Unknown, False)
+            End If
+
+        Catch ex As Exception
+            ELNEDORServices.WriteEvent(ex, "")
+        End Try
+    End Sub
+
+    Private Sub RearrangeMainPanels(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            Me.Cursor = Cursors.WaitCursor
+            Me.SuspendLayout()
+            MenuOnRight = Me.mnuMenuPosition.Checked
+            Dim ctrl As Control
+            If Me.mnuMenuPosition.Checked Then
+                Me.SetFirstSplitPanel(Me.sidebarContainer.Panel2)
+                Me.SetSecondSplitPanel(Me.sidebarContainer.Panel1)
+            Else
+                Me.SetFirstSplitPanel(Me.sidebarContainer.Panel1)
+                Me.SetSecondSplitPanel(Me.sidebarContainer.Panel2)
+            End If
+
+            ' Controls are swapped only when navMain is not already in the panel chosen for the
+            ' menu.
+            If Not Me.FirstSplitPanel.Controls.Contains(Me.navMain) Then
+                For Each ctrl In Me.FirstSplitPanel.Controls
+                    Me.SecondSplitPanel.Controls.Add(ctrl)
+                Next
+                For Each ctrl In Me.SecondSplitPanel.Controls
+                    If Me.FirstSplitPanel.Controls.Contains(ctrl) Then
+                        Me.FirstSplitPanel.Controls.Remove(ctrl)
+                    Else
+                        Me.FirstSplitPanel.Controls.Add(ctrl)
+                        Me.SecondSplitPanel.Controls.Remove(ctrl)
+                    End If
+                Next
+                If Me.FirstSplitPanel Is Me.sidebarContainer.Panel1 Then
+                    Me.sidebarContainer.SplitterPosition = 250
+                Else
+                    ' The menu panel stays 250 wide from either edge; with a width of 1000 the
+                    ' splitter goes to 750.
+                    Me.sidebarContainer.SplitterPosition = Me.sidebarContainer.Width - 250
+                End If
+            End If
+            Me.navMain.ExpandAll()
+        Catch ex As Exception
+            ELNEDORServices.WriteEvent(ex, "")
+        Finally
+            Me.Cursor = Cursors.Default
+            Me.ResumeLayout()
+        End Try
+    End Sub
+
+    Private Sub HandleResizeAutoLogout(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            ' The timer stops while minimized and is set up again once the window is visible.
+            If Me.WindowState = FormWindowState.Minimized Then
+                Me.AutoLogoutTimer.Enabled = False
+            ElseIf Me.Visible Then
+                SetupAutoLogout()
+            End If
+        Catch ex As Exception
+            ELNEDORServices.WriteEvent(ex, "")
+        End Try
+    End Sub
+
+    Private Sub HandleEnterKeyMenu(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        Try
+            If e.KeyCode = Keys.Enter Then
+                ChangeMenuItem()
+            End If
+        Catch ex As Exception
+            ELNEDORServices.WriteEvent(ex, "")
+        End Try
+    End Sub
+    Private Sub HandleMenuRefreshClick(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            ChangeMenuItem()
+        Catch ex As Exception
+            ELNEDORServices.WriteEvent(ex, "")
+        End Try
+    End Sub
+    Public Sub SelectMenuNodeItem(ByVal NodeID As InfoItemDef)
+        If Me.navMain.CanSelect Then
+            ' The ElseIf keeps the mapping to one step: My_GoalsF selects the My_Goals node, and
+            ' My_Goals selects My_Finances, so My_GoalsF never ends up at My_Finances.
+            If NodeID = InfoItemDef.My_GoalsF Then
+                NodeID = InfoItemDef.My_Goals
+            ElseIf NodeID = InfoItemDef.My_Goals Then
+                NodeID = InfoItemDef.My_Finances
+            End If
+            Dim trlNode As DevExpress.XtraTreeList.Nodes.TreeListNode
+            trlNode = Me.navMain.FindNodeByKeyID(CInt(NodeID))
+            If Not trlNode Is Nothing Then
+                Me.navMain.FocusedNode = trlNode
+                trlNode.Selected = True
+            End If
+            ' This runs even when no node matches; it opens a panel only if the focused node
+            ' changed.
+            ChangeMenuItem()
+        End If
+    End Sub
+    Public Sub OpenPanelByItemDef(ByVal NodeID As InfoItemDef)
+        If Me.navMain.CanSelect Then
+            Me.Focus()
+            Me.navMain.Focus()
+            If NodeID = InfoItemDef.My_Family_History Then NodeID = InfoItemDef.My_Health
+            ' My_Family_History opens the My_Health panel. Select(...)(0) throws when vwSideBar
+            ' has no row for the ID.
+            OpenPanelUsingSideBar(CType(GetData.vwSideBar.Select(String.Format("InformationItemDefinitionID = {0}", CInt(NodeID)))(0), PIMDataSet.vwSideBarRow))
+        End If
+    End Sub
+    Private Sub SaveCurrentPanel()
+        Try
+            Me.Cursor = Cursors.WaitCursor
+            If _pimView Is Nothing = False Then
+                _pimView.SaveData()
+            End If
+            ' My_Health saves everything; other panels save only the MeasurementData table, and
+            ' only when it exists.
+            If Me._currentInfoItem = InfoItemDef.My_Health Then
+                SaveData(Nothing)
+            Else
+                If GetData.Tables.Contains(TableNames.MeasurementData) Then SaveData(GetData.Tables(TableNames.MeasurementData))
+            End If
+        Catch ex As Exception
+            ' Errors are logged and not rethrown, so opening the next panel still goes ahead.
+            ELNEDORServices.WriteEvent("frmMainMenu.MainMenu_ItemClick: " + ex.Message, EventLogEntryType.Error)
+        Finally
+            Me.Cursor = Cursors.Default
+        End Try
+    End Sub
+    Private Sub OpenPanelUsingSideBar(ByVal row As PIMDataSet.vwSideBarRow)
+        Dim mPanel As PanelDisplayName = PanelDisplayName.Unknown
+        Dim mType As String = cHEALTHVIEW
+        Dim validationAccess As New DARestrictedAccess
+        ' Save runs before _currentInfoItem is replaced, so the outgoing panel's item decides
+        ' whether all data or only MeasurementData is saved.
+        SaveCurrentPanel()
+        ' A null ID or a value outside InfoItemDef becomes Unknown.
+        If row.IsInformationItemDefinitionIDNull OrElse Not [Enum].IsDefined(GetType(InfoItemDef), row.InformationItemDefinitionID) Then
+            _currentInfoItem = InfoItemDef.Unknown
+        Else
+            _currentInfoItem = CType(row.InformationItemDefinitionID, InfoItemDef)
+        End If
+        mPanel = CType(row.SideBarID, PanelDisplayName)
+        mType = row.DefaultViewType
+        ' An empty DefaultViewType falls back to the tab view.
+        If String.IsNullOrEmpty(mType) Then mType = cTABVIEW
+        Dim blnRestricted As Boolean
+        blnRestricted = validationAccess.GetRestrictedAccess(PimData.SideBarRestricted, CType(_currentInfoItem, Integer))
+        If blnRestricted Then
+            LoadPanel(mPanel, _currentInfoItem, mType, True)
+        Else
+            LoadPanel(mPanel, _currentInfoItem, mType, False)
+        End If
+    End Sub
+#End Region 'Form Event Handlers
+
+#Region "Menu Treeview Interface"
+    Public Sub ChangeMenuItem(Optional ByVal Reset As Boolean = False)
+        ' Clearing the remembered node makes IsFocusedNodeChanged return True, which forces the
+        ' panel to reopen.
+        If Reset Then mCurrentTreeNode = Nothing
+        ResetAutoLogoutTimer()
+        If (IsFocusedNodeChanged() And Me.navMain.FocusedNode Is Nothing = False) Then
+            Dim row As PIMDataSet.vwSideBarRow
+            row = DirectCast(CType(Me.navMain.GetDataRecordByNode(Me.navMain.FocusedNode), System.Data.DataRowView).Row, PIMDataSet.vwSideBarRow)
+            OpenPanelUsingSideBar(row)
+        End If
+    End Sub
+    Private Function IsFocusedNodeChanged() As Boolean
+        Dim isChanged As Boolean = False
+        Dim curNode As DevExpress.XtraTreeList.Nodes.TreeListNode
+        curNode = GetFocusedNode()
+        If Not (mCurrentTreeNode Is Nothing) Then
+            ' Nodes are compared by Id, not by reference.
+            If mCurrentTreeNode.Id <> curNode.Id Then
+                isChanged = True
+            End If
+        Else
+            isChanged = True
+        End If
+        Return isChanged
+    End Function
+    Private Function GetFocusedNode() As DevExpress.XtraTreeList.Nodes.TreeListNode
+        Return Me.navMain.FocusedNode
+    End Function
+#End Region 'Menu Treeview Interface
+
+#Region "Family Member Selection"
+
+    Private Sub RefreshMemberList(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Me.LoggedIn <> LoginState.NotLoggedIn Then
+            Dim mFamilyMemberOLD As String
+            mFamilyMemberOLD = SelectedName
+            Me.rblFamilyMember.Strings.Clear()
+            Me.rblFamilyMember.Strings.AddRange(_familyData.MemberList)
+            ' The current member is removed, so the list shows only the members that can be
+            ' switched to.
+            Me.rblFamilyMember.Strings.Remove(SelectedName)
+            If Not (Me.bbMyGoalCheckUpdates.Enabled) Then
+                Me.bbMyGoalCheckUpdates.Enabled = True
+            End If
+        Else
+            Me.bbiSelectedMember.Caption = cDEFAULTMEMBER
+            Me.AllowChangeMember = False
+            Me.bbMyGoalCheckUpdates.Enabled = False
+        End If
+    End Sub
+
+    Public Sub ResetAfterImport(ByVal ImportedXMLData As XMLData)
+        Dim stream As IO.MemoryStream = New IO.MemoryStream
+        Try
+            Me.PimData.Clear()
+            ImportedXMLData.WriteXml(stream)
+            ' The stream must be rewound, or ReadXml starts at the end and reads nothing.
+            stream.Position = 0
+            ' Constraints are off while reading so rows can load in any order; turning them back
+            ' on checks the whole set at once.
+            Me.PimData.EnforceConstraints = False
+            Me.PimData.ReadXml(stream)
+            Me.PimData.EnforceConstraints = True
+            ' Loaded rows are marked unchanged so a later save does not treat the imported data as
+            ' new rows.
+            Me.PimData.AcceptChanges()
+
+            _familyData.SetData(Me.PimData)
+            _familyData.SetDefaultName(PimCommon.SecurityInfo.Instance.SettingsRow.UserName)
+            Me.rblFamilyMember.Strings.Clear()
+            Me.rblFamilyMember.Strings.AddRange(_familyData.MemberList)
+            ' After an import the selection resets to the logged-in user's name.
+            SelectedName = PimCommon.SecurityInfo.Instance.SettingsRow.UserName
+        Catch ex As Exception
+            ' The caller gets only the message, prefixed with "ResetAfterImport:".
+            Throw New Exception("ResetAfterImport:" + ex.Message)
+        Finally
+            If Not stream Is Nothing Then stream.Close()
+        End Try
+    End Sub
+    Private Sub HandleMemberSelected(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ListItemClickEventArgs)
+        SelectedName = Me.rblFamilyMember.Strings(e.Index)
+        Me._pimView.ChangeFamilyMember(_familyData.FindFamilyIDByName(SelectedName))
+    End Sub
+
+    Private Sub HandleManageFamilyClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+        Try
+            ' The ID is taken before the dialog because the dialog may rename or delete the
+            ' member; the name is looked up again by this ID afterwards.
+            Dim MemberID As Int32 = _familyData.FindFamilyIDByName(SelectedName)
+            Dim dlgFamilyMember As New Wizards.frmManageFamily(PimData, SelectedName)
+            dlgFamilyMember.ShowDialog(Me)
+
+            Try
+                SelectedName = _familyData.Table.FindByFamilyMemberID(MemberID).DisplayName
+            Catch pKey_ex As Exception
+                SelectedName = _familyData.GetDefaultName
+                Me._pimView.ChangeFamilyMember(1)
+            End Try
+        Catch ex As Exception
+
+        End Try
+    End Sub
+#End Region 'Family Member Selection
+
+#Region "Form Properly Helper Routines"
+    ''' <summary>
+    ''' gets/sets SelectName.
+    ''' </summary>
+    Public Property SelectedName() As String
+        Get
+            If Me.LoggedIn <> LoginState.NotLoggedIn Then
+                If Me._currentUserName Is Nothing OrElse Me._currentUserName.Equals(cDEFAULTMEMBER) Then
+                    Me._currentUserName = Me._familyData.GetDefaultName
+                    Me.bbiSelectedMember.Caption = Me._currentUserName
+                End If
+            End If
+            If Me._currentUserName Is Nothing Then
+                Return Nothing
+            Else
+                ' The caption is what this getter returns, and the field is copied from it; it
+                ' returns Nothing only when no name was ever set and the user is not logged in.
+                Me._currentUserName = Me.bbiSelectedMember.Caption
+                Return Me._currentUserName
+            End If
+        End Get
+        Set(ByVal value As String)
+            Me._currentUserName = value
+            Me.bbiSelectedMember.Caption = Me._currentUserName
+        End Set
+    End Property
+
+    Public Function GetSelectedUserIDByPanel(ByVal panel As PimCommon.PanelDisplayName) As Integer
+        Dim blnDoesSupportMultipleUser As Boolean
+        ' The flag holds the negation of DoesSupportMultipleUserByPanel, so panels for which that
+        ' call is False always get member ID 1.
+        blnDoesSupportMultipleUser = Not _familyData.DoesSupportMultipleUserByPanel(panel)
+        If blnDoesSupportMultipleUser = True Then
+            Return 1
+        End If
+        Return _familyData.FindFamilyIDByName(SelectedName)
+    End Function
+#End Region 'Form Properly Helper Routines
+
+#Region "Child Form Functions"
+    Public Sub ShowRegistrationWizard()
+        ' Only the content side of the splitter stays visible, so the menu side is hidden while
+        ' the wizard runs.
+        If Me.SecondSplitPanel Is Me.sidebarContainer.Panel1 Then
+            Me.sidebarContainer.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Panel1
+        Else
+            Me.sidebarContainer.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Panel2
+        End If
+        LoadPanel(PanelDisplayName.Registration_Wizard, InfoItemDef.Unknown, DevExpress.XtraBars.Docking.DockVisibility.Unknown, False)
+        ' Clearing the flag stops the wizard from opening at the next start.
+        UserPreferences.FirstTimeInProgram = False
+    End Sub
+    Private Sub SaveLayoutOnSizing(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.Docking.EndSizingEventArgs)
+        Dim stream As New IO.MemoryStream
+        ' The layout is saved after every dock resize under FORMLAYOUT, the same key read at load.
+        Me.dockManager1.SaveLayoutToStream(stream)
+        UserPreferences.Instance.SaveLayout(PimCommon.FORMLAYOUT, stream)
+        stream.Close()
+    End Sub
+
+#End Region 'Child Form Functions
+
+#Region "Object Show/Hide functions"
+
+    Private Sub bbMyGoalsPrintPreview_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' The popup is closed before the panel changes; print preview then runs on the newly
+        ' opened view.
+        Me.FifthButtonItem.DropDownControl.HidePopup()
+        Dim sDefItem As ServiceMenuItem = DirectCast(CType(Me.ListBox, DevExpress.XtraEditors.BaseListBoxControl).SelectedItem, ServiceMenuItem)
+        Me.SelectMenuNodeItem(sDefItem.Panel)
+        If Not Me._pimView Is Nothing And Me.FifthButtonItem.Enabled Then
+            Me._pimView.PrintPreview()
+        End If
+    End Sub
+#End Region 'Object Show/Hide functions
+
+#Region "Main Menu Bar Functional Interface"
+    Public Sub ToggleMenuEnabled(ByVal toggleStatus As Boolean)
+        SetFifthButtonEnabled(toggleStatus)
+        SetMainMenuBarEnabled(toggleStatus)
+        If toggleStatus = False Then
+            ' While the menus are disabled, the family-member edit link stays enabled.
+            Me.lnkEditFamilyMember.Enabled = True
+        End If
+        Me.navMain.Enabled = toggleStatus
+    End Sub
+    Public Sub ShowTutorialMenu(ByVal state As Boolean)
+        Me.SixthButtonItem.Enabled = state
+    End Sub
+    Public Sub ShowMainMenuBar(ByVal state As Boolean)
+        Me.NavigationBar1.Visible = state
+    End Sub
+#End Region 'Main Menu Bar Functional Interface
+
+End Class
