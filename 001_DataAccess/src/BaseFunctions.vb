@@ -48,7 +48,7 @@ Public Class BaseFunctions
 
             ' On any failure the error is logged and the value assigned so far is returned,
             ' which is 0 if nothing was assigned.
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
         Finally
 
         End Try
@@ -74,7 +74,7 @@ Public Class BaseFunctions
         Catch ex As Exception
 
             ' On failure the error is logged and 0 is returned.
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
         Finally
 
         End Try
@@ -97,7 +97,7 @@ Public Class BaseFunctions
 
         Catch ex As Exception
 
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
         Finally
 
         End Try

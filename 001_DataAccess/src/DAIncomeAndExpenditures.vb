@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 Imports Framework
-Imports RenbeRaDataDictionary
+Imports DataDictionary
 ''' <summary>
 ''' Works on the caller's DataTable in place; a line is found by its ZeroIncomeExpenditure.ID value.
 ''' </summary>
@@ -25,7 +25,7 @@ Public Class DAIncomeAndExpenditures
             dr(ZeroIncomeExpenditure.ID) = BaseFunctions.GetNextValue(dt, ZeroIncomeExpenditure.ID)
             dt.Rows.Add(dr)
         Catch ex As Exception
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
         Finally
         End Try
 
@@ -46,7 +46,7 @@ Public Class DAIncomeAndExpenditures
                     dt.Rows.Remove(dr)
                 Next
             Catch ex As Exception
-                IPLServices.WriteEvent(ex, "")
+                ELNEDORServices.WriteEvent(ex, "")
                 res = False
             End Try
         Finally
@@ -63,7 +63,7 @@ Public Class DAIncomeAndExpenditures
             ' 0.
             result = CDec(IIf(IsDBNull(dt.Compute("Sum(" & columnname & ")", ZeroIncomeExpenditure.IncomeExpenditureType & "='Income'")), 0, dt.Compute("Sum(" & columnname & ")", ZeroIncomeExpenditure.IncomeExpenditureType & "='Income'")))
         Catch ex As Exception
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
         End Try
         Return result
 
@@ -75,7 +75,7 @@ Public Class DAIncomeAndExpenditures
             ' With no Expenditure values, DBNull becomes 0.
             result = CDec(IIf(IsDBNull(dt.Compute("Sum(" & columnname & ")", ZeroIncomeExpenditure.IncomeExpenditureType & "='Expenditure'")), 0, dt.Compute("Sum(" & columnname & ")", ZeroIncomeExpenditure.IncomeExpenditureType & "='Expenditure'")))
         Catch ex As Exception
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
         End Try
         Return result
 
@@ -126,7 +126,7 @@ Public Class DAIncomeAndExpenditures
                     End If
                 Next
             Catch ex As Exception
-                IPLServices.WriteEvent(ex, "")
+                ELNEDORServices.WriteEvent(ex, "")
                 res = False
             End Try
         Finally

@@ -153,11 +153,11 @@ Public Class DANettWorth
     Private Function ParseLoanType(ByVal s As String) As Mortgage.LoanType
         Dim vreturn As Mortgage.LoanType
         Select Case s
-            Case "Interest only"
+            Case "Interest Only"
                 vreturn = Mortgage.LoanType.Interest_Only
-            Case "Interest reducing"
+            Case "Interest Reducing"
                 vreturn = Mortgage.LoanType.Interest_Reducing
-            Case "Table"
+            Case "Table Repayment"
                 vreturn = Mortgage.LoanType.Table
             Case Else
                 vreturn = Mortgage.LoanType.Unknown
@@ -195,10 +195,14 @@ Public Class DANettWorth
         Return vreturn
     End Function
 
+    Private Function TypeFilter(ByVal Net_WorthType As NettWorthType) As String
+        Return TypeColumnName & SQL_EQUALS & "'" & Net_WorthType.ToString & "'"
+    End Function
+
     Function GetTotalAssets(ByVal dt As DataTable, ByVal year As String) As Decimal
         GetTotalAssets = 0
         Try
-            GetTotalAssets = IIf(IsDBNull(dt.Compute(SQL_Sum & year & SQL_Brace_Close, String.Empty)), 0, dt.Compute(SQL_Sum & year & SQL_Brace_Close, String.Empty))
+            GetTotalAssets = IIf(IsDBNull(dt.Compute(SQL_Sum & year & SQL_Brace_Close, TypeFilter(NettWorthType.Asset))), 0, dt.Compute(SQL_Sum & year & SQL_Brace_Close, TypeFilter(NettWorthType.Asset)))
         Catch ex As Exception
             WriteEvent(ex, "")
         Finally
@@ -210,7 +214,7 @@ Public Class DANettWorth
         Try
             ' Both IIf branches are always evaluated, so Compute runs twice. An all-null column
             ' gives DBNull, returned as 0; any error also gives 0.
-            GetTotalLiability = IIf(IsDBNull(dt.Compute("SUM(" & year & ")", "")), 0, dt.Compute("SUM(" & year & ")", ""))
+            GetTotalLiability = IIf(IsDBNull(dt.Compute(SQL_Sum & year & SQL_Brace_Close, TypeFilter(NettWorthType.Liability))), 0, dt.Compute(SQL_Sum & year & SQL_Brace_Close, TypeFilter(NettWorthType.Liability)))
         Catch ex As Exception
             WriteEvent(ex, "")
         Finally

@@ -32,17 +32,17 @@ Public Class DAtmpDataTable
 
             Dim dt As New tmpDataTable(_tempTableName, familyMember)
             Dim dv As New DataView(dsXML.ItemAttributeDefinition)
-            dv.RowFilter = "ItemDefinitionID=" & itemdefID
+            dv.RowFilter = "InformationItemDefinitionID=" & itemdefID
             ' SortOrder fixes the column order, and so which column wins the first-by-type
             ' reminder choice below.
             dv.Sort = "SortOrder"
 
             'build a column definition for each item attribute
             If dv.Count > 0 Then
-                ' This hidden key column has no ItemAttributeDefinitionID. Update and Insert skip
-                ' it by name, so renaming it here breaks them.
-                If Not (dt.Columns.Contains("PropertyGUID")) Then
-                    Dim column As New DataColumn("PropertyGUID", Type.GetType("System.Int32"))
+                ' This hidden key column holds the information item's ID and has no
+                ' ItemAttributeDefinitionID. Update and Insert skip it by name.
+                If Not (dt.Columns.Contains("InformationItemID")) Then
+                    Dim column As New DataColumn("InformationItemID", Type.GetType("System.Int32"))
                     column.ExtendedProperties.Add("IsItemAttribute", 0)
                     column.ExtendedProperties.Add("Visibility", "Hide")
                     dt.Columns.Add(column)
@@ -73,7 +73,7 @@ Public Class DAtmpDataTable
 
                 For i As Integer = 0 To dv.Count - 1
                     Dim drv As DataRowView = dv.Item(i)
-                    Dim attrDefName As String = CStr(drv.Item("Name"))
+                    Dim attrDefName As String = CStr(drv.Item("SourceColumnName"))
                     Dim attrDefValueType As String = CStr(drv.Item("ValueType"))
                     Dim DType As String
                     Select Case attrDefValueType
@@ -85,8 +85,8 @@ Public Class DAtmpDataTable
                             DType = "System.DateTime"
                         Case "Money"
                             DType = "System.Decimal"
-                        Case "VALUE_TYPE_PLACEHOLDER"
-                            DType = "TYPE_NAME_PLACEHOLDER"
+                        Case "Text"
+                            DType = "System.String"
                         Case "Rate"
                             DType = "System.Int32"
                         Case Else
@@ -97,19 +97,19 @@ Public Class DAtmpDataTable
                         ' DataColumn rejects Nothing with ArgumentNullException. That attribute is
                         ' then logged and skipped, while the remaining attributes are still added.
                         Dim dc As New DataColumn(attrDefName, Type.GetType(DType))
-                        dc.ExtendedProperties.Add("ItemAttributeDefinitionID", drv.Item("ID"))
+                        dc.ExtendedProperties.Add("ItemAttributeDefinitionID", drv.Item("ItemAttributeDefinitionID"))
                         dc.ExtendedProperties.Add("IsItemAttribute", drv.Item("IsItemAttribute"))
                         dc.ExtendedProperties.Add("Visibility", drv.Item("Visibility"))
 
                         dt.Columns.Add(dc)
 
                         If isReminder Then
-                            If reminderDescriptionAttributeDefID.HasValue AndAlso drv.Item("ID").Equals(reminderDescriptionAttributeDefID.Value) Then
+                            If reminderDescriptionAttributeDefID.HasValue AndAlso drv.Item("ItemAttributeDefinitionID").Equals(reminderDescriptionAttributeDefID.Value) Then
                                 dt.ReminderDescriptionColumn = dc
                             End If
                             ' The reminder date column is taken only when its attribute maps to
                             ' DateTime, even if its ID matches the reminder definition.
-                            If reminderDateAttributeDefID.HasValue AndAlso drv.Item("ID").Equals(reminderDateAttributeDefID.Value) AndAlso DType.Equals("System.DateTime") Then
+                            If reminderDateAttributeDefID.HasValue AndAlso drv.Item("ItemAttributeDefinitionID").Equals(reminderDateAttributeDefID.Value) AndAlso DType.Equals("System.DateTime") Then
                                 dt.ReminderDateColumn = dc
                             End If
                         Else
@@ -123,7 +123,7 @@ Public Class DAtmpDataTable
                             End If
                         End If
                     Catch exp As ArgumentNullException
-                        Framework.ELNEDORServices.WriteEvent("Item attribute name is null." & attrDefName & "Value type is " & CStr(drv.Item("DataType")), System.Diagnostics.EventLogEntryType.Error)
+                        Framework.ELNEDORServices.WriteEvent("Item attribute name is null." & attrDefName & "Value type is " & CStr(drv.Item("ValueType")), System.Diagnostics.EventLogEntryType.Error)
                     End Try
                 Next
 
@@ -255,7 +255,7 @@ Public Class DAtmpDataTable
             If Not IsDBNull(vals(i)) Then
 
                 ' For CRUD not null data value insert or update
-                If dr.Table.Columns(i).ColumnName <> "PropertyGUID" Then
+                If dr.Table.Columns(i).ColumnName <> "InformationItemID" Then
                     dv2 = New DataView(dsXML.ItemAttribute)
                     ' For item 12 and definition 7 this reads "InformationItemID=12 AND
                     ' ItemAttributeDefinitionID =7". At most the first match is used.
@@ -283,7 +283,7 @@ Public Class DAtmpDataTable
                 End If  ' not PropertyGuid
             Else
                 ' For CRUD null data value delete
-                If dr.Table.Columns(i).ColumnName <> "PropertyGUID" Then
+                If dr.Table.Columns(i).ColumnName <> "InformationItemID" Then
                     iv = New DataView(dsXML.ItemAttribute)
                     iv.RowFilter = "InformationItemID=" & CStr(CInt(dr("InformationItemID"))) & " AND " _
                     & "ItemAttributeDefinitionID =" & CStr(CInt(dr.Table.Columns(i).ExtendedProperties("ItemAttributeDefinitionID")))
@@ -324,7 +324,7 @@ Public Class DAtmpDataTable
         For i = 0 To vals.Length - 1
             'skip attributes with a null value
             If Not IsDBNull(vals(i)) Then
-                If dr.Table.Columns(i).ColumnName <> "PropertyGUID" Then
+                If dr.Table.Columns(i).ColumnName <> "InformationItemID" Then
                     newAttributeRow = dsXML.ItemAttribute.NewItemAttributeRow
                     If newAttributeRow.ID > 0 Then
                         Framework.ELNEDORServices.WriteEvent("New item attribute has bad ID", System.Diagnostics.EventLogEntryType.Error)

@@ -17,12 +17,12 @@ Public Class InformationItems
         Try
             Dim dvInformationItems As New DataView(dsXML.InformationItem)
             ' Both values are integers, so the filter needs no quoting.
-            dvInformationItems.RowFilter = String.Format("InformationItemDefinitionID = {0} AND FamilyMemberFilter = {1}", itemDefID, familyMemberFilter)
+            dvInformationItems.RowFilter = String.Format("InformationItemDefinitionID = {0} AND FamilyMemberID = {1}", itemDefID, familyMemberFilter)
             If dvInformationItems.Count > 0 Then
                 For Each rv As DataRowView In dvInformationItems
-                    ' Each description gets a "<br/>" prefix, so "A" and "B" build
-                    ' "<br/>A<br/>B" before the Substring below.
-                    GetInformationItems = GetInformationItems & "<br/>" & rv.Item("LongDescription").ToString
+                    ' Each item ID gets a "," prefix, so items 12 and 15 build ",12,15" before
+                    ' the Substring below.
+                    GetInformationItems = GetInformationItems & "," & rv.Item("ID").ToString
                 Next
                 GetInformationItems = GetInformationItems.Substring(1)
             End If

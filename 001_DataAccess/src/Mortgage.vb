@@ -65,12 +65,12 @@ Public Class Mortgage
 		' false. Check Validated before reading results.
 		If ValidateMortgage(Row) = True Then
 
-			_Principle = CType(Row.Item("Principle"), Double)
-			_Term = CType(Row.Item("LoanTerm"), Integer)
-			_Interest = CType(Row.Item("Interest"), Double)
+			_Principle = CType(Row.Item("LoanAmount"), Double)
+			_Term = CType(Row.Item("LoanTermYears"), Integer)
+			_Interest = CType(Row.Item("LoanInterestRatePA"), Double)
 			_Interest *= 0.01 'Since percentate is entered as a double, I will convert it to a fraction here.
 
-			_StartingYear = CType(Row.Item("StartYear"), Integer)
+			_StartingYear = CType(Row.Item("LoanBeginsYear"), Integer)
 			_LoanType = ConvertLoanType(CType(Row.Item("LoanType"), String))
 
 			Select Case _LoanType
@@ -120,15 +120,15 @@ Public Class Mortgage
 
 		With row
 
-			If IsDBNull(.Item("Principle")) OrElse CDec(CType(.Item("Principle"), Decimal)) = 0 Then
+			If IsDBNull(.Item("LoanAmount")) OrElse CDec(CType(.Item("LoanAmount"), Decimal)) = 0 Then
 				ValidateMortgage = False
 			End If
 
-			If IsDBNull(.Item("Interest")) OrElse CDec(CType(.Item("Interest"), Decimal)) = 0 Then
+			If IsDBNull(.Item("LoanInterestRatePA")) OrElse CDec(CType(.Item("LoanInterestRatePA"), Decimal)) = 0 Then
 				ValidateMortgage = False
 			End If
 
-			If IsDBNull(.Item("LoanTerm")) OrElse CInt(CType(.Item("LoanTerm"), Integer)) = 0 Then
+			If IsDBNull(.Item("LoanTermYears")) OrElse CInt(CType(.Item("LoanTermYears"), Integer)) = 0 Then
 				ValidateMortgage = False
 			End If
 
@@ -136,7 +136,7 @@ Public Class Mortgage
 				ValidateMortgage = False
 			End If
 
-			If IsDBNull(.Item("StartYear")) OrElse CInt(CType(.Item("StartYear"), Integer)) = 0 Then
+			If IsDBNull(.Item("LoanBeginsYear")) OrElse CInt(CType(.Item("LoanBeginsYear"), Integer)) = 0 Then
 				ValidateMortgage = False
 			End If
 		End With
@@ -183,9 +183,9 @@ Public Class Mortgage
 
 			Principle = Payment - Interest 'Calculate change in balance
 
-			' Clamping to 0 ends the loop even when the last payment overshoots, and
-			' TotalPayment still adds that full payment.
-			If (Balance - Principle) <= 0 Then
+			' Clamping to 0 ends the loop with the term's last payment, or earlier when a
+			' payment overshoots; TotalPayment still adds that full payment.
+			If (Balance - Principle) <= 0 OrElse (Year - _StartingYear) * 12 + Month + 1 >= _TotalMonths Then
 				Balance = 0
 			Else
 				Balance -= Principle 'Decrement Balance monthly by principle
@@ -242,9 +242,8 @@ Public Class Mortgage
 			_AnnualResults.Add(k, Balance)
 		Next
 
-		'Calculate the final year
-		Balance += (Balance * _Interest)
-		' For example, 100000 at 5% over 10 years gives 10 x 5000 + 105000 = 155000.
+		'The principle is paid back at the end of the term
+		' For example, 100000 at 5% over 10 years gives 10 x 5000 + 100000 = 150000.
 		_AnnualResults.Add("Total Payment", AnnualPayment + Balance)
 
 	End Sub

@@ -71,7 +71,7 @@ Public Class FinancialGoals
 
         Catch ex As Exception
             ' On failure the error is logged and the predefined list stays empty.
-            Framework.IPLServices.WriteEvent(ex, "")
+            Framework.ELNEDORServices.WriteEvent(ex, "")
         End Try
 
 
@@ -86,7 +86,7 @@ Public Class FinancialGoals
                 Case "custom_goal"
                     AddNewGoal("...")
                 Case "delete"
-                    If Framework.IPLServices.MessageBox("Are you sure you want to delete the selected record?", "", System.Windows.Forms.MessageBoxButtons.OKCancel, System.Windows.Forms.MessageBoxIcon.Exclamation) <> System.Windows.Forms.DialogResult.OK Then Exit Sub
+                    If Framework.ELNEDORServices.MessageBox("Are you sure you want to delete the selected record?", "", System.Windows.Forms.MessageBoxButtons.OKCancel, System.Windows.Forms.MessageBoxIcon.Exclamation) <> System.Windows.Forms.DialogResult.OK Then Exit Sub
                     ' Pending edits in both views are committed first, so the focused row read
                     ' below is current.
                     Me.grdvwMain.UpdateCurrentRow()
@@ -118,7 +118,7 @@ Public Class FinancialGoals
             End Select
 
         Catch ex As Exception
-            Framework.IPLServices.WriteEvent(ex, "")
+            Framework.ELNEDORServices.WriteEvent(ex, "")
         End Try
     End Sub
 
@@ -128,7 +128,7 @@ Public Class FinancialGoals
             Dim tag As String = Me.BarListItem_GoalList.Strings(e.Index)
             AddNewGoal(tag)
         Catch ex As Exception
-            Framework.IPLServices.WriteEvent(ex, "")
+            Framework.ELNEDORServices.WriteEvent(ex, "")
         End Try
     End Sub
 
@@ -165,7 +165,7 @@ Public Class FinancialGoals
         Try
             Me.gridControlMain.ShowPrintPreview()
         Catch ex As Exception
-            Framework.IPLServices.WriteEvent(ex, "")
+            Framework.ELNEDORServices.WriteEvent(ex, "")
         End Try
     End Sub
 

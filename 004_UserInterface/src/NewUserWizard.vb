@@ -86,10 +86,10 @@ Partial Public Class NewUserWizard
         Dim stringAccountID As String
 
         '===== Add Account Holder ===========================
-        Dim iteminfoAttributeUserName As DataRow() = xmlData.ItemAttributeDefinition.Select("AttributeName = " & Chr(39) & My.Resources.User_Name & Chr(39))
+        Dim iteminfoAttributeUserName As DataRow() = xmlData.ItemAttributeDefinition.Select("SourceColumnName = " & Chr(39) & My.Resources.User_Name & Chr(39))
         ' The lookups below take element 0 of each result, so each definition must exist at least
         ' once, or indexing throws.
-        Dim iteminfoAttributeUserPassword As DataRow() = xmlData.ItemAttributeDefinition.Select("AttributeName = " & Chr(39) & My.Resources.password & Chr(39))
+        Dim iteminfoAttributeUserPassword As DataRow() = xmlData.ItemAttributeDefinition.Select("SourceColumnName = " & Chr(39) & My.Resources.password & Chr(39))
         Dim iteminfoDefinitionAccountHolder As DataRow() = xmlData.InformationItemDefinition.Select("Name = " & Chr(39) & CStr(iteminfoAttributeUserName(0)(My.Resources.InformationItem)) & Chr(39))
 
         '--- Set default names if no values are set

@@ -124,7 +124,7 @@ Partial Public Class RegistrationWizard
 
         Catch Ex As Exception
 
-            Framework.IPLServices.WriteEvent(Ex, "")
+            Framework.ELNEDORServices.WriteEvent(Ex, "")
 
         Finally
 
@@ -158,7 +158,7 @@ Partial Public Class RegistrationWizard
         Catch Ex As Exception
 
             ' Failures are logged, not shown to the user.
-            Framework.IPLServices.WriteEvent(Ex, "IPLWIhost")
+            Framework.ELNEDORServices.WriteEvent(Ex, "IPLWIhost")
 
         End Try
 
@@ -256,7 +256,7 @@ Partial Public Class RegistrationWizard
 
         Catch ex As Exception
 
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
 
         End Try
 
@@ -289,7 +289,7 @@ Partial Public Class RegistrationWizard
 
             Done = False
 
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
 
         End Try
 
@@ -386,7 +386,7 @@ Partial Public Class RegistrationWizard
 
         Catch ex As Exception
 
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
 
         End Try
 
@@ -415,7 +415,7 @@ Partial Public Class RegistrationWizard
 
         Catch ex As Exception
 
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
 
         End Try
 
@@ -506,7 +506,7 @@ Partial Public Class RegistrationWizard
                     CancelButton.ImageIndex = 0
 
 
-                    IPLServices.MessageBox("Removable Device data deployment complete.", "IUserAdministration", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    ELNEDORServices.MessageBox("Removable Device data deployment complete.", "IUserAdministration", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
                     vFs = Nothing
 
@@ -515,7 +515,7 @@ Partial Public Class RegistrationWizard
 
                     CancelButton.ImageIndex = 1
 
-                    IPLServices.MessageBox("You cannot backup data to the UserStore drive you are working on." + vbCrLf + _
+                    ELNEDORServices.MessageBox("You cannot backup data to the UserStore drive you are working on." + vbCrLf + _
                                 "Select a non UserStore removable drive.", "IUserAdministration", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
                 End If
@@ -523,7 +523,7 @@ Partial Public Class RegistrationWizard
 
             Else
 
-                IPLServices.MessageBox("Removable Device data deployment cancelled. No device selected.", "IUserAdministration", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                ELNEDORServices.MessageBox("Removable Device data deployment cancelled. No device selected.", "IUserAdministration", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             End If
 
@@ -531,7 +531,7 @@ Partial Public Class RegistrationWizard
 
             CancelButton.ImageIndex = 1
 
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
 
         End Try
 

@@ -71,7 +71,7 @@ Partial Public Class RegistrationWizard
 
       oHost = Nothing
     Catch ex As Exception
-      Framework.IPLServices.WriteEvent(ex, "")
+      Framework.ELNEDORServices.WriteEvent(ex, "")
     End Try
   End Sub
 
@@ -122,7 +122,7 @@ Partial Public Class RegistrationWizard
             ' Setting _isLoading here stops this registration block from running again on a later
             ' validation of the page.
             _isLoading = True
-            Framework.IPLServices.MessageBox("User Added Successfully.  Please check EMAIL for MAIN USERNAME & PASSWORD.", "User Added Successfully", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Framework.ELNEDORServices.MessageBox("User Added Successfully.  Please check EMAIL for MAIN USERNAME & PASSWORD.", "User Added Successfully", MessageBoxButtons.OK, MessageBoxIcon.Information)
           Else
             ' The outer Catch only logs this, so the password and save steps below are skipped and
             ' e.Cancel stays unset.
@@ -159,11 +159,11 @@ Partial Public Class RegistrationWizard
         End With
 
       Else
-        Framework.IPLServices.MessageBox("Please correct ERRORS.", "Problems/Errors Exists", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Framework.ELNEDORServices.MessageBox("Please correct ERRORS.", "Problems/Errors Exists", MessageBoxButtons.OK, MessageBoxIcon.Information)
         e.Cancel = True
       End If
     Catch ex As Exception
-      Framework.IPLServices.WriteEvent(ex, "")
+      Framework.ELNEDORServices.WriteEvent(ex, "")
     End Try
   End Sub
 
@@ -224,9 +224,9 @@ Partial Public Class RegistrationWizard
           Catch ex1 As System.IO.FileNotFoundException
             DevExpress.XtraEditors.XtraMessageBox.Show("Could not retrieve image for user '" + _securitySettingsRow.ImageFile, "Error Loading Image", MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
-            Framework.IPLServices.WriteEvent(ex1, "")
+            Framework.ELNEDORServices.WriteEvent(ex1, "")
           Catch ex2 As Exception
-            Framework.IPLServices.WriteEvent(ex2, "")
+            Framework.ELNEDORServices.WriteEvent(ex2, "")
           Finally
 
           End Try
@@ -236,7 +236,7 @@ Partial Public Class RegistrationWizard
       ' FirstTimeRun is cleared only when every step above finished without an exception.
       ClientApp.MyShortcuts.Host.GetUserData().FirstTimeRun = False
     Catch ex As Exception
-      Framework.IPLServices.WriteEvent(ex, "")
+      Framework.ELNEDORServices.WriteEvent(ex, "")
     End Try
   End Sub
 
@@ -292,7 +292,7 @@ Partial Public Class RegistrationWizard
 
       _sideBarRestrictedHandler.SaveRestrictions(OptionsList.Items)
     Catch ex As Exception
-      Framework.IPLServices.WriteEvent(ex, "")
+      Framework.ELNEDORServices.WriteEvent(ex, "")
     End Try
   End Sub
 

@@ -105,7 +105,7 @@ Public Class WebserviceWrapper
         Try
             ds = Me.mosts.Select(Me.DATABASE_ID, Me.TABLE_ID, cols.ToArray(), criteria)
         Catch ex As Exception
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
             ' A bare Throw keeps the original stack trace after logging.
             Throw
         End Try
@@ -132,7 +132,7 @@ Public Class WebserviceWrapper
 
             _rows = Me.mosts.Insert(Me.DATABASE_ID, Me.TABLE_ID, columns.ToArray(), Values.ToArray())
         Catch ex As Exception
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
             Throw
         End Try
         Return _rows

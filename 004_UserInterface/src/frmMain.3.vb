@@ -76,7 +76,7 @@ Partial Public Class frmMain
                 Case LoginState.FirstLogin
             End Select
         Catch ex As Exception
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
         End Try
 
     End Sub
@@ -91,7 +91,7 @@ Partial Public Class frmMain
     Private Sub LoadPimData()
         Try
             Dim PIMDataXML As XmlDocument = UserStorage.Storage.GetXMLDocument(UserInterface.UserStorage.Storage.StorageName.PIMData)
-            Dim PIMDataDecryptedXML As XmlDocument = IPLServices.XMLEncryptDecrypt(PIMDataXML, IPLServices.CryptoAction.Decrypt)
+            Dim PIMDataDecryptedXML As XmlDocument = ELNEDORServices.XMLEncryptDecrypt(PIMDataXML, ELNEDORServices.CryptoAction.Decrypt)
             Dim reader As XmlTextReader
 
             reader = New XmlTextReader(PIMDataXML.OuterXml, XmlNodeType.Document, Nothing)
@@ -101,7 +101,7 @@ Partial Public Class frmMain
             Me.XMLData.ReadXml(reader)
 
         Catch ex As Exception
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
         End Try
     End Sub
 #End Region
@@ -126,7 +126,7 @@ Partial Public Class frmMain
                 Me.treeMyPIM.Columns.Item(SideBarEnum.NavOrder.ToString).SortOrder = SortOrder.Ascending
                 Me.treeMyPIM.ExpandAll()
             Catch ex As Exception
-                IPLServices.WriteEvent(ex, "")
+                ELNEDORServices.WriteEvent(ex, "")
             End Try
         Finally
 
@@ -173,7 +173,7 @@ Partial Public Class frmMain
             FifthButtonItem.DropDownControl = ctrContainer
             FifthButtonItem.DropDownEnabled = True
         Catch ex As Exception
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
         End Try
 
     End Sub
@@ -191,7 +191,7 @@ Partial Public Class frmMain
             ' throws here and is only logged.
             e.Item(6) = ScreenType
         Catch ex As Exception
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
         Finally
         End Try
     End Sub
@@ -449,7 +449,7 @@ Partial Public Class frmMain
             End If
 
         Catch ex As Exception
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
         Finally
 
             DisposeControl(dialog)
@@ -512,7 +512,7 @@ Partial Public Class frmMain
                 End If
 
             Catch ex As Exception
-                IPLServices.WriteEvent(ex, "")
+                ELNEDORServices.WriteEvent(ex, "")
             Finally
 
             End Try
@@ -575,13 +575,13 @@ Partial Public Class frmMain
             ' The whole data set is written as one encrypted document each time, so one table
             ' cannot be saved without the others.
             xmlDoc.LoadXml(Me.XMLData.GetXml)
-            encDocument = IPLServices.XMLEncryptDecrypt(xmlDoc, IPLServices.CryptoAction.Encrypt)
+            encDocument = ELNEDORServices.XMLEncryptDecrypt(xmlDoc, ELNEDORServices.CryptoAction.Encrypt)
             UserStorage.Storage.SaveXMLDocument(UserInterface.UserStorage.Storage.StorageName.PIMData, encDocument)
             ' This uses _currentInfoItem even when the itemDef overload saved a different item.
             MenuImageHandler.UpdateMenuImage(Me.XMLData, PIMDataSet, _currentInfoItem)
 
         Catch ex As Exception
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
         Finally
 
         End Try
@@ -641,7 +641,7 @@ Partial Public Class frmMain
             End Select
 
         Catch ex As Exception
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
         End Try
 
     End Sub
@@ -665,7 +665,7 @@ Partial Public Class frmMain
             link.ShowBrowser()
 
         Catch ex As Exception
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
         End Try
 
     End Sub
@@ -685,7 +685,7 @@ Partial Public Class frmMain
             link.ShowBrowser()
 
         Catch ex As Exception
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
         End Try
 
     End Sub
@@ -699,7 +699,7 @@ Partial Public Class frmMain
             frm.ShowDialog()
 
         Catch ex As Exception
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
         End Try
 
     End Sub
@@ -711,7 +711,7 @@ Partial Public Class frmMain
             ' Process.Start hands the address to the system's default handler.
             Process.Start(Constants.GenieWebSite)
         Catch ex As Exception
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
         End Try
 
     End Sub
@@ -723,7 +723,7 @@ Partial Public Class frmMain
             ' Video_Tutorials returns before the default viewers, so viewGrid has no effect here.
             LoadPanel(PanelDisplayName.Video_Tutorials, InfoItemDef.Unknown, Constants.viewGrid, False)
         Catch ex As Exception
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
         End Try
 
     End Sub

@@ -155,7 +155,7 @@ Partial Friend Class MyApplication
             End If
 
         Catch ex As Exception
-            IPLServices.WriteEvent(ex, "")
+            ELNEDORServices.WriteEvent(ex, "")
 
             e.Cancel = True
             Me.HideSplashScreen()
@@ -244,7 +244,7 @@ Partial Friend Class MyApplication
 
 
     Private Sub _applicationEvents_UnhandledException(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs) Handles Me.UnhandledException
-        IPLServices.WriteEvent(e.Exception, "")
+        ELNEDORServices.WriteEvent(e.Exception, "")
         e.ExitApplication = False
 
     End Sub

@@ -90,7 +90,7 @@ Public Class SecurityInfo
 
             xmlDoc.LoadXml(m_DataSet.GetXml)
 
-            encryptedData = Framework.IPLServices.XMLEncryptDecrypt(xmlDoc, Framework.IPLServices.CryptoAction.Encrypt)
+            encryptedData = Framework.ELNEDORServices.XMLEncryptDecrypt(xmlDoc, Framework.ELNEDORServices.CryptoAction.Encrypt)
 
             UserStorage.Storage.SaveXMLDocument(UserInterface.UserStorage.Storage.StorageName.Security, encryptedData)
 
@@ -101,7 +101,7 @@ Public Class SecurityInfo
         Catch ex As Exception
             ' Errors are logged and not rethrown; callers cannot tell a failed save from a
             ' successful one.
-            Framework.IPLServices.WriteEvent(ex, "")
+            Framework.ELNEDORServices.WriteEvent(ex, "")
         End Try
 
     End Sub
@@ -115,7 +115,7 @@ Public Class SecurityInfo
 
             Dim doc As System.Xml.XmlDocument
             doc = UserInterface.UserStorage.Storage.GetXMLDocument(UserInterface.UserStorage.Storage.StorageName.Security)
-            encryptedData = Framework.IPLServices.XMLEncryptDecrypt(doc, Framework.IPLServices.CryptoAction.Decrypt)
+            encryptedData = Framework.ELNEDORServices.XMLEncryptDecrypt(doc, Framework.ELNEDORServices.CryptoAction.Decrypt)
 
             Dim xtr As New System.Xml.XmlTextReader(doc.OuterXml, System.Xml.XmlNodeType.Document, Nothing)
             ' With no resolver, DTDs and external entities are not fetched while reading.

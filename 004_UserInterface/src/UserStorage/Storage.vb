@@ -128,7 +128,7 @@ Public Class Storage
             End If
 
         Catch ex As Exception
-            Framework.IPLServices.MessageBox(String.Format("Error backing up files {0}", ex.Message), _
+            Framework.ELNEDORServices.MessageBox(String.Format("Error backing up files {0}", ex.Message), _
                                      "Backup", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
 
