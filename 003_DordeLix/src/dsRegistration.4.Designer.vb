@@ -390,10 +390,10 @@ Partial Public Class dsRegistration
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function GettblComponentRows() As tblComponentRow()
-            If (Me.Table.ChildRelations("Product_Component") Is Nothing) Then
+            If (Me.Table.ChildRelations("FK_tblProduct_tblComponent") Is Nothing) Then
                 Return New tblComponentRow(-1) {}
             Else
-                Return CType(MyBase.GetChildRows(Me.Table.ChildRelations("Product_Component")),tblComponentRow())
+                Return CType(MyBase.GetChildRows(Me.Table.ChildRelations("FK_tblProduct_tblComponent")),tblComponentRow())
             End If
         End Function
     End Class

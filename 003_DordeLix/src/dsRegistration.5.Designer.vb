@@ -132,10 +132,10 @@ Partial Public Class dsRegistration
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property tblProductRow() As tblProductRow
             Get
-                Return CType(Me.GetParentRow(Me.Table.ParentRelations("FK_tblComponent_tblProduct")),tblProductRow)
+                Return CType(Me.GetParentRow(Me.Table.ParentRelations("FK_tblProduct_tblComponent")),tblProductRow)
             End Get
             Set
-                Me.SetParentRow(value, Me.Table.ParentRelations("FK_tblComponent_tblProduct"))
+                Me.SetParentRow(value, Me.Table.ParentRelations("FK_tblProduct_tblComponent"))
             End Set
         End Property
         
@@ -214,10 +214,10 @@ Partial Public Class dsRegistration
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function GettblRegistrationComponentRows() As tblRegistrationComponentRow()
-            If (Me.Table.ChildRelations("FK_tblRegistrationComponent_tblComponent") Is Nothing) Then
+            If (Me.Table.ChildRelations("FK_tblComponent_tblRegistrationComponent") Is Nothing) Then
                 Return New tblRegistrationComponentRow(-1) {}
             Else
-                Return CType(MyBase.GetChildRows(Me.Table.ChildRelations("FK_tblRegistrationComponent_tblComponent")),tblRegistrationComponentRow())
+                Return CType(MyBase.GetChildRows(Me.Table.ChildRelations("FK_tblComponent_tblRegistrationComponent")),tblRegistrationComponentRow())
             End If
         End Function
     End Class
@@ -309,10 +309,10 @@ Partial Public Class dsRegistration
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property tblUserRegistrationRow() As tblUserRegistrationRow
             Get
-                Return CType(Me.GetParentRow(Me.Table.ParentRelations("FK_tblRegistrationComponent_tblUserRegistration")),tblUserRegistrationRow)
+                Return CType(Me.GetParentRow(Me.Table.ParentRelations("FK_tblUserRegistration_tblRegistrationComponent")),tblUserRegistrationRow)
             End Get
             Set
-                Me.SetParentRow(value, Me.Table.ParentRelations("FK_tblRegistrationComponent_tblUserRegistration"))
+                Me.SetParentRow(value, Me.Table.ParentRelations("FK_tblUserRegistration_tblRegistrationComponent"))
             End Set
         End Property
         
@@ -320,10 +320,10 @@ Partial Public Class dsRegistration
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property tblComponentRow() As tblComponentRow
             Get
-                Return CType(Me.GetParentRow(Me.Table.ParentRelations("FK_tblRegistrationComponent_tblComponent")),tblComponentRow)
+                Return CType(Me.GetParentRow(Me.Table.ParentRelations("FK_tblComponent_tblRegistrationComponent")),tblComponentRow)
             End Get
             Set
-                Me.SetParentRow(value, Me.Table.ParentRelations("FK_tblRegistrationComponent_tblComponent"))
+                Me.SetParentRow(value, Me.Table.ParentRelations("FK_tblComponent_tblRegistrationComponent"))
             End Set
         End Property
         

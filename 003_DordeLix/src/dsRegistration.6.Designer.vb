@@ -140,10 +140,10 @@ Partial Public Class dsRegistration
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function GettblUserRegistrationRows() As tblUserRegistrationRow()
-            If (Me.Table.ChildRelations("tblRegisteredUsers_tblUserRegistration") Is Nothing) Then
+            If (Me.Table.ChildRelations("FK_tblUserRegistration_tblRegisteredUsers") Is Nothing) Then
                 Return New tblUserRegistrationRow(-1) {}
             Else
-                Return CType(MyBase.GetChildRows(Me.Table.ChildRelations("tblRegisteredUsers_tblUserRegistration")),tblUserRegistrationRow())
+                Return CType(MyBase.GetChildRows(Me.Table.ChildRelations("FK_tblUserRegistration_tblRegisteredUsers")),tblUserRegistrationRow())
             End If
         End Function
     End Class
@@ -296,10 +296,10 @@ Partial Public Class dsRegistration
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Property tblRegisteredUsersRow() As tblRegisteredUsersRow
             Get
-                Return CType(Me.GetParentRow(Me.Table.ParentRelations("tblRegisteredUsers_tblUserRegistration")),tblRegisteredUsersRow)
+                Return CType(Me.GetParentRow(Me.Table.ParentRelations("FK_tblUserRegistration_tblRegisteredUsers")),tblRegisteredUsersRow)
             End Get
             Set
-                Me.SetParentRow(value, Me.Table.ParentRelations("tblRegisteredUsers_tblUserRegistration"))
+                Me.SetParentRow(value, Me.Table.ParentRelations("FK_tblUserRegistration_tblRegisteredUsers"))
             End Set
         End Property
         
@@ -330,10 +330,10 @@ Partial Public Class dsRegistration
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function GettblRegistrationComponentRows() As tblRegistrationComponentRow()
-            If (Me.Table.ChildRelations("tblUserRegistration_tblRegistrationComponent") Is Nothing) Then
+            If (Me.Table.ChildRelations("FK_tblUserRegistration_tblRegistrationComponent") Is Nothing) Then
                 Return New tblRegistrationComponentRow(-1) {}
             Else
-                Return CType(MyBase.GetChildRows(Me.Table.ChildRelations("tblUserRegistration_tblRegistrationComponent")),tblRegistrationComponentRow())
+                Return CType(MyBase.GetChildRows(Me.Table.ChildRelations("FK_tblUserRegistration_tblRegistrationComponent")),tblRegistrationComponentRow())
             End If
         End Function
     End Class
@@ -493,6 +493,29 @@ Partial Public Class dsRegistration
         
         Private _changeAction As Global.System.Data.DataRowAction
         
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New(ByVal row As tblUserRegistrationRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New
+            Me._changedRow = row
+            Me._changeAction = action
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Row() As tblUserRegistrationRow
+            Get
+                Return Me._changedRow
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me._changeAction
+            End Get
+        End Property
     End Class
     
 End Class

@@ -107,7 +107,7 @@ Namespace DordeLix.dsRegistrationTableAdapters
             tableMapping.ColumnMappings.Add("NumberCals", "NumberCals")
             tableMapping.ColumnMappings.Add("NumberSubs", "NumberSubs")
             tableMapping.ColumnMappings.Add("EncryptedData", "EncryptedData")
-            tableMapping.ColumnMappings.Add("TimeStamp", "TimeStamp")
+            tableMapping.ColumnMappings.Add("TimeStamp", "ts")
             Me._adapter.TableMappings.Add(tableMapping)
             Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
             Me._adapter.DeleteCommand.Connection = Me.Connection
