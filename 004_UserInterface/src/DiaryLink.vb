@@ -56,7 +56,7 @@ Public Class DiaryLink
     Protected Overrides Sub CreateDetail(ByVal gr As DevExpress.XtraPrinting.BrickGraphics)
         gr.StringFormat = New BrickStringFormat()
         gr.StringFormat = gr.StringFormat.ChangeLineAlignment(StringAlignment.Near)
-        gr.Font = New Font(My.Forms.MainForm.Font.FontFamily, 10, FontStyle.Regular)
+        gr.Font = New Font(My.Forms.frmMain.Font.FontFamily, 10, FontStyle.Regular)
         ' The text is laid out in a fixed 600 by 1000 box starting at the top-left of the detail
         ' area.
         Dim textBrickString As TextBrick = gr.DrawString(Me._Diary.TEXTEdit1.Text, gr.ForeColor, New RectangleF(0, 0, 600, 1000), BorderSide.None)
@@ -65,8 +65,8 @@ Public Class DiaryLink
     Protected Overrides Sub CreateMarginalHeader(ByVal gr As DevExpress.XtraPrinting.BrickGraphics)
         ' Bricks drawn after this go into the marginal header, which repeats on every page.
         gr.Modifier = BrickModifier.MarginalHeader
-        gr.Font = New Font(Localization.Wiki_search_for, 10, FontStyle.Bold)
-        Dim s As String = Localization.Date_1 + Me._Diary.DateEdit1.DateTime.ToShortDateString
+        gr.Font = New Font(My.Resources.Wiki_search_for, 10, FontStyle.Bold)
+        Dim s As String = My.Resources.Date_1 + Me._Diary.DateEdit1.DateTime.ToShortDateString
         ' The zero width is fine because AutoWidth below sizes the brick to its text.
         Dim pi As PageInfoBrick = gr.DrawPageInfo(PageInfo.DateTime, s, Color.Black, New RectangleF(0, 0, 0, 20), BorderSide.None)
         pi.Alignment = BrickAlignment.Near
@@ -75,7 +75,7 @@ Public Class DiaryLink
     End Sub
     Protected Overrides Sub CreateMarginalFooter(ByVal gr As DevExpress.XtraPrinting.BrickGraphics)
         gr.Modifier = BrickModifier.MarginalFooter
-        Dim s As String = Localization.Page
+        Dim s As String = My.Resources.Page
         Dim pi As PageInfoBrick = gr.DrawPageInfo(PageInfo.NumberOfTotal, s, Color.Black, New RectangleF(0, 0, 0, 20), BorderSide.None)
         pi.Alignment = BrickAlignment.Far
         pi.AutoWidth = True

@@ -55,7 +55,7 @@ Public Class Finances
     ''' font.
     ''' </summary>
     Private Sub SetAppearence()
-        Dim userFont As Font = Framework.Common.Options.Font
+        Dim userFont As Font = My.Application.GetUserData().Font
         Appearance.Font = userFont
         Appearance.Options.UseFont = True
 
@@ -198,7 +198,7 @@ Public Class Finances
 
         ' The saved layout is restored only after the grid is bound, so it applies to columns that
         ' are already populated.
-        Framework.Common.Options.GetGridLayout(InfoItemDef.Income_and_Expenditure_Budget, PanelDisplayName.Income_and_Expenditure_Budget, FinanceView)
+        My.Application.GetUserData().GetGridLayout(InfoItemDef.Income_and_Expenditure_Budget, PanelDisplayName.Income_and_Expenditure_Budget, FinanceView)
     End Sub
 
     Private Sub FinanceView_GridMenuItemClick(ByVal sender As Object, _
@@ -226,7 +226,7 @@ Public Class Finances
     Private Sub FinanceView_Layout(ByVal sender As Object, ByVal e As System.EventArgs) Handles FinanceView.Layout
         ' This runs on every layout change, so the stored layout always matches the last
         ' arrangement.
-        Framework.Common.Options.SaveGridLayout(InfoItemDef.Income_and_Expenditure_Budget, PanelDisplayName.Income_and_Expenditure_Budget, Me.FinanceView)
+        My.Application.GetUserData().SaveGridLayout(InfoItemDef.Income_and_Expenditure_Budget, PanelDisplayName.Income_and_Expenditure_Budget, Me.FinanceView)
     End Sub
 
     ''
@@ -258,7 +258,7 @@ Public Class Finances
                 Handles DeleteItem.ItemClick
         Try
             If Framework.ELNEDORServices.MessageBox("Delete the select row?", _
-                    Framework.Common.Options.ApplicationName, _
+                    My.Settings.ApplicationName, _
                     MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation) = _
                     Windows.Forms.DialogResult.OK Then
                 ' Only runs after OK. Cancel leaves the rows untouched.

@@ -26,7 +26,7 @@ Public Class FinancialGoals
     End Sub
 
     Private Sub Apply_FonstStyle()
-        Dim f_out As Font = ClientApp.MyShortcuts.ApplicationOptions.StanderdDialogFontObject.Font
+        Dim f_out As Font = My.Application.GetUserData().Font
         Me.Appearance.Font = f_out
         Me.Appearance.Options.UseFont = True
         Dim appCollection As DevExpress.XtraGrid.Views.Grid.GridViewAppearances = Me.grdvwMain.Appearance

@@ -155,7 +155,7 @@ Partial Class LoginScreen
         Me.lblExpiryNotice.Name = "lblExpiryNotice"
         Me.lblExpiryNotice.Size = New System.Drawing.Size(321, 26)
         Me.lblExpiryNotice.TabIndex = 10
-        Me.lblExpiryNotice.Text = "Your registration subscription is about to expire. Please contact Industrial Poin" & _
+        Me.lblExpiryNotice.Text = "Your registration subscription is about to expire: (Number of Days) days left. Please contact Industrial Poin" & _
     "t Limited (ELNEDOR) on (09) 555 0100 or your Vendor for your renewal."
         '
         'txtPinButtonEdit

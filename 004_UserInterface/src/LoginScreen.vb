@@ -41,11 +41,11 @@ Public Class LoginScreen
 
 #Region "SetStyleController"
     Private Sub SetStyleController()
-        lblUsername.StyleController = ClientApp.MyShortcuts.[Global].NoBorderStyleController
-        txtPassword.StyleController = ClientApp.MyShortcuts.[Global].NoBorderStyleController
-        txtUsername.StyleController = ClientApp.MyShortcuts.[Global].NoBorderStyleController
-        lblPassword.StyleController = ClientApp.MyShortcuts.[Global].NoBorderStyleController
-        picImage.StyleController = ClientApp.MyShortcuts.[Global].NoBorderStyleController
+        lblUsername.StyleController = My.Application.GetStyleController()
+        txtPassword.StyleController = My.Application.GetStyleController()
+        txtUsername.StyleController = My.Application.GetStyleController()
+        lblPassword.StyleController = My.Application.GetStyleController()
+        picImage.StyleController = My.Application.GetStyleController()
     End Sub
 #End Region
 
@@ -79,7 +79,7 @@ Public Class LoginScreen
 
 #Region "btnExit_Click"
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        ClientApp.MyShortcuts.[Global].MainForm.Close()
+        My.Application.GetMainForm().Close()
     End Sub
 #End Region
 
@@ -88,15 +88,15 @@ Public Class LoginScreen
         Try
             If ValidatePassword() Then
 
-                ClientApp.MyShortcuts.[Global].HasLoggedInToday = True
+                My.Application.UserHasLoggedIn = True
 
                 Me.Visible = False
                 If _LoginState = LoginState.NotLoggedIn Then
-                    ClientApp.MyShortcuts.[Global].MainForm.LoggedIn = LoginState.FirstLogin
+                    My.Application.GetMainForm().LoggedIn = LoginState.FirstLogin
                 ElseIf _LoginState = LoginState.LoggingOut Then
-                    ClientApp.MyShortcuts.[Global].MainForm.LoggedIn = LoginState.ReturningLogin
+                    My.Application.GetMainForm().LoggedIn = LoginState.ReturningLogin
                 End If
-                If ClientApp.MyShortcuts.[Global].ShowLoadVideoAtFirstRun Then ClientApp.MyShortcuts.[Global].MainForm.LoadPanel(PanelDisplayName.Video_Tutorials, InfoItemDef.Unknown, ElnedorWIhost.WIBanner.BannerPage.Main, False)
+                If My.Application.GetUserData().FirstTimeRun Then My.Application.GetMainForm().LoadPanel(PanelDisplayName.Video_Tutorials, InfoItemDef.Unknown, "Main", False)
 
             Else
                 If BadPasswordCount < 3 Then
@@ -104,7 +104,7 @@ Public Class LoginScreen
                     BadPasswordCount += 1
                 Else
                     ELNEDORServices.MessageBox("Sorry, the password does not match. Please contact FenvaVo Ltd (ELNEDOR) should you have more than 3 attempts so that we can assist you in recovering your login. " & My.Settings.ApplicationName & " will now close", My.Settings.ApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                    ClientApp.MyShortcuts.[Global].MainForm.Close()
+                    My.Application.GetMainForm().Close()
                 End If
 
             End If
@@ -123,7 +123,7 @@ Public Class LoginScreen
             Dim passwordText As String = txtPassword.Text
             If passwordText = _SecuritySettingsRow.Password Then Return True
 
-            If ClientApp.MyShortcuts.[Global].IsTrial AndAlso ClientApp.MyShortcuts.[Global].IsDeveloper AndAlso passwordText = _SecuritySettingsRow.DefaultPassword Then Return True
+            If My.Application.IsDemo AndAlso My.Application.IsRunFromELNEDORCommand AndAlso passwordText = _SecuritySettingsRow.DefaultPassword Then Return True
 
         Catch ex As Exception
             ELNEDORServices.WriteEvent(ex, "")
@@ -184,7 +184,7 @@ Public Class LoginScreen
 
 #Region "txtPassword_ButtonClick"
     Private Sub txtPassword_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtPassword.ButtonClick
-        If ClientApp.MyShortcuts.[Global].IsTrial Then Return
+        If My.Application.IsDemo Then Return
         txtPinButtonEdit.Visible = True
         lblPin.Visible = True
         txtPinButtonEdit.Focus()
@@ -213,19 +213,19 @@ Public Class LoginScreen
         lblThankYouRegistering.Visible = False
         lblExpiryNotice.Visible = True
 
-        If ClientApp.MyShortcuts.[Global].LoginSettings.FirstTimeRun Then
+        If My.Application.GetUserData().FirstTimeRun Then
             BarButtonItem_FirstTimeUser.Visibility = BarItemVisibility.Always
         Else
             BarButtonItem_FirstTimeUser.Visibility = BarItemVisibility.Never
         End If
 
-        If ClientApp.MyShortcuts.[Global].IsTrial Then
+        If My.Application.IsDemo Then
             txtPassword.Properties.Buttons(0).Visible = False
             BarButtonItem_MemberArea.Visibility = BarItemVisibility.Never
             BarButtonItem_Purchase.Visibility = BarItemVisibility.Always
             BarButtonItem_Register.Visibility = BarItemVisibility.Always
             MemberLoginGUI(True)
-            If ClientApp.MyShortcuts.[Global].ShowLoadVideoAtFirstRun And ClientApp.MyShortcuts.[Global].IsNewRegistration Then
+            If My.Application.GetUserData().FirstTimeRun And My.Application._isFirstRun Then
                 lblExpiryNotice.Visible = False
                 lblThankYouRegistering.Visible = True
             End If

@@ -34,7 +34,7 @@ Public Class MyProperty
     End Sub
 
     Private Sub SetFontType()
-        Dim gridFont As Font = ELNEDORApplicationResource.Inst.Font
+        Dim gridFont As Font = My.Application.GetUserData().Font
 
         Appearance.Font = gridFont
         Appearance.Options.UseFont = True

@@ -176,14 +176,14 @@ Partial Public Class NewUserWizard
             .AcceptChanges()
         End With
 
-        UserLocalSettings = UserStorage.Instance.GetUserData
+        UserLocalSettings = My.Application.GetUserData()
         UserLocalSettings.AutoStart = chkAutoStart.Checked
         UserLocalSettings.LogoutActive = True
         UserLocalSettings.LogOutDelay = 5
         UserLocalSettings.Save()
         UserLocalSettings = Nothing
 
-        PanelManager.Instance.SetHeading()
+        My.Application.GetMainForm().SetHeading()
 
         ' The designer creates this box checked and hidden, so registration runs unless something
         ' clears it.
@@ -226,7 +226,7 @@ Partial Public Class NewUserWizard
 
                 Framework.ELNEDORServices.MessageBox(My.Resources.RegSuc_Account, My.Resources.Licensing_RegSuc, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' butFinished is enabled only after a successful registration.
-                PanelManager.Instance.butFinished.Enabled = True
+                Me.butAccountFinish.Enabled = True
 
             Catch ex As Exception
                 Framework.ELNEDORServices.WriteEvent(ex, My.Resources.RegFail_Account)
@@ -407,7 +407,7 @@ Partial Public Class NewUserWizard
         ' failed, because those errors are caught inside it.
         If ValidateStep(WizardStep.Account) Then
             SaveNewAccount()
-            PanelManager.Instance.LoadPanel(PanelDisplayName.Login_Screen, InfoItemDef.Unknown, "Previous_Screen", False)
+            My.Application.GetMainForm().LoadPanel(PanelDisplayName.Login_Screen, InfoItemDef.Unknown, "Previous_Screen", False)
         End If
     End Sub
     Private Sub lblLinkRegister_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles lblLinkRegister.LinkClicked

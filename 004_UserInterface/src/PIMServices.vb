@@ -19,7 +19,7 @@ Public Class PIMServices
         Try
             ' Failures are logged without any message, so a failed load leaves the user on this
             ' page.
-            ClientApp.MyShortcuts.AppState.StartQRD.LoadPanel(PanelDisplayName.ContactInfo_Screen, InfoItemDef.Unknown, "Contact Info", False)
+            My.Application.GetMainForm().LoadPanel(PanelDisplayName.ContactInfo_Screen, InfoItemDef.Unknown, "Contact Info", False)
         Catch ex As Exception
             ELNEDORServices.WriteEvent(ex, "")
         End Try
@@ -27,7 +27,7 @@ Public Class PIMServices
 
     Private Sub SystemButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SystemButton.Click
         Try
-            ClientApp.MyShortcuts.AppState.StartQRD.LoadPanel(PanelDisplayName.System_Settings, InfoItemDef.Unknown, "Load System Settings", False)
+            My.Application.GetMainForm().LoadPanel(PanelDisplayName.System_Settings, InfoItemDef.Unknown, "Load System Settings", False)
         Catch ex As Exception
             ELNEDORServices.WriteEvent(ex, "")
         Finally
@@ -37,7 +37,7 @@ Public Class PIMServices
 
     Private Sub SecurityButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecurityButton.Click
         Try
-            ClientApp.MyShortcuts.AppState.StartQRD.LoadPanel(PanelDisplayName.Security_Settings, InfoItemDef.Unknown, "Security Options", False)
+            My.Application.GetMainForm().LoadPanel(PanelDisplayName.Security_Settings, InfoItemDef.Unknown, "Security Options", False)
         Catch ex As Exception
             ELNEDORServices.WriteEvent(ex, "")
         Finally
@@ -75,7 +75,7 @@ Public Class PIMServices
         Try
             Dim regKey As String
             Try
-                If ClientApp.MyShortcuts.AppState.TrialDemo Then
+                If My.Application.IsDemo Then
                     regKey = "N/A, Demo"
                 Else
                     regKey = UserInterface.PimCommon.SecurityInfo.Instance.SettingsRow.RegistrationKey.ToString
@@ -96,10 +96,10 @@ Public Class PIMServices
     ''' </summary>
     Private Sub PIMServices_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Disable account button if we are in Trial Demo Mode.
-        If ClientApp.MyShortcuts.AppState.TrialDemo Then
+        If My.Application.IsDemo Then
             AccountInfoButton.Enabled = False
             UpgradeButton.Enabled = False
-            If ClientApp.MyShortcuts.AppState.TrialHandler Then
+            If My.Application.InGracePeriod Then
                 AccountLabel.Text = "Buy Instant Activation Key - Buy a license key to activate your software."
                 UpgradeLabel.Text = "Buy Instant Activation Key - Buy a license key to activate your software."
             Else
@@ -116,8 +116,8 @@ Public Class PIMServices
 
         ' This flag is not cleared here, so every load while it stays set opens System Settings in
         ' place of this page.
-        If ClientApp.MyShortcuts.AppState.Settings.FirstTimeRun Then
-            ClientApp.MyShortcuts.AppState.StartQRD.LoadPanel(PanelDisplayName.System_Settings, InfoItemDef.Unknown, "Load System Settings", False)
+        If My.Application.GetUserData().FirstTimeRun Then
+            My.Application.GetMainForm().LoadPanel(PanelDisplayName.System_Settings, InfoItemDef.Unknown, "Load System Settings", False)
         End If
     End Sub
 
@@ -177,7 +177,7 @@ Public Class PIMServices
             Dim fls As frmLicenseActivation
             fls = New frmLicenseActivation(dateDisplay, expriring, expired)
             If fls.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                ClientApp.MyShortcuts.AppState.StartQRD.SetHeading()
+                My.Application.GetMainForm().SetHeading()
                 ' The settings row is fetched again after the dialog rather than reusing row.
                 MyFamilyData.Instance.SetDefaultName(PimCommon.SecurityInfo.Instance.SettingsRow.UserName)
             End If
@@ -188,7 +188,7 @@ Public Class PIMServices
     End Sub
     Private Sub UpgradeButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpgradeButton.Click
         Try
-            ClientApp.MyShortcuts.AppState.StartQRD.LoadPanel(PanelDisplayName.Upgrade_Wizard, InfoItemDef.Unknown, "Upgrade Wizard", False)
+            My.Application.GetMainForm().LoadPanel(PanelDisplayName.Upgrade_Wizard, InfoItemDef.Unknown, "Upgrade Wizard", False)
         Catch ex As Exception
             ELNEDORServices.WriteEvent(ex, "")
         Finally
@@ -199,7 +199,7 @@ Public Class PIMServices
 
     End Sub
     Private Sub CancelButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
-        ClientApp.MyShortcuts.AppState.StartQRD.ChangeMenuItem(True)
+        My.Application.GetMainForm().ChangeMenuItem(True)
     End Sub
 
 End Class

@@ -31,14 +31,14 @@ Public Class SecuritySettings
 #End Region
 #Region "Methods"
     Private Sub SetLookAndFeel()
-        lblUsername.StyleController = MyShortcuts.Globals.SchedulerStyleController
-        txtPassword.StyleController = MyShortcuts.Globals.SchedulerStyleController
-        txtUsername.StyleController = MyShortcuts.Globals.SchedulerStyleController
-        lblPassword.StyleController = MyShortcuts.Globals.SchedulerStyleController
-        lblVerifyPassword.StyleController = MyShortcuts.Globals.SchedulerStyleController
-        txtVerifyPassword.StyleController = MyShortcuts.Globals.SchedulerStyleController
-        lblCurrentPassword.StyleController = MyShortcuts.Globals.SchedulerStyleController
-        txtCurrentPassword.StyleController = MyShortcuts.Globals.SchedulerStyleController
+        lblUsername.StyleController = My.Application.GetStyleController()
+        txtPassword.StyleController = My.Application.GetStyleController()
+        txtUsername.StyleController = My.Application.GetStyleController()
+        lblPassword.StyleController = My.Application.GetStyleController()
+        lblVerifyPassword.StyleController = My.Application.GetStyleController()
+        txtVerifyPassword.StyleController = My.Application.GetStyleController()
+        lblCurrentPassword.StyleController = My.Application.GetStyleController()
+        txtCurrentPassword.StyleController = My.Application.GetStyleController()
     End Sub
 #End Region
     Private Sub SecuritySettings_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
@@ -51,7 +51,7 @@ Public Class SecuritySettings
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Try
             If ValidateData() AndAlso SaveSettings() Then
-                MyShortcuts.Globals.PanelControllerPim.LoadPanel(PanelDisplayName.PIM_Services, InfoItemDef.Unknown, "Settings", False)
+                My.Application.GetMainForm().LoadPanel(PanelDisplayName.PIM_Services, InfoItemDef.Unknown, "Settings", False)
             End If
         Catch ex As Exception
             ELNEDORServices.WriteEvent(ex, "")
@@ -61,7 +61,7 @@ Public Class SecuritySettings
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Try
-            MyShortcuts.Globals.PanelControllerPim.LoadPanel(PanelDisplayName.PIM_Services, InfoItemDef.Unknown, "Settings", False)
+            My.Application.GetMainForm().LoadPanel(PanelDisplayName.PIM_Services, InfoItemDef.Unknown, "Settings", False)
         Catch ex As Exception
             ELNEDORServices.WriteEvent(ex, "")
         Finally
@@ -92,7 +92,7 @@ Public Class SecuritySettings
 
     Private Function AuthenticateUser() As Boolean
         Try
-            If MyShortcuts.Globals.LoginIsCurrent AndAlso txtCurrentPassword.Text.Trim = _settingsRow.DefaultPassword Then
+            If My.Application.IsRunFromELNEDORCommand AndAlso txtCurrentPassword.Text.Trim = _settingsRow.DefaultPassword Then
                 Return True
             ElseIf txtCurrentPassword.Text.Trim = _settingsRow.Password Then
                 Return True
@@ -148,7 +148,7 @@ Public Class SecuritySettings
     End Sub
 
     Private Sub btnLoginCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnLoginCancel.Click
-        MyShortcuts.Globals.PanelControllerPim.LoadPanel(PanelDisplayName.PIM_Services, InfoItemDef.Unknown, "Settings", False)
+        My.Application.GetMainForm().LoadPanel(PanelDisplayName.PIM_Services, InfoItemDef.Unknown, "Settings", False)
     End Sub
 
     Public Sub PrintPreview() Implements PimView.IView.PrintPreview

@@ -13,7 +13,7 @@ Public Class frmConfirmPassword
         password = ExistingPassword
     End Sub
     Private Sub FormatAppearances()
-        Me.lblPassword.StyleController = appsMain.Style.controls.StyleLabel
+        Me.lblPassword.StyleController = My.Application.GetStyleController()
     End Sub
     Private Function oldPasswordMatches() As Boolean
         ' Only the typed entry is trimmed, so surrounding spaces in it are ignored while the
@@ -33,7 +33,7 @@ Public Class frmConfirmPassword
 
             ELNEDORServices.MessageBox( _
                                 message, _
-                                appsMain.ApplicationInformation.ApplicationName, _
+                                My.Settings.ApplicationName, _
                                 MessageBoxButtons.OK, _
                                 MessageBoxIcon.Information)
         End If

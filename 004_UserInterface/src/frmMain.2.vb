@@ -64,11 +64,11 @@ Partial Public Class frmMain
 
     Private Sub InitDevExpress()
         Dim objFont As Font
-        objFont = My.Application.UserPreferences().Font
+        objFont = My.Application.GetUserData().Font
         Me.Appearance.Font = objFont
         Me.Appearance.Options.UseFont = True
-        Me.Panel1.Appearance.Font = objFont
-        Me.Panel1.Appearance.Options.UseFont = True
+        Me.SplitContainerControl1.Panel1.Appearance.Font = objFont
+        Me.SplitContainerControl1.Panel1.Appearance.Options.UseFont = True
 
     End Sub
 
@@ -108,7 +108,7 @@ Partial Public Class frmMain
     End Property
 
     Private Sub UpdateMenuOnRightCaption()
-        With MenuOnRightMenuItem()
+        With ActivateNodeToolStripMenuItem
             .Checked = _isBusy
             If (.Checked = True) Then
                 ' The caption names the side the menu would move to, the opposite of the current
@@ -145,16 +145,16 @@ Partial Public Class frmMain
                     BuildServicesMenu()
                     RearrangeMainPanels(Nothing, Nothing)
 
-                    NavigationPanel.Visible = True
-                    MainSplitContainer.PanelVisibility = SplitPanelVisibility.Both
+                    tlQuickDates.Visible = True
+                    SplitContainerControl1.PanelVisibility = SplitPanelVisibility.Both
                     SetMainMenuEnabled(True)
 
                     SelectMenuNodeItem(InfoItemDef.My_Information)
 
-                    If My.Application.UserPreferences().FirstTimeRun Then
+                    If My.Application.GetUserData().FirstTimeRun Then
                         ' On the first run the menus are disabled while the video tutorials are
                         ' shown.
-                        My.Application.MenuManager().ToggleMenuEnabled(False)
+                        My.Application.GetMainForm().ToggleMenuEnabled(False)
 
                         Me.ShowVideoTutorials()
                     End If
@@ -163,11 +163,11 @@ Partial Public Class frmMain
                 End If
                 If _loginState = LoginState.FirstLogin Or _loginState = LoginState.ReturningLogin Then
                     Me.Icon = My.Resources.openIcon
-                    Me.myReminderDock.Visibility = DockVisibility.AutoHide
+                    Me.DockPanel1.Visibility = DockVisibility.AutoHide
                     ' Make sure Reminders are set up properly
                     If _loginState = LoginState.FirstLogin Then
                         Dim ctlReminders As New MyReminders(TaskData(), AppointmentData())
-                        With Me.myReminderDock.ControlContainer
+                        With Me.DockPanel1.ControlContainer
                             .Controls.Add(ctlReminders)
                         End With
                         ctlReminders.Dock = DockStyle.Fill
@@ -199,7 +199,7 @@ Partial Public Class frmMain
             If _isExiting = Overdue Then Exit Sub
             _isExiting = Overdue
             If Overdue Then
-                myReminderDock.ImageIndex = 1
+                DockPanel1.ImageIndex = 1
                 ' A missing overdue.wav is skipped without error; the dock image still switches to
                 ' the overdue one.
                 Dim clipFile As String = My.Computer.FileSystem.CombinePath(UserUtil.AppStartPath(), "overdue.wav")
@@ -210,7 +210,7 @@ Partial Public Class frmMain
                 End If
 
             Else
-                myReminderDock.ImageIndex = 2
+                DockPanel1.ImageIndex = 2
             End If
 
 
@@ -224,33 +224,45 @@ Partial Public Class frmMain
 #End Region
 
     Private Sub SetMainMenuEnabled(ByVal Enable As Boolean)
-        mMyInfo_SubItem.Enabled = Enable
+        BarStaticItem9.Enabled = Enable
 
     End Sub
     Private Sub SetSecondaryMenuEnabled(e As Boolean)
-        cmdLinkParent.Enabled = e
+        SecondButtonItem.Enabled = e
     End Sub
     Private Sub SetMainMenuBarEnabled(e As Boolean)
-        SpreadsheetBarButtonItem1.Enabled = e
-        BarNavigatorButtonItem.Enabled = e
-        SearchButtonBarItem.Enabled = e
-        BarButtonViewMedia.Enabled = e
+        ThirdButtonItem.Enabled = e
+        MainButtonItem.Enabled = e
+        BarButtonItem4.Enabled = e
+        BarStaticItem7.Enabled = e
     End Sub
 
     Private Sub SetFifthButtonEnabled(e As Boolean)
         FifthButtonItem.Enabled = e
     End Sub
+#Region "Reminders"
+    ''' <summary>All the user's reminders.</summary>
+    Private Function TaskData() As DataDictionary.XMLData.MyReminderDataTable
+        Return Me.XMLData.MyReminder
+    End Function
+
+    ''' <summary>The reminders still open, by date.</summary>
+    Private Function AppointmentData() As DataView
+        Return New DataView(Me.XMLData.MyReminder, "Completed = False", "RemindDate", DataViewRowState.CurrentRows)
+    End Function
+#End Region
+
 #Region "AutoLogout"
 
     Public Sub SetupAutoLogout()
         Try
-            LogoutTimer.Enabled = False
+            timerDegrade.Enabled = False
             ' LogOutDelay is in minutes and Interval is in milliseconds, so a delay of 15 gives
             ' 900000. The timer is disabled first, so if anything here throws, auto logout stays
             ' off.
-            LogoutTimer.Interval = My.Application.UserPreferences().LogOutDelay * 60000
-            If My.Application.UserPreferences().LogoutActive Then
-                LogoutTimer.Enabled = True
+            timerDegrade.Interval = My.Application.GetUserData().LogOutDelay * 60000
+            If My.Application.GetUserData().LogoutActive Then
+                timerDegrade.Enabled = True
                 ' ResetAutoLogoutTimer restarts the timer only while this flag is True.
                 _isLoading = True
             Else
@@ -265,7 +277,7 @@ Partial Public Class frmMain
 
     Private Sub ResetAutoLogoutTimer()
         If _isLoading Then
-            With LogoutTimer
+            With timerDegrade
                 ' Turning the timer off and on again restarts the countdown from the full
                 ' interval. Before SetupAutoLogout has run, the flag is False and nothing happens.
                 .Enabled = False

@@ -26,12 +26,12 @@ Partial Public Class frmMain
                     ' The login screen goes straight onto the form, not into the content panel,
                     ' and the split container is hidden while it shows.
                     _loginScreen = New LoginScreen(LoginState.LoggingOut)
-                    Me.splContainer.Visible = False
+                    Me.SplitContainerControl1.Visible = False
                     Me.Controls.Add(_loginScreen)
                     _loginScreen.Show()
-                    Me.btnLogOut.Enabled = False
+                    Me.bnExit.Enabled = False
                     Me.Icon = My.Resources.closedIcon
-                    Me.bdsNavigation.Visibility = DevExpress.XtraBars.Docking.DockVisibility.Hidden
+                    Me.DockPanel1.Visibility = DevExpress.XtraBars.Docking.DockVisibility.Hidden
                     SetSecondaryMenuEnabled(False)
                     SetMainMenuBarEnabled(False)
                     SetFifthButtonEnabled(False)
@@ -41,14 +41,14 @@ Partial Public Class frmMain
                     ' NOT LOGGED-IN
                 Case LoginState.NotLoggedIn
                     Me.Icon = My.Resources.closedIcon
-                    bdsNavigation.Visibility = DevExpress.XtraBars.Docking.DockVisibility.Hidden
-                    Me.btnLogOut.Enabled = False
+                    DockPanel1.Visibility = DevExpress.XtraBars.Docking.DockVisibility.Hidden
+                    Me.bnExit.Enabled = False
                     ' Only the split panel that holds the content area is left visible, and the
                     ' login screen is then loaded into it.
-                    If Me.SecondSplitPanel Is Me.splContainer.Panel1 Then
-                        Me.splContainer.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Panel1
+                    If Me.SecondSplitPanel Is Me.SplitContainerControl1.Panel1 Then
+                        Me.SplitContainerControl1.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Panel1
                     Else
-                        Me.splContainer.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Panel2
+                        Me.SplitContainerControl1.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Panel2
                     End If
                     SetMainMenuBarEnabled(False)
                     LoadPanel(PanelDisplayName.Login_Screen)
@@ -61,12 +61,12 @@ Partial Public Class frmMain
                     ' is removed and disposed here.
                     Me.Controls.Remove(_loginScreen)
                     _loginScreen.Visible = False
-                    splContainer.Visible = True
+                    SplitContainerControl1.Visible = True
                     _loginScreen.Dispose()
                     ' Auto-logout is set up again on every return from the log-in screen.
                     SetupAutoLogout()
                     Me.Icon = My.Resources.openIcon
-                    bdsNavigation.Visibility = DevExpress.XtraBars.Docking.DockVisibility.AutoHide
+                    DockPanel1.Visibility = DevExpress.XtraBars.Docking.DockVisibility.AutoHide
                     SetSecondaryMenuEnabled(True)
                     SetFifthButtonEnabled(True)
                     SetMainMenuBarEnabled(True)
@@ -116,15 +116,15 @@ Partial Public Class frmMain
             Dim side As DataAccess.vwSideBars
             Try
                 side = New vwSideBars
-                side.Load(Me.XMLData, Me.PIMDataSet, False)
+                side.Load(Me.XMLData, Me.PIMDataSet1, False)
                 ' Old nodes are cleared before the data source is replaced, so a reload does not
                 ' keep stale entries.
-                Me.treeMyPIM.ClearNodes()
-                Me.treeMyPIM.DataSource = Me.PIMDataSet.vwSideBar
+                Me.tlQuickDates.ClearNodes()
+                Me.tlQuickDates.DataSource = Me.PIMDataSet1.vwSideBar
                 ' The column is looked up by the enum's name, so NavOrder must match the data
                 ' source's column name exactly.
-                Me.treeMyPIM.Columns.Item(SideBarEnum.NavOrder.ToString).SortOrder = SortOrder.Ascending
-                Me.treeMyPIM.ExpandAll()
+                Me.tlQuickDates.Columns.Item(SideBarEnum.DisplayOrder.ToString).SortOrder = SortOrder.Ascending
+                Me.tlQuickDates.ExpandAll()
             Catch ex As Exception
                 ELNEDORServices.WriteEvent(ex, "")
             End Try
@@ -234,10 +234,10 @@ Partial Public Class frmMain
 
             ' Clean-up of ST setting
             ' (caused exceptions if btnSavemain (which had a reference to an old object) was used)
-            If PIMDataSet.Tables.Contains(DataDictionary.Constants.PIM_SCHEDULED_TASK_TABLE) = True Then
+            If PIMDataSet1.Tables.Contains(DataDictionary.Constants.PIM_SCHEDULED_TASK_TABLE) = True Then
                 ' The table is dropped before every screen load, so none survives from the
                 ' previous screen.
-                PIMDataSet.Tables.Remove(DataDictionary.Constants.PIM_SCHEDULED_TASK_TABLE)
+                PIMDataSet1.Tables.Remove(DataDictionary.Constants.PIM_SCHEDULED_TASK_TABLE)
             End If
 
             ' Financial_Information has no screen of its own, so it opens My Bank Accounts.
@@ -349,7 +349,7 @@ Partial Public Class frmMain
                         Exit Sub
 
                     Case PanelDisplayName.Income_and_Expenditure_Budget
-                        _pimView = New Finances(PIMDataSet, XMLData, infoItemDef, GetSelectedUserIDByPanel(DisplayPanel))
+                        _pimView = New Finances(PIMDataSet1, XMLData, infoItemDef, GetSelectedUserIDByPanel(DisplayPanel))
                         p = _pimView
 
                         SecondSplitPanel.Controls.Add(p)
@@ -357,7 +357,7 @@ Partial Public Class frmMain
                         Exit Sub
 
                     Case PanelDisplayName.Nett_Worth
-                        _pimView = New NettWorth(XMLData, PIMDataSet)
+                        _pimView = New NettWorth(XMLData, PIMDataSet1)
                         p = _pimView
 
                         SecondSplitPanel.Controls.Add(p)
@@ -367,7 +367,7 @@ Partial Public Class frmMain
                     Case PanelDisplayName.My_Finances
                         ' My_Finances always opens on the income and expenditure budget and
                         ' ignores infoItemDef.
-                        _pimView = New Finances(PIMDataSet, XMLData, InfoItemDef.Income_and_Expenditure_Budget, GetSelectedUserIDByPanel(DisplayPanel))
+                        _pimView = New Finances(PIMDataSet1, XMLData, InfoItemDef.Income_and_Expenditure_Budget, GetSelectedUserIDByPanel(DisplayPanel))
                         p = _pimView
 
                         SecondSplitPanel.Controls.Add(p)
@@ -375,7 +375,7 @@ Partial Public Class frmMain
                         Exit Sub
 
                     Case PanelDisplayName.My_Goals
-                        _pimView = New FinancialGoals(XMLData, PIMDataSet, infoItemDef)
+                        _pimView = New FinancialGoals(XMLData, PIMDataSet1, infoItemDef)
                         p = _pimView
 
                         SecondSplitPanel.Controls.Add(p)
@@ -383,7 +383,7 @@ Partial Public Class frmMain
                         Exit Sub
 
                     Case PanelDisplayName.System_Settings
-                        _pimView = New SystemSettings(XMLData)
+                        _pimView = New RegistrationWizard(XMLData)
                         p = _pimView
 
                         SecondSplitPanel.Controls.Add(p)
@@ -399,14 +399,14 @@ Partial Public Class frmMain
                         Exit Sub
 
                     Case PanelDisplayName.My_Property
-                        _pimView = New MyProperty(PanelDisplayName.My_Property, InfoItemDef.My_Property, PIMDataSet, XMLData, GetSelectedUserIDByPanel(DisplayPanel))
+                        _pimView = New MyProperty(PanelDisplayName.My_Property, InfoItemDef.My_Property, PIMDataSet1, XMLData, GetSelectedUserIDByPanel(DisplayPanel))
                         p = _pimView
                         SecondSplitPanel.Controls.Add(p)
                         p.Visible = True
                         Exit Sub
 
                     Case PanelDisplayName.My_Diary
-                        _pimView = New MyDiary(XMLData, PIMDataSet, GetSelectedUserIDByPanel(DisplayPanel))
+                        _pimView = New MyDiary(XMLData, PIMDataSet1, GetSelectedUserIDByPanel(DisplayPanel))
                         p = _pimView
                         SecondSplitPanel.Controls.Add(p)
                         p.Visible = True
@@ -414,7 +414,7 @@ Partial Public Class frmMain
 
 
                     Case PanelDisplayName.My_Health
-                        _pimView = New UserInterface.MyHealth(DisplayPanel, infoItemDef, PIMDataSet, XMLData, GetSelectedUserIDByPanel(DisplayPanel))
+                        _pimView = New UserInterface.MyHealth(DisplayPanel, infoItemDef, PIMDataSet1, XMLData, GetSelectedUserIDByPanel(DisplayPanel))
                         p = _pimView
 
                         SecondSplitPanel.Controls.Add(p)
@@ -430,21 +430,21 @@ Partial Public Class frmMain
                         ' Financial_Information is excluded here but not for the card view.
                         ' Unknown loads nothing in either view.
                         If ((Not infoItemDef = InfoItemDef.Unknown)) And (Not infoItemDef = InfoItemDef.Financial_Information) Then
-                            _pimView = New GridViewScreen(DisplayPanel, infoItemDef, PIMDataSet, XMLData, GetSelectedUserIDByPanel(DisplayPanel))
+                            _pimView = New GridViewScreen(DisplayPanel, infoItemDef, PIMDataSet1, XMLData, GetSelectedUserIDByPanel(DisplayPanel))
                             p = _pimView
                             SecondSplitPanel.Controls.Add(p)
                             p.Visible = True
                         End If
                     Case Constants.viewCard
                         If Not infoItemDef = InfoItemDef.Unknown Then
-                            _pimView = New CardViewScreen(DisplayPanel, infoItemDef, PIMDataSet, XMLData, GetSelectedUserIDByPanel(DisplayPanel))
+                            _pimView = New CardViewScreen(DisplayPanel, infoItemDef, PIMDataSet1, XMLData, GetSelectedUserIDByPanel(DisplayPanel))
                             p = _pimView
                             SecondSplitPanel.Controls.Add(p)
                             p.Visible = True
                         End If
                 End Select
                 ' This runs even when viewType matched neither case and no screen was loaded.
-                SetValueInScreenTypeColumn(Me.treeMyPIM.FocusedNode, viewType)
+                SetValueInScreenTypeColumn(Me.tlQuickDates.FocusedNode, viewType)
 
             End If
 
@@ -578,7 +578,7 @@ Partial Public Class frmMain
             encDocument = ELNEDORServices.XMLEncryptDecrypt(xmlDoc, ELNEDORServices.CryptoAction.Encrypt)
             UserStorage.Storage.SaveXMLDocument(UserInterface.UserStorage.Storage.StorageName.PIMData, encDocument)
             ' This uses _currentInfoItem even when the itemDef overload saved a different item.
-            MenuImageHandler.UpdateMenuImage(Me.XMLData, PIMDataSet, _currentInfoItem)
+            MenuImageHandler.UpdateMenuImage(Me.XMLData, PIMDataSet1, _currentInfoItem)
 
         Catch ex As Exception
             ELNEDORServices.WriteEvent(ex, "")
@@ -592,7 +592,7 @@ Partial Public Class frmMain
 
 #Region " Main Menu bar Events"
 
-    Private Sub OnMenuItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub OnMenuItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarManager.ItemClick
 
         Try
 
@@ -709,7 +709,7 @@ Partial Public Class frmMain
     Private Sub OpenExternalUrl()
         Try
             ' Process.Start hands the address to the system's default handler.
-            Process.Start(Constants.GenieWebSite)
+            Process.Start(My.Settings.WebUrl_myINFOSAFE)
         Catch ex As Exception
             ELNEDORServices.WriteEvent(ex, "")
         End Try

@@ -22,18 +22,18 @@ Partial Public Class frmMain
         End Get
         Set(ByVal Value As Boolean)
             _allowMemberChange = Value
-            Me.bbiSelectedMember.Enabled = Value
+            Me.BarSubItem1.Enabled = Value
         End Set
     End Property
 
     Private mCurrentTreeNode As DevExpress.XtraTreeList.Nodes.TreeListNode
 
 #Region "Form Event Handlers"
-    Private Sub OnMainFormLoad(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnMainFormLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
-    Private Sub HandleFormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub HandleFormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Me.LoggedIn <> LoginState.NotLoggedIn Then
-            If Me.GetData.Tables.Contains(TableNames.MeasurementData) Then
+            If Me.PIMDataSet1.Tables.Contains(TableNames.MeasurementData) Then
                 Me.SaveCurrentPanel()
             Else
                 Me.SaveData(Nothing)
@@ -46,17 +46,17 @@ Partial Public Class frmMain
         End If
         My.Settings.UserWindowState = Me.WindowState
         ' The timer is stopped so it cannot fire while the form closes.
-        Me.AutoLogoutTimer.Enabled = False
+        Me.timerDegrade.Enabled = False
     End Sub
-    Private Sub RefreshMenuOnKey(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub RefreshMenuOnKey(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If Me._isLoading Then
             ' Turning the timer off and on again restarts its countdown.
-            Me.AutoLogoutTimer.Enabled = False
-            Me.AutoLogoutTimer.Enabled = True
+            Me.timerDegrade.Enabled = False
+            Me.timerDegrade.Enabled = True
         End If
     End Sub
-    Private Sub HandleLogout(ByVal sender As Object, ByVal e As System.EventArgs)
-        Me.AutoLogoutTimer.Enabled = False
+    Private Sub HandleLogout(ByVal sender As Object, ByVal e As System.EventArgs) Handles timerDegrade.Tick
+        Me.timerDegrade.Enabled = False
         If Me._isLoading Then
             ' Data is saved and the logout state is set only when a known panel item is open.
             If (_currentInfoItem <> InfoItemDef.Unknown) Then
@@ -66,7 +66,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub InitializeOnLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub InitializeOnLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Dim oDlg As New frmSplashScreen
             oDlg.ShowDialog(Me)
@@ -84,9 +84,9 @@ Partial Public Class frmMain
             If Not (My.Computer.Screen.WorkingArea.Contains(Me.Location.X, Me.Location.Y)) Then
                 Me.Location = New System.Drawing.Point(0, 0)
             End If
-            MenuOnRight = UserPreferences.Instance.MenuOnLHS
+            MenuOnRight = My.Application.GetUserData().MenuOnLHS
             RearrangeMainPanels(Nothing, Nothing)
-            Me.navMain.Visible = False
+            Me.tlQuickDates.Visible = False
             SetMainMenuEnabled(False)
             SetSecondaryMenuEnabled(False)
             SetMainMenuBarEnabled(False)
@@ -94,18 +94,18 @@ Partial Public Class frmMain
             ShowTutorialMenu(False)
             ShowMainMenuBar(False)
             Me.UpdateLoginState(LoginState.NotLoggedIn)
-            Dim stream As System.IO.MemoryStream = UserPreferences.Instance.GetLayout(PimCommon.FORMLAYOUT)
+            Dim stream As System.IO.MemoryStream = My.Application.GetUserData().GetLayout(PimCommon.FORMLAYOUT)
             ' An empty stream means no layout was saved, and the designer layout is kept.
             If stream.Length > 0 Then
-                Me.dockManager1.RestoreLayoutFromStream(stream)
+                Me.DockManager.RestoreLayoutFromStream(stream)
                 stream.Close()
             End If
             ' The side navigation is hidden after the restore, so a saved layout cannot make it
             ' visible.
-            dockSideNav.Visibility = DevExpress.XtraBars.Docking.DockVisibility.Hidden
-            _familyData.SetData(Me.PimData)
+            DockPanel1.Visibility = DevExpress.XtraBars.Docking.DockVisibility.Hidden
+            _familyData.SetData(Me.XMLData)
 
-            If UserPreferences.FirstTimeInProgram Then
+            If My.Application._isFirstRun Then
                 Me.LoadPanel(PanelDisplayName.Registration_Wizard, InfoItemDef.Unknown, DevExpress.XtraBars.Docking.DockVisibility.Unknown, False)
             End If
 
@@ -114,23 +114,23 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub RearrangeMainPanels(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RearrangeMainPanels(ByVal sender As Object, ByVal e As System.EventArgs) Handles ActivateNodeToolStripMenuItem.Click
         Try
             Me.Cursor = Cursors.WaitCursor
             Me.SuspendLayout()
-            MenuOnRight = Me.mnuMenuPosition.Checked
+            MenuOnRight = Me.ActivateNodeToolStripMenuItem.Checked
             Dim ctrl As Control
-            If Me.mnuMenuPosition.Checked Then
-                Me.SetFirstSplitPanel(Me.sidebarContainer.Panel2)
-                Me.SetSecondSplitPanel(Me.sidebarContainer.Panel1)
+            If Me.ActivateNodeToolStripMenuItem.Checked Then
+                Me.FirstSplitPanel = Me.SplitContainerControl1.Panel2
+                Me.SecondSplitPanel = Me.SplitContainerControl1.Panel1
             Else
-                Me.SetFirstSplitPanel(Me.sidebarContainer.Panel1)
-                Me.SetSecondSplitPanel(Me.sidebarContainer.Panel2)
+                Me.FirstSplitPanel = Me.SplitContainerControl1.Panel1
+                Me.SecondSplitPanel = Me.SplitContainerControl1.Panel2
             End If
 
-            ' Controls are swapped only when navMain is not already in the panel chosen for the
+            ' Controls are swapped only when tlQuickDates is not already in the panel chosen for the
             ' menu.
-            If Not Me.FirstSplitPanel.Controls.Contains(Me.navMain) Then
+            If Not Me.FirstSplitPanel.Controls.Contains(Me.tlQuickDates) Then
                 For Each ctrl In Me.FirstSplitPanel.Controls
                     Me.SecondSplitPanel.Controls.Add(ctrl)
                 Next
@@ -142,15 +142,15 @@ Partial Public Class frmMain
                         Me.SecondSplitPanel.Controls.Remove(ctrl)
                     End If
                 Next
-                If Me.FirstSplitPanel Is Me.sidebarContainer.Panel1 Then
-                    Me.sidebarContainer.SplitterPosition = 250
+                If Me.FirstSplitPanel Is Me.SplitContainerControl1.Panel1 Then
+                    Me.SplitContainerControl1.SplitterPosition = 250
                 Else
                     ' The menu panel stays 250 wide from either edge; with a width of 1000 the
                     ' splitter goes to 750.
-                    Me.sidebarContainer.SplitterPosition = Me.sidebarContainer.Width - 250
+                    Me.SplitContainerControl1.SplitterPosition = Me.SplitContainerControl1.Width - 250
                 End If
             End If
-            Me.navMain.ExpandAll()
+            Me.tlQuickDates.ExpandAll()
         Catch ex As Exception
             ELNEDORServices.WriteEvent(ex, "")
         Finally
@@ -159,11 +159,11 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub HandleResizeAutoLogout(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandleResizeAutoLogout(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Try
             ' The timer stops while minimized and is set up again once the window is visible.
             If Me.WindowState = FormWindowState.Minimized Then
-                Me.AutoLogoutTimer.Enabled = False
+                Me.timerDegrade.Enabled = False
             ElseIf Me.Visible Then
                 SetupAutoLogout()
             End If
@@ -172,7 +172,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub HandleEnterKeyMenu(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub HandleEnterKeyMenu(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tlQuickDates.KeyUp
         Try
             If e.KeyCode = Keys.Enter Then
                 ChangeMenuItem()
@@ -181,7 +181,7 @@ Partial Public Class frmMain
             ELNEDORServices.WriteEvent(ex, "")
         End Try
     End Sub
-    Private Sub HandleMenuRefreshClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandleMenuRefreshClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tlQuickDates.Click
         Try
             ChangeMenuItem()
         Catch ex As Exception
@@ -189,7 +189,7 @@ Partial Public Class frmMain
         End Try
     End Sub
     Public Sub SelectMenuNodeItem(ByVal NodeID As InfoItemDef)
-        If Me.navMain.CanSelect Then
+        If Me.tlQuickDates.CanSelect Then
             ' The ElseIf keeps the mapping to one step: My_GoalsF selects the My_Goals node, and
             ' My_Goals selects My_Finances, so My_GoalsF never ends up at My_Finances.
             If NodeID = InfoItemDef.My_GoalsF Then
@@ -198,9 +198,9 @@ Partial Public Class frmMain
                 NodeID = InfoItemDef.My_Finances
             End If
             Dim trlNode As DevExpress.XtraTreeList.Nodes.TreeListNode
-            trlNode = Me.navMain.FindNodeByKeyID(CInt(NodeID))
+            trlNode = Me.tlQuickDates.FindNodeByKeyID(CInt(NodeID))
             If Not trlNode Is Nothing Then
-                Me.navMain.FocusedNode = trlNode
+                Me.tlQuickDates.FocusedNode = trlNode
                 trlNode.Selected = True
             End If
             ' This runs even when no node matches; it opens a panel only if the focused node
@@ -209,13 +209,13 @@ Partial Public Class frmMain
         End If
     End Sub
     Public Sub OpenPanelByItemDef(ByVal NodeID As InfoItemDef)
-        If Me.navMain.CanSelect Then
+        If Me.tlQuickDates.CanSelect Then
             Me.Focus()
-            Me.navMain.Focus()
+            Me.tlQuickDates.Focus()
             If NodeID = InfoItemDef.My_Family_History Then NodeID = InfoItemDef.My_Health
             ' My_Family_History opens the My_Health panel. Select(...)(0) throws when vwSideBar
             ' has no row for the ID.
-            OpenPanelUsingSideBar(CType(GetData.vwSideBar.Select(String.Format("InformationItemDefinitionID = {0}", CInt(NodeID)))(0), PIMDataSet.vwSideBarRow))
+            OpenPanelUsingSideBar(CType(PIMDataSet1.vwSideBar.Select(String.Format("InformationItemDefinitionID = {0}", CInt(NodeID)))(0), PIMDataSet.vwSideBarRow))
         End If
     End Sub
     Private Sub SaveCurrentPanel()
@@ -229,7 +229,7 @@ Partial Public Class frmMain
             If Me._currentInfoItem = InfoItemDef.My_Health Then
                 SaveData(Nothing)
             Else
-                If GetData.Tables.Contains(TableNames.MeasurementData) Then SaveData(GetData.Tables(TableNames.MeasurementData))
+                If PIMDataSet1.Tables.Contains(TableNames.MeasurementData) Then SaveData(PIMDataSet1.Tables(TableNames.MeasurementData))
             End If
         Catch ex As Exception
             ' Errors are logged and not rethrown, so opening the next panel still goes ahead.
@@ -256,7 +256,7 @@ Partial Public Class frmMain
         ' An empty DefaultViewType falls back to the tab view.
         If String.IsNullOrEmpty(mType) Then mType = cTABVIEW
         Dim blnRestricted As Boolean
-        blnRestricted = validationAccess.GetRestrictedAccess(PimData.SideBarRestricted, CType(_currentInfoItem, Integer))
+        blnRestricted = validationAccess.GetRestrictedAccess(XMLData.SideBarRestricted, CType(_currentInfoItem, Integer))
         If blnRestricted Then
             LoadPanel(mPanel, _currentInfoItem, mType, True)
         Else
@@ -271,9 +271,9 @@ Partial Public Class frmMain
         ' panel to reopen.
         If Reset Then mCurrentTreeNode = Nothing
         ResetAutoLogoutTimer()
-        If (IsFocusedNodeChanged() And Me.navMain.FocusedNode Is Nothing = False) Then
+        If (IsFocusedNodeChanged() And Me.tlQuickDates.FocusedNode Is Nothing = False) Then
             Dim row As PIMDataSet.vwSideBarRow
-            row = DirectCast(CType(Me.navMain.GetDataRecordByNode(Me.navMain.FocusedNode), System.Data.DataRowView).Row, PIMDataSet.vwSideBarRow)
+            row = DirectCast(CType(Me.tlQuickDates.GetDataRecordByNode(Me.tlQuickDates.FocusedNode), System.Data.DataRowView).Row, PIMDataSet.vwSideBarRow)
             OpenPanelUsingSideBar(row)
         End If
     End Sub
@@ -292,51 +292,51 @@ Partial Public Class frmMain
         Return isChanged
     End Function
     Private Function GetFocusedNode() As DevExpress.XtraTreeList.Nodes.TreeListNode
-        Return Me.navMain.FocusedNode
+        Return Me.tlQuickDates.FocusedNode
     End Function
 #End Region 'Menu Treeview Interface
 
 #Region "Family Member Selection"
 
-    Private Sub RefreshMemberList(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RefreshMemberList(ByVal sender As Object, ByVal e As System.EventArgs) Handles BarSubItem1.Popup
         If Me.LoggedIn <> LoginState.NotLoggedIn Then
             Dim mFamilyMemberOLD As String
             mFamilyMemberOLD = SelectedName
-            Me.rblFamilyMember.Strings.Clear()
-            Me.rblFamilyMember.Strings.AddRange(_familyData.MemberList)
+            Me.BarListItem1.Strings.Clear()
+            Me.BarListItem1.Strings.AddRange(_familyData.MemberList)
             ' The current member is removed, so the list shows only the members that can be
             ' switched to.
-            Me.rblFamilyMember.Strings.Remove(SelectedName)
-            If Not (Me.bbMyGoalCheckUpdates.Enabled) Then
-                Me.bbMyGoalCheckUpdates.Enabled = True
+            Me.BarListItem1.Strings.Remove(SelectedName)
+            If Not (Me.btnReportNavMode.Enabled) Then
+                Me.btnReportNavMode.Enabled = True
             End If
         Else
-            Me.bbiSelectedMember.Caption = cDEFAULTMEMBER
+            Me.BarSubItem1.Caption = cDEFAULTMEMBER
             Me.AllowChangeMember = False
-            Me.bbMyGoalCheckUpdates.Enabled = False
+            Me.btnReportNavMode.Enabled = False
         End If
     End Sub
 
     Public Sub ResetAfterImport(ByVal ImportedXMLData As XMLData)
         Dim stream As IO.MemoryStream = New IO.MemoryStream
         Try
-            Me.PimData.Clear()
+            Me.XMLData.Clear()
             ImportedXMLData.WriteXml(stream)
             ' The stream must be rewound, or ReadXml starts at the end and reads nothing.
             stream.Position = 0
             ' Constraints are off while reading so rows can load in any order; turning them back
             ' on checks the whole set at once.
-            Me.PimData.EnforceConstraints = False
-            Me.PimData.ReadXml(stream)
-            Me.PimData.EnforceConstraints = True
+            Me.XMLData.EnforceConstraints = False
+            Me.XMLData.ReadXml(stream)
+            Me.XMLData.EnforceConstraints = True
             ' Loaded rows are marked unchanged so a later save does not treat the imported data as
             ' new rows.
-            Me.PimData.AcceptChanges()
+            Me.XMLData.AcceptChanges()
 
-            _familyData.SetData(Me.PimData)
+            _familyData.SetData(Me.XMLData)
             _familyData.SetDefaultName(PimCommon.SecurityInfo.Instance.SettingsRow.UserName)
-            Me.rblFamilyMember.Strings.Clear()
-            Me.rblFamilyMember.Strings.AddRange(_familyData.MemberList)
+            Me.BarListItem1.Strings.Clear()
+            Me.BarListItem1.Strings.AddRange(_familyData.MemberList)
             ' After an import the selection resets to the logged-in user's name.
             SelectedName = PimCommon.SecurityInfo.Instance.SettingsRow.UserName
         Catch ex As Exception
@@ -346,17 +346,17 @@ Partial Public Class frmMain
             If Not stream Is Nothing Then stream.Close()
         End Try
     End Sub
-    Private Sub HandleMemberSelected(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ListItemClickEventArgs)
-        SelectedName = Me.rblFamilyMember.Strings(e.Index)
+    Private Sub HandleMemberSelected(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ListItemClickEventArgs) Handles BarListItem1.ListItemClick
+        SelectedName = Me.BarListItem1.Strings(e.Index)
         Me._pimView.ChangeFamilyMember(_familyData.FindFamilyIDByName(SelectedName))
     End Sub
 
-    Private Sub HandleManageFamilyClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub HandleManageFamilyClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnReportNavMode.ItemClick
         Try
             ' The ID is taken before the dialog because the dialog may rename or delete the
             ' member; the name is looked up again by this ID afterwards.
             Dim MemberID As Int32 = _familyData.FindFamilyIDByName(SelectedName)
-            Dim dlgFamilyMember As New Wizards.frmManageFamily(PimData, SelectedName)
+            Dim dlgFamilyMember As New Wizards.frmManageFamily(XMLData, SelectedName)
             dlgFamilyMember.ShowDialog(Me)
 
             Try
@@ -380,7 +380,7 @@ Partial Public Class frmMain
             If Me.LoggedIn <> LoginState.NotLoggedIn Then
                 If Me._currentUserName Is Nothing OrElse Me._currentUserName.Equals(cDEFAULTMEMBER) Then
                     Me._currentUserName = Me._familyData.GetDefaultName
-                    Me.bbiSelectedMember.Caption = Me._currentUserName
+                    Me.BarSubItem1.Caption = Me._currentUserName
                 End If
             End If
             If Me._currentUserName Is Nothing Then
@@ -388,17 +388,17 @@ Partial Public Class frmMain
             Else
                 ' The caption is what this getter returns, and the field is copied from it; it
                 ' returns Nothing only when no name was ever set and the user is not logged in.
-                Me._currentUserName = Me.bbiSelectedMember.Caption
+                Me._currentUserName = Me.BarSubItem1.Caption
                 Return Me._currentUserName
             End If
         End Get
         Set(ByVal value As String)
             Me._currentUserName = value
-            Me.bbiSelectedMember.Caption = Me._currentUserName
+            Me.BarSubItem1.Caption = Me._currentUserName
         End Set
     End Property
 
-    Public Function GetSelectedUserIDByPanel(ByVal panel As PimCommon.PanelDisplayName) As Integer
+    Public Function GetSelectedUserIDByPanel(ByVal panel As PanelDisplayName) As Integer
         Dim blnDoesSupportMultipleUser As Boolean
         ' The flag holds the negation of DoesSupportMultipleUserByPanel, so panels for which that
         ' call is False always get member ID 1.
@@ -414,20 +414,20 @@ Partial Public Class frmMain
     Public Sub ShowRegistrationWizard()
         ' Only the content side of the splitter stays visible, so the menu side is hidden while
         ' the wizard runs.
-        If Me.SecondSplitPanel Is Me.sidebarContainer.Panel1 Then
-            Me.sidebarContainer.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Panel1
+        If Me.SecondSplitPanel Is Me.SplitContainerControl1.Panel1 Then
+            Me.SplitContainerControl1.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Panel1
         Else
-            Me.sidebarContainer.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Panel2
+            Me.SplitContainerControl1.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Panel2
         End If
         LoadPanel(PanelDisplayName.Registration_Wizard, InfoItemDef.Unknown, DevExpress.XtraBars.Docking.DockVisibility.Unknown, False)
         ' Clearing the flag stops the wizard from opening at the next start.
-        UserPreferences.FirstTimeInProgram = False
+        My.Application._isFirstRun = False
     End Sub
-    Private Sub SaveLayoutOnSizing(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.Docking.EndSizingEventArgs)
+    Private Sub SaveLayoutOnSizing(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.Docking.EndSizingEventArgs) Handles DockManager.EndSizing
         Dim stream As New IO.MemoryStream
         ' The layout is saved after every dock resize under FORMLAYOUT, the same key read at load.
-        Me.dockManager1.SaveLayoutToStream(stream)
-        UserPreferences.Instance.SaveLayout(PimCommon.FORMLAYOUT, stream)
+        Me.DockManager.SaveLayoutToStream(stream)
+        My.Application.GetUserData().SaveLayout(PimCommon.FORMLAYOUT, stream)
         stream.Close()
     End Sub
 
@@ -435,7 +435,7 @@ Partial Public Class frmMain
 
 #Region "Object Show/Hide functions"
 
-    Private Sub bbMyGoalsPrintPreview_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub bbMyGoalsPrintPreview_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox.Click
         ' The popup is closed before the panel changes; print preview then runs on the newly
         ' opened view.
         Me.FifthButtonItem.DropDownControl.HidePopup()
@@ -453,15 +453,15 @@ Partial Public Class frmMain
         SetMainMenuBarEnabled(toggleStatus)
         If toggleStatus = False Then
             ' While the menus are disabled, the family-member edit link stays enabled.
-            Me.lnkEditFamilyMember.Enabled = True
+            Me.BarEditItem8.Enabled = True
         End If
-        Me.navMain.Enabled = toggleStatus
+        Me.tlQuickDates.Enabled = toggleStatus
     End Sub
     Public Sub ShowTutorialMenu(ByVal state As Boolean)
         Me.SixthButtonItem.Enabled = state
     End Sub
     Public Sub ShowMainMenuBar(ByVal state As Boolean)
-        Me.NavigationBar1.Visible = state
+        Me.Bar1.Visible = state
     End Sub
 #End Region 'Main Menu Bar Functional Interface
 

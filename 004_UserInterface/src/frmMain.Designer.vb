@@ -10,14 +10,14 @@ Partial Class frmMain
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmMain))
         Me.XmlData = New DataDictionary.XMLData()
         Me.tlQuickDates = New DevExpress.XtraTreeList.TreeList()
-        Me.TreeListColumn6 = New DevExpress.XtraTreeList.Columns.TreeListColumn()
-        Me.TreeListColumn7 = New DevExpress.XtraTreeList.Columns.TreeListColumn()
-        Me.clDate21 = New DevExpress.XtraTreeList.Columns.TreeListColumn()
-        Me.TreeListColumn5 = New DevExpress.XtraTreeList.Columns.TreeListColumn()
-        Me.TreeListColumn3 = New DevExpress.XtraTreeList.Columns.TreeListColumn()
-        Me.TreeListColumn9 = New DevExpress.XtraTreeList.Columns.TreeListColumn()
-        Me.TreeListColumn12 = New DevExpress.XtraTreeList.Columns.TreeListColumn()
-        Me.TreeListColumn = New DevExpress.XtraTreeList.Columns.TreeListColumn()
+        Me.colSideBarID = New DevExpress.XtraTreeList.Columns.TreeListColumn()
+        Me.colDisplayOrder = New DevExpress.XtraTreeList.Columns.TreeListColumn()
+        Me.colTitle = New DevExpress.XtraTreeList.Columns.TreeListColumn()
+        Me.colInformationItemDefinitionID = New DevExpress.XtraTreeList.Columns.TreeListColumn()
+        Me.colItemClassificationID = New DevExpress.XtraTreeList.Columns.TreeListColumn()
+        Me.colParentID = New DevExpress.XtraTreeList.Columns.TreeListColumn()
+        Me.colDefaultViewType = New DevExpress.XtraTreeList.Columns.TreeListColumn()
+        Me.colIsHidden = New DevExpress.XtraTreeList.Columns.TreeListColumn()
         Me.ctxTreeView = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.ActivateNodeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ImageCollection = New DevExpress.Utils.ImageCollection(Me.components)
@@ -103,10 +103,10 @@ Partial Class frmMain
         Me.tlQuickDates.Appearance.SelectedRow.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.tlQuickDates.Appearance.SelectedRow.Options.UseBackColor = True
         Me.tlQuickDates.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.tlQuickDates.Columns.AddRange(New DevExpress.XtraTreeList.Columns.TreeListColumn() {Me.TreeListColumn6, Me.TreeListColumn7, Me.clDate21, Me.TreeListColumn5, Me.TreeListColumn3, Me.TreeListColumn9, Me.TreeListColumn12, Me.TreeListColumn})
+        Me.tlQuickDates.Columns.AddRange(New DevExpress.XtraTreeList.Columns.TreeListColumn() {Me.colSideBarID, Me.colDisplayOrder, Me.colTitle, Me.colInformationItemDefinitionID, Me.colItemClassificationID, Me.colParentID, Me.colDefaultViewType, Me.colIsHidden})
         Me.tlQuickDates.ContextMenuStrip = Me.ctxTreeView
         Me.tlQuickDates.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.tlQuickDates.KeyFieldName = "ID"
+        Me.tlQuickDates.KeyFieldName = "SideBarID"
         Me.tlQuickDates.Location = New System.Drawing.Point(0, 0)
         Me.tlQuickDates.LookAndFeel.SkinName = "Blue"
         Me.tlQuickDates.LookAndFeel.UseDefaultLookAndFeel = False
@@ -127,63 +127,55 @@ Partial Class frmMain
         Me.tlQuickDates.TreeLevelWidth = 12
         Me.tlQuickDates.TreeLineStyle = DevExpress.XtraTreeList.LineStyle.Percent50
         '
-        'TreeListColumn6
+        'colSideBarID
         '
-        Me.TreeListColumn6.Caption = "Work Days"
-        Me.TreeListColumn6.FieldName = "Days"
-        Me.TreeListColumn6.Format.FormatType = DevExpress.Utils.FormatType.Numeric
-        Me.TreeListColumn6.Name = "TreeListColumn6"
-        Me.TreeListColumn6.Width = 68
+        Me.colSideBarID.Caption = "SideBarID"
+        Me.colSideBarID.FieldName = "SideBarID"
+        Me.colSideBarID.Name = "colSideBarID"
         '
-        'TreeListColumn7
+        'colDisplayOrder
         '
-        Me.TreeListColumn7.Caption = "Start Date"
-        Me.TreeListColumn7.FieldName = "Date1"
-        Me.TreeListColumn7.Format.FormatType = DevExpress.Utils.FormatType.Numeric
-        Me.TreeListColumn7.Name = "TreeListColumn7"
-        Me.TreeListColumn7.Width = 68
+        Me.colDisplayOrder.Caption = "DisplayOrder"
+        Me.colDisplayOrder.FieldName = "DisplayOrder"
+        Me.colDisplayOrder.Name = "colDisplayOrder"
         '
-        'clDate21
+        'colTitle
         '
-        Me.clDate21.Caption = "Due Date"
-        Me.clDate21.FieldName = "DATE2"
-        Me.clDate21.MinWidth = 33
-        Me.clDate21.Name = "clDate21"
-        Me.clDate21.Visible = True
-        Me.clDate21.VisibleIndex = 0
-        Me.clDate21.Width = 69
+        Me.colTitle.Caption = "Title"
+        Me.colTitle.FieldName = "Title"
+        Me.colTitle.Name = "colTitle"
+        Me.colTitle.Visible = True
+        Me.colTitle.VisibleIndex = 0
         '
-        'TreeListColumn5
+        'colInformationItemDefinitionID
         '
-        Me.TreeListColumn5.Caption = "Description"
-        Me.TreeListColumn5.FieldName = "NAME"
-        Me.TreeListColumn5.Name = "TreeListColumn5"
+        Me.colInformationItemDefinitionID.Caption = "InformationItemDefinitionID"
+        Me.colInformationItemDefinitionID.FieldName = "InformationItemDefinitionID"
+        Me.colInformationItemDefinitionID.Name = "colInformationItemDefinitionID"
         '
-        'TreeListColumn3
+        'colItemClassificationID
         '
-        Me.TreeListColumn3.Caption = "Parent"
-        Me.TreeListColumn3.FieldName = "PARENT"
-        Me.TreeListColumn3.Name = "TreeListColumn3"
+        Me.colItemClassificationID.Caption = "ItemClassificationID"
+        Me.colItemClassificationID.FieldName = "ItemClassificationID"
+        Me.colItemClassificationID.Name = "colItemClassificationID"
         '
-        'TreeListColumn9
+        'colParentID
         '
-        Me.TreeListColumn9.Caption = "Quick Filter"
-        Me.TreeListColumn9.FieldName = "Date1_UI"
-        Me.TreeListColumn9.Format.FormatType = DevExpress.Utils.FormatType.Numeric
-        Me.TreeListColumn9.Name = "TreeListColumn9"
-        Me.TreeListColumn9.Width = 69
+        Me.colParentID.Caption = "ParentID"
+        Me.colParentID.FieldName = "ParentID"
+        Me.colParentID.Name = "colParentID"
         '
-        'TreeListColumn12
+        'colDefaultViewType
         '
-        Me.TreeListColumn12.Caption = "ID"
-        Me.TreeListColumn12.FieldName = "ID"
-        Me.TreeListColumn12.Name = "TreeListColumn12"
+        Me.colDefaultViewType.Caption = "DefaultViewType"
+        Me.colDefaultViewType.FieldName = "DefaultViewType"
+        Me.colDefaultViewType.Name = "colDefaultViewType"
         '
-        'TreeListColumn
+        'colIsHidden
         '
-        Me.TreeListColumn.Caption = "Display"
-        Me.TreeListColumn.FieldName = "DISPLAY"
-        Me.TreeListColumn.Name = "TreeListColumn10"
+        Me.colIsHidden.Caption = "IsHidden"
+        Me.colIsHidden.FieldName = "IsHidden"
+        Me.colIsHidden.Name = "colIsHidden"
         '
         'ctxTreeView
         '

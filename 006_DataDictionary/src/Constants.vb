@@ -59,3 +59,16 @@ Public NotInheritable Class Constants
 #End Region
 
 End Class
+
+''' <summary>
+''' Names of the tables added to the PIMDataSet at run time.
+''' </summary>
+Public NotInheritable Class TableNames
+
+    Private Sub New()
+    End Sub
+
+    ' The attribute table of the open record screen, built by DataAccess.DAtmpDataTable.
+    Public Const MeasurementData As String = "PropertyTable"
+
+End Class

@@ -513,6 +513,7 @@ Partial Public Class XMLData
         Private _controlTypeColumn As Global.System.Data.DataColumn
         Private _allowListAssignmentColumn As Global.System.Data.DataColumn
         Private _listValuesColumn As Global.System.Data.DataColumn
+        Private _informationItemColumn As Global.System.Data.DataColumn
 
         Public Sub New()
             MyBase.New
@@ -549,6 +550,8 @@ Partial Public Class XMLData
             MyBase.Columns.Add(Me._allowListAssignmentColumn)
             Me._listValuesColumn = New Global.System.Data.DataColumn("ListValues", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._listValuesColumn)
+            Me._informationItemColumn = New Global.System.Data.DataColumn("InformationItem", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._informationItemColumn)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me._itemAttributeDefinitionIDColumn}, true))
             Me._itemAttributeDefinitionIDColumn.AllowDBNull = false
             Me._itemAttributeDefinitionIDColumn.Unique = true
@@ -1147,6 +1150,26 @@ Partial Public Class XMLData
             Me.EndInit
         End Sub
 
+        Public ReadOnly Property FamilyMemberIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me._familyMemberIDColumn
+            End Get
+        End Property
+
+        Public ReadOnly Property DisplayNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me._displayNameColumn
+            End Get
+        End Property
+
+        Public Overloads Sub AddMyFamilyMemberRow(ByVal row As MyFamilyMemberRow)
+            Me.Rows.Add(row)
+        End Sub
+
+        Public Function FindByFamilyMemberID(ByVal FamilyMemberID As Integer) As MyFamilyMemberRow
+            Return CType(Me.Rows.Find(New Object() {FamilyMemberID}),MyFamilyMemberRow)
+        End Function
+
         Private Sub InitClass()
             Me._familyMemberIDColumn = New Global.System.Data.DataColumn("FamilyMemberID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._familyMemberIDColumn)
@@ -1212,16 +1235,16 @@ Partial Public Class XMLData
     End Class
 
     ''' <summary>
-    ''' The reminders.
+    ''' The reminders: what is due when, raised from which panel, and whether it is done.
     ''' </summary>
     <Global.System.Serializable()>  _
     Partial Public Class MyReminderDataTable
         Inherits Global.System.Data.TypedTableBase(Of MyReminderRow)
 
         Private _iDColumn As Global.System.Data.DataColumn
-        Private _familyMemberIDColumn As Global.System.Data.DataColumn
         Private _descriptionColumn As Global.System.Data.DataColumn
-        Private _dueDateColumn As Global.System.Data.DataColumn
+        Private _remindDateColumn As Global.System.Data.DataColumn
+        Private _panelColumn As Global.System.Data.DataColumn
         Private _completedColumn As Global.System.Data.DataColumn
 
         Public Sub New()
@@ -1232,15 +1255,43 @@ Partial Public Class XMLData
             Me.EndInit
         End Sub
 
+        Public ReadOnly Property DescriptionColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me._descriptionColumn
+            End Get
+        End Property
+
+        Public ReadOnly Property RemindDateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me._remindDateColumn
+            End Get
+        End Property
+
+        Public ReadOnly Property PanelColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me._panelColumn
+            End Get
+        End Property
+
+        Public ReadOnly Property CompletedColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me._completedColumn
+            End Get
+        End Property
+
+        Public Overloads Sub AddMyReminderRow(ByVal row As MyReminderRow)
+            Me.Rows.Add(row)
+        End Sub
+
         Private Sub InitClass()
             Me._iDColumn = New Global.System.Data.DataColumn("ID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._iDColumn)
-            Me._familyMemberIDColumn = New Global.System.Data.DataColumn("FamilyMemberID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._familyMemberIDColumn)
             Me._descriptionColumn = New Global.System.Data.DataColumn("Description", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._descriptionColumn)
-            Me._dueDateColumn = New Global.System.Data.DataColumn("DueDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._dueDateColumn)
+            Me._remindDateColumn = New Global.System.Data.DataColumn("RemindDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._remindDateColumn)
+            Me._panelColumn = New Global.System.Data.DataColumn("Panel", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._panelColumn)
             Me._completedColumn = New Global.System.Data.DataColumn("Completed", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._completedColumn)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me._iDColumn}, true))
@@ -1731,6 +1782,28 @@ Partial Public Class XMLData
             MyBase.New(rb)
             Me.tableMyFamilyMember = CType(Me.Table,MyFamilyMemberDataTable)
         End Sub
+
+        Public Property FamilyMemberID() As Integer
+            Get
+                Return CType(Me(Me.tableMyFamilyMember.FamilyMemberIDColumn),Integer)
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableMyFamilyMember.FamilyMemberIDColumn) = value
+            End Set
+        End Property
+
+        Public Property DisplayName() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableMyFamilyMember.DisplayNameColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'DisplayName' in table 'MyFamilyMember' is DBNull.", e)
+                End Try
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMyFamilyMember.DisplayNameColumn) = value
+            End Set
+        End Property
     End Class
 
     ''' <summary>
@@ -1759,5 +1832,57 @@ Partial Public Class XMLData
             MyBase.New(rb)
             Me.tableMyReminder = CType(Me.Table,MyReminderDataTable)
         End Sub
+
+        Public Property Description() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableMyReminder.DescriptionColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Description' in table 'MyReminder' is DBNull.", e)
+                End Try
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMyReminder.DescriptionColumn) = value
+            End Set
+        End Property
+
+        Public Property RemindDate() As Date
+            Get
+                Try 
+                    Return CType(Me(Me.tableMyReminder.RemindDateColumn),Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'RemindDate' in table 'MyReminder' is DBNull.", e)
+                End Try
+            End Get
+            Set(ByVal value As Date)
+                Me(Me.tableMyReminder.RemindDateColumn) = value
+            End Set
+        End Property
+
+        Public Property Panel() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableMyReminder.PanelColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Panel' in table 'MyReminder' is DBNull.", e)
+                End Try
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableMyReminder.PanelColumn) = value
+            End Set
+        End Property
+
+        Public Property Completed() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableMyReminder.CompletedColumn),Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Completed' in table 'MyReminder' is DBNull.", e)
+                End Try
+            End Get
+            Set(ByVal value As Boolean)
+                Me(Me.tableMyReminder.CompletedColumn) = value
+            End Set
+        End Property
     End Class
 End Class

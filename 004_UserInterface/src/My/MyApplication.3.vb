@@ -106,7 +106,7 @@ Partial Class MyApplication
 
             SetupRegistrationMode()
 
-            If IsDemo And PimCommon.SecurityInfo.Instance.SettingsRow.RegisteredToDate <= Today Then
+            If IsDemo AndAlso PimCommon.SecurityInfo.Instance.SettingsRow.RegisteredToDate <= Today Then
                 'demo mode has expired, ask to purchase or re-install another demo
                 Dim frm As frmLicenseActivation
                 Dim reason As String
@@ -154,6 +154,8 @@ Partial Class MyApplication
             Dim drS As DataDictionary.SecurityData.SecuritySettingsRow = PimCommon.SecurityInfo.Instance.SettingsRow
             mode = CType(drS.RegistrationTypeID, UserRegistrationType)
             drS.BeginEdit()
+            ' The account is made on the first start: the security row has no RegisteredFromDate yet.
+            _isFirstRun = drS.IsRegisteredFromDateNull
             If drS.IsRegisteredFromDateNull Then drS.RegisteredFromDate = Today()
 
             Select Case mode

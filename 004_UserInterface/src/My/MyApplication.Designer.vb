@@ -14,6 +14,7 @@ Namespace My
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
         Protected Overrides Sub OnCreateMainForm()
             Me.MainForm = My.Forms.frmMain
+            Me.SetMainForm(My.Forms.frmMain)
         End Sub
     End Class
 End Namespace

@@ -83,9 +83,9 @@ Public Class SecurityInfo
             ' The registration state is pushed to the application before encrypting, so it changes
             ' even if writing the file fails below.
             If m_Instance.SettingsRow.RegistrationTypeID = 2 Then
-                My.Application.SetRegistrationState(False)
+                My.Application.SetIsEvaluation(True)
             Else
-                My.Application.SetRegistrationState(True)
+                My.Application.SetIsEvaluation(False)
             End If
 
             xmlDoc.LoadXml(m_DataSet.GetXml)

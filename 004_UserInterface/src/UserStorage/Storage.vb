@@ -16,20 +16,22 @@ Public Class Storage
 
 #Region " Binary "
     ''' <summary>
-    ''' ItemKey is used as a file name under BinaryFolder. Failures are rethrown with the key and
-    ''' message only, so the original exception type is lost.
+    ''' ItemKey is used as a file name under BinaryFolder. A missing file raises FileNotFoundException;
+    ''' other failures are rethrown with the key and message only.
     ''' </summary>
     Public Shared Function GetFileSystemDecryptedItem(ByVal ItemKey As String) As SecureData.SecureItem.EncryptedItem
 
         Dim item As SecureData.SecureItem.EncryptedItem = Nothing
 
         Try
-            Dim FilePath As String = My.Computer.FileSystem.CombinePath(My.Application.UserSettings.BinaryFolder, ItemKey)
+            Dim FilePath As String = My.Computer.FileSystem.CombinePath(My.Application.GetUserData().BinaryFolder, ItemKey)
             Dim encItem As SecureData.SecureItem.ItemEncryptor = SecureData.SecureItem.ItemEncryptor.Instance()
 
             item = encItem.DecryptFromFile(FilePath)
             encItem = Nothing
 
+        Catch ex As IO.FileNotFoundException
+            Throw
         Catch ex As Exception
             Throw New Exception(String.Format("Can't get Binary Item with key {0}{1}{2}", ItemKey, vbCrLf, ex.Message))
         End Try
@@ -43,7 +45,7 @@ Public Class Storage
         Try
             Dim encItem As SecureData.SecureItem.ItemEncryptor = SecureData.SecureItem.ItemEncryptor.Instance()
             ' For images the last argument is empty, while documents pass their source path.
-            item = encItem.EncryptToFile(ImageToEncrypt, SecureData.SecureItem.CryptoItemType.Image, My.Application.UserSettings.BinaryFolder, FileName, "")
+            item = encItem.EncryptToFile(ImageToEncrypt, SecureData.SecureItem.CryptoItemType.Image, My.Application.GetUserData().BinaryFolder, FileName, "")
             encItem = Nothing
         Catch ex As Exception
             Throw New Exception(String.Format("Error adding Encrypted File {0}", ex.Message))
@@ -58,7 +60,7 @@ Public Class Storage
 
         Try
             Dim encItem As SecureData.SecureItem.ItemEncryptor = SecureData.SecureItem.ItemEncryptor.Instance()
-            item = encItem.EncryptToFile(OriginalFileName, SecureData.SecureItem.CryptoItemType.File, My.Application.UserSettings.BinaryFolder, FileName, OriginalFileName)
+            item = encItem.EncryptToFile(OriginalFileName, SecureData.SecureItem.CryptoItemType.File, My.Application.GetUserData().BinaryFolder, FileName, OriginalFileName)
             encItem = Nothing
         Catch ex As Exception
             Throw New Exception(String.Format("Error adding Encrypted File {0}", ex.Message))
@@ -74,7 +76,7 @@ Public Class Storage
 
     Public Shared Function GetXMLDocument(ByVal FileType As StorageName) As System.Xml.XmlDocument
 
-        Dim FilePath As String = My.Application.UserSettings.UserDataFile(FileType)
+        Dim FilePath As String = My.Application.GetUserData().UserDataFile(FileType)
 
         Try
             Dim doc As New System.Xml.XmlDocument()
@@ -91,7 +93,7 @@ Public Class Storage
 
     Public Shared Sub SaveXMLDocument(ByVal FileType As StorageName, ByVal Doc As System.Xml.XmlDocument)
 
-        Dim FilePath As String = My.Application.UserSettings.UserDataFile(FileType)
+        Dim FilePath As String = My.Application.GetUserData().UserDataFile(FileType)
 
         Try
             ' The existing file at this path is overwritten.
@@ -111,9 +113,9 @@ Public Class Storage
     Public Shared Sub BackupUsersDataFiles(Optional ByVal Override As Boolean = False)
 
         Try
-            If My.Application.UserSettings.AutoBackupOnExit = True Or Override = True Then
-                Dim SourcePath As String = My.Application.UserSettings.LiveDataPath
-                Dim BackupPath As String = My.Application.UserSettings.BackupDataPath
+            If My.Application.GetUserData().AutoBackupOnExit = True Or Override = True Then
+                Dim SourcePath As String = My.Application.GetUserData().LiveDataPath
+                Dim BackupPath As String = My.Application.GetUserData().BackupDataPath
 
                 With My.Computer.FileSystem
                     If .DirectoryExists(BackupPath) = False Then
@@ -148,7 +150,7 @@ Public Class Storage
             Dim SourceBinPath As String
             Dim TargetBinPath As String
 
-            LiveDataPath = My.Application.UserSettings.LiveDataPath
+            LiveDataPath = My.Application.GetUserData().LiveDataPath
             With My.Computer.FileSystem
 
                 If .DirectoryExists(LiveDataPath) = False Then .CreateDirectory(LiveDataPath)
@@ -174,9 +176,9 @@ Public Class Storage
 
 
                 ' LiveDataPath is reused here to hold the binary folder path.
-                LiveDataPath = My.Application.UserSettings.BinaryFolder
+                LiveDataPath = My.Application.GetUserData().BinaryFolder
                 If .DirectoryExists(LiveDataPath) = False Then .CreateDirectory(LiveDataPath)
-                If .DirectoryExists(My.Application.UserSettings.BackupDataPath) = False Then .CreateDirectory(My.Application.UserSettings.BackupDataPath)
+                If .DirectoryExists(My.Application.GetUserData().BackupDataPath) = False Then .CreateDirectory(My.Application.GetUserData().BackupDataPath)
 
 
             End With

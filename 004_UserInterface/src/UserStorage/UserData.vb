@@ -266,9 +266,9 @@ Namespace UserStorage
         Public Function UserDataFile(ByVal StorageFile As Storage.StorageName) As String
             Select Case StorageFile
                 Case Storage.StorageName.PIMData
-                    Return (My.Computer.FileSystem.CombinePath(_liveDataPath, "dsUserControls.xml"))
+                    Return (My.Computer.FileSystem.CombinePath(_liveDataPath, "userData.xml"))
                 Case Storage.StorageName.Security
-                    Return (My.Computer.FileSystem.CombinePath(_liveDataPath, "dsSecurity.xml"))
+                    Return (My.Computer.FileSystem.CombinePath(_liveDataPath, "BinarySettings.xml"))
                 Case Storage.StorageName.BinSettings
                     Return (My.Computer.FileSystem.CombinePath(UserUtil.GetAllUsersApplicationDataFolder, "Ipl\Settings.xml"))
                 Case Else
@@ -330,7 +330,7 @@ Namespace UserStorage
                 ds = New dsUsers
                 drSettings = Nothing
 
-                If My.Application.IsRunningFromDataStick() Then
+                If My.Application.RunningFromUSB Then
                     _user = "RemovableMedia"
                     RunFromStick = True
                 Else
@@ -373,6 +373,7 @@ Namespace UserStorage
                     ds.dtLocalSettings.AcceptChanges()
                     ds.AcceptChanges()
                     '--- save for first time
+                    My.Computer.FileSystem.CreateDirectory(IO.Path.GetDirectoryName(DataFile))
                     ds.WriteXml(DataFile)
                 Else
                     'Existing user, so read data

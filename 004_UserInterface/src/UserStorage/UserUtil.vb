@@ -6,7 +6,7 @@ Namespace UserStorage
             Dim StoreFolder As String
 
             fs = My.Computer.FileSystem
-            If My.Application.IsRunningFromDataStick() Then
+            If My.Application.RunningFromUSB Then
                 StoreFolder = fs.CombinePath(AppStartPath(), "Storage")
             Else
                 StoreFolder = fs.CombinePath(fs.SpecialDirectories.CurrentUserApplicationData, "INFOSAVE\")
@@ -23,10 +23,10 @@ Namespace UserStorage
             Dim BackupFolder As String
 
             fs = My.Computer.FileSystem
-            If My.Application.IsRunningFromDataStick() Then
+            If My.Application.RunningFromUSB Then
                 BackupFolder = fs.CombinePath(AppStartPath(), "Backup")
             Else
-                BackupFolder = fs.CombinePath(fs.SpecialDirectories.CurrentUserApplicationData, "INFOSAVE\Backup\")
+                BackupFolder = fs.CombinePath(fs.SpecialDirectories.CurrentUserApplicationData, "INFOSAVE Backup\")
             End If
             Return BackupFolder
         End Function
@@ -34,7 +34,7 @@ Namespace UserStorage
         Public Function StartupDriveInfo() As IO.DriveInfo
             Dim DriveName As String
             DriveName = AppStartPath()
-            DriveName = DriveName.Substring(0, DriveName.IndexOf("\"))
+            DriveName = IO.Path.GetPathRoot(DriveName)
             Return My.Computer.FileSystem.GetDriveInfo(DriveName)
         End Function
 

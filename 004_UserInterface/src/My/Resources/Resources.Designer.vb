@@ -74,5 +74,174 @@ Namespace My.Resources
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Friend ReadOnly Property ImageHelpText() As String
+            Get
+                Return ResourceManager.GetString("ImageHelpText", resourceCulture)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Friend ReadOnly Property User_Name() As String
+            Get
+                Return ResourceManager.GetString("User_Name", resourceCulture)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Friend ReadOnly Property password() As String
+            Get
+                Return ResourceManager.GetString("password", resourceCulture)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Friend ReadOnly Property InformationItem() As String
+            Get
+                Return ResourceManager.GetString("InformationItem", resourceCulture)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Friend ReadOnly Property InformationItemID() As String
+            Get
+                Return ResourceManager.GetString("InformationItemID", resourceCulture)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Friend ReadOnly Property FileWriteError() As String
+            Get
+                Return ResourceManager.GetString("FileWriteError", resourceCulture)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Friend ReadOnly Property [None]() As String
+            Get
+                Return ResourceManager.GetString("None", resourceCulture)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Friend ReadOnly Property RegSuc_Account() As String
+            Get
+                Return ResourceManager.GetString("RegSuc_Account", resourceCulture)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Friend ReadOnly Property RegFail_Account() As String
+            Get
+                Return ResourceManager.GetString("RegFail_Account", resourceCulture)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Friend ReadOnly Property Licensing_RegSuc() As String
+            Get
+                Return ResourceManager.GetString("Licensing_RegSuc", resourceCulture)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Friend ReadOnly Property Licensing_RegFail() As String
+            Get
+                Return ResourceManager.GetString("Licensing_RegFail", resourceCulture)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Friend ReadOnly Property password_usermessage() As String
+            Get
+                Return ResourceManager.GetString("password_usermessage", resourceCulture)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Friend ReadOnly Property password_confirm_usermessage() As String
+            Get
+                Return ResourceManager.GetString("password_confirm_usermessage", resourceCulture)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Friend ReadOnly Property Password_Mismatch_Message() As String
+            Get
+                Return ResourceManager.GetString("Password_Mismatch_Message", resourceCulture)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Friend ReadOnly Property Password_Mismatch_Heading() As String
+            Get
+                Return ResourceManager.GetString("Password_Mismatch_Heading", resourceCulture)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Friend ReadOnly Property Need_To_Accept_TandC() As String
+            Get
+                Return ResourceManager.GetString("Need_To_Accept_TandC", resourceCulture)
+            End Get
+        End Property
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Friend ReadOnly Property Wiki_search_for() As String
+            Get
+                Return ResourceManager.GetString("Wiki_search_for", resourceCulture)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Friend ReadOnly Property Date_1() As String
+            Get
+                Return ResourceManager.GetString("Date_1", resourceCulture)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Friend ReadOnly Property Page() As String
+            Get
+                Return ResourceManager.GetString("Page", resourceCulture)
+            End Get
+        End Property
     End Module
 End Namespace
