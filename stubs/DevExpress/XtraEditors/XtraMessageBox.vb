@@ -9,6 +9,10 @@ Namespace DevExpress.XtraEditors
         Private Sub New()
         End Sub
 
+        Public Shared Function Show(ByVal text As String, ByVal caption As String, ByVal buttons As MessageBoxButtons) As DialogResult
+            Return MessageBox.Show(text, caption, buttons)
+        End Function
+
         Public Shared Function Show(ByVal text As String, ByVal caption As String, ByVal buttons As MessageBoxButtons, ByVal icon As MessageBoxIcon) As DialogResult
             Return MessageBox.Show(text, caption, buttons, icon)
         End Function
