@@ -121,14 +121,14 @@ Public Class Finances
                 Handles NewExpenseItem.ItemClick
         ' Commit any half-edited row before adding a new one, so the pending edit is not lost.
         Me.FinanceView.UpdateCurrentRow()
-        AddNewRow(DataAccess.DAIncomeAndExpenditures.FinanceType.FinanceTypeExpense)
+        AddNewRow(DataAccess.DAIncomeAndExpenditures.FinanceType.Expenditure)
     End Sub
 
     Private Sub NewIncomeItem_ItemClick(ByVal sender As Object, _
                 ByVal e As DevExpress.XtraBars.ItemClickEventArgs) _
                 Handles NewIncomeItem.ItemClick
         Me.FinanceView.UpdateCurrentRow()
-        AddNewRow(DataAccess.DAIncomeAndExpenditures.FinanceType.FinanceTypeIncome)
+        AddNewRow(DataAccess.DAIncomeAndExpenditures.FinanceType.Income)
     End Sub
 
     Private Sub FinanceView_CustomSummaryCalculate(ByVal sender As Object, ByVal e As DevExpress.Data.CustomSummaryEventArgs) Handles FinanceView.CustomSummaryCalculate
@@ -141,9 +141,9 @@ Public Class Finances
             Case "Description"
                 ' process summary
                 If e.SummaryProcess = DevExpress.Data.CustomSummaryProcess.Finalize Then
-                    ' The group label relies on FinanceType holding the text "Expense". Any other
-                    ' value, including null, is labelled as income.
-                    If CType(view.GetRowCellValue(e.RowHandle, "FinanceType"), String) = "Expense" Then
+                    ' The group label relies on FinanceType holding the text "Expenditure". Any
+                    ' other value, including null, is labelled as income.
+                    If CType(view.GetRowCellValue(e.RowHandle, "FinanceType"), String) = "Expenditure" Then
                         e.TotalValue = "Expense count: "
                     Else
                         e.TotalValue = "Income count: "

@@ -76,7 +76,7 @@ Partial Public Class frmMain
         Dim strTitle As String = My.Settings.ApplicationName + " - " + PimCommon.SecurityInfo.Instance().SettingsRow.UserName
         ' Both registered cases show RegisteredToDate. The wording changes only when the
         ' registration is no longer current.
-        If My.Application.IsRegistered() Then
+        If Not My.Application.GetIsEvaluation() Then
             If My.Application.IsRegistrationCurrent() Then
                 Me.Text = strTitle + " Registered to " + CStr(PimCommon.SecurityInfo.Instance().SettingsRow.RegisteredToDate)
             Else

@@ -214,10 +214,14 @@ Namespace DevExpress.XtraBars
 
         Public ReadOnly Property LinksPersistInfo As New LinksInfo()
 
+        ''' <summary>Raised when the item's menu opens, before its links are shown.</summary>
+        Public Event Popup As EventHandler
+
         Friend Overrides Function CreateLink(place As LinkPlace) As ToolStripItem
             Dim link As ToolStripDropDownItem = If(place = LinkPlace.Toolbar, CType(New ToolStripDropDownButton(), ToolStripDropDownItem), New ToolStripMenuItem())
             BarLinks.Fill(link.DropDownItems, LinksPersistInfo, LinkPlace.DropDown)
             AddHandler link.DropDownOpening, Sub()
+                                                 RaiseEvent Popup(Me, EventArgs.Empty)
                                                  link.DropDownItems.Clear()
                                                  BarLinks.Fill(link.DropDownItems, LinksPersistInfo, LinkPlace.DropDown)
                                              End Sub

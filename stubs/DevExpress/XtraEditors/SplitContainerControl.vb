@@ -20,6 +20,12 @@ Namespace DevExpress.XtraEditors
     ''' <summary>One of the two panels of a SplitContainerControl.</summary>
     Public Class SplitGroupPanel
         Inherits Panel
+
+        Public Sub New()
+            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
+        End Sub
+
+        Public ReadOnly Property Appearance As New Global.DevExpress.Utils.AppearanceObject()
     End Class
 
     Public Class SplitContainerControl

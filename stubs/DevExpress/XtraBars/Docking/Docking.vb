@@ -198,6 +198,12 @@ Namespace DevExpress.XtraBars.Docking
             If Vertical Then Host.Width = size Else Host.Height = size
         End Sub
 
+        ''' <summary>A resize of an open panel ends a sizing: the manager tells its listeners.</summary>
+        Protected Overrides Sub OnResize(e As EventArgs)
+            MyBase.OnResize(e)
+            If _expanded AndAlso DockManager IsNot Nothing Then DockManager.OnEndSizing(Me)
+        End Sub
+
         Friend Property Extent As Integer
             Get
                 Return _extent
@@ -235,6 +241,12 @@ Namespace DevExpress.XtraBars.Docking
         Public ReadOnly Property AutoHideContainers As New AutoHideContainerCollection()
         Public ReadOnly Property DockingOptions As New DockingOptions()
         Public ReadOnly Property TopZIndexControls As New Specialized.StringCollection()
+
+        Public Event EndSizing(sender As Object, e As EndSizingEventArgs)
+
+        Friend Sub OnEndSizing(panel As DockPanel)
+            RaiseEvent EndSizing(Me, New EndSizingEventArgs(panel))
+        End Sub
 
         ''' <summary>The dock panels on the form (and in the auto-hide strips).</summary>
         Private Function Panels() As List(Of DockPanel)
