@@ -8,10 +8,19 @@ if ! dotnet build PersonalInformation.sln -nologo -v q; then
     echo "0 passed, 1 failed"
     exit 1
 fi
-runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+# The runner is copied beside the tests, so that the program's start-up path (where it finds its
+# UserData templates) is the tests' folder.
+out=tests/bin/Debug/net48
+cp "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/* "$out"/
 results=tests/bin/results.xml
 rm -f "$results"
-xvfb-run -a mono "$runner" tests/bin/Debug/net48/Tests.dll -noshadow -xml "$results"
+# The tests keep their user data in a folder of their own, and start the online registration
+# stand-in with a data folder of their own.
+export HOME="$(mktemp -d)"
+export CLIENTS_WEBSERVICE_DIR="$HOME/ClientsWebService"
+bash stubs/ClientsWebService/start.sh 8732 || echo "The online registration stand-in did not start." >&2
+xvfb-run -a mono "$out/xunit.console.exe" "$out/Tests.dll" -noshadow -xml "$results"
+[ -f "$CLIENTS_WEBSERVICE_DIR/pid" ] && kill "$(cat "$CLIENTS_WEBSERVICE_DIR/pid")" 2>/dev/null
 python3 - "$results" <<'PY'
 import sys, xml.etree.ElementTree as ET
 try:

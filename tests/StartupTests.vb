@@ -1,0 +1,139 @@
+Imports System.IO
+Imports DataDictionary
+Imports UserInterface
+Imports UserInterface.PimCommon
+Imports UserInterface.UserStorage
+Imports Xunit
+
+' The program keeps its state in shared objects (the application, the security settings), so the
+' tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>Runs the program's own start-up handler, as the application framework does.</summary>
+Friend Module Program
+
+    Friend ReadOnly Property Application As UserInterface.My.MyApplication
+        Get
+            Return UserInterface.My.MyProject.Application
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Raises Startup, as a new run of the program would (the security settings are read afresh); a
+    ''' fresh install first empties the user's data folder. Returns whether the start was cancelled.
+    ''' </summary>
+    Friend Function Start(Optional ByVal freshInstall As Boolean = False) As Boolean
+        If freshInstall Then
+            Dim machineSettings As String = Path.Combine(UserUtil.GetAllUsersApplicationDataFolder, "Ipl", "Settings.xml")
+            If File.Exists(machineSettings) Then File.Delete(machineSettings)
+            If Directory.Exists(UserUtil.DefaultUserStoreFolder) Then Directory.Delete(UserUtil.DefaultUserStoreFolder, True)
+        End If
+        GetType(SecurityInfo).GetField("m_Instance", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, Nothing)
+        Dim e As New Microsoft.VisualBasic.ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)(New String() {}))
+        GetType(UserInterface.My.MyApplication).GetMethod("MyApplication_Startup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Application, New Object() {Application, e})
+        Return e.Cancel
+    End Function
+
+    Friend ReadOnly Property Security As SecurityData.SecuritySettingsRow
+        Get
+            Return SecurityInfo.Instance.SettingsRow
+        End Get
+    End Property
+
+End Module
+
+Public Class StartupTests
+
+    <Fact>
+    Public Sub FirstStartSetsTheDemoDates_AndAnExpiredDemoStopsTheStart()
+        Assert.False(Program.Start(True))
+        Assert.True(Program.Application._isFirstRun)
+        Assert.True(Program.Application.IsDemo)
+        Assert.Equal(Today, Security.RegisteredFromDate)
+        Assert.Equal(Today.AddDays(30), Security.RegisteredToDate)
+
+        ' The next start is no longer the first one.
+        Assert.False(Program.Start())
+        Assert.False(Program.Application._isFirstRun)
+
+        ' Once the demo has run out, the licence dialog shows; it only closes with Cancel.
+        Security.RegisteredToDate = Today
+        SecurityInfo.Instance.Save()
+        Dim shown As Boolean = False
+        Dim closeDialog As EventHandler = Sub()
+                                              For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms
+                                                  If TypeOf f Is frmLicenseActivation Then shown = True : f.Close() : Exit For
+                                              Next
+                                          End Sub
+        AddHandler System.Windows.Forms.Application.Idle, closeDialog
+        Try
+            Assert.True(Program.Start())
+        Finally
+            RemoveHandler System.Windows.Forms.Application.Idle, closeDialog
+        End Try
+        Assert.True(shown)
+
+        Security.RegisteredToDate = Today.AddDays(30)
+        SecurityInfo.Instance.Save()
+    End Sub
+
+    <Fact>
+    Public Sub UserData_IsSavedAndRestoredForTheUser()
+        Program.Start()
+        Dim settings As New UserData
+        settings.FontSize = 11.5F
+        settings.SkinName = "Caramel"
+        settings.LogOutDelay = 7
+        Using layout As New MemoryStream(New Byte() {1, 2, 3})
+            settings.SaveLayout(FORMLAYOUT, layout)
+        End Using
+        settings.Save()
+
+        Dim restored As New UserData
+        Assert.Equal(11.5F, restored.FontSize)
+        Assert.Equal("Caramel", restored.SkinName)
+        Assert.Equal(7, restored.LogOutDelay)
+        Assert.Equal(New Byte() {1, 2, 3}, restored.GetLayout(FORMLAYOUT).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub SecurityInfo_IsSavedEncryptedAndReadBack()
+        Program.Start()
+        Security.UserName = "Ann|Smith"
+        SecurityInfo.Instance.Save()
+
+        Dim file As String = Program.Application.GetUserData().UserDataFile(Storage.StorageName.Security)
+        Assert.DoesNotContain("Ann|Smith", IO.File.ReadAllText(file))
+        Dim doc As Xml.XmlDocument = Storage.GetXMLDocument(Storage.StorageName.Security)
+        Framework.ELNEDORServices.XMLEncryptDecrypt(doc, Framework.ELNEDORServices.CryptoAction.Decrypt)
+        Dim stored As New SecurityData
+        stored.ReadXml(New Xml.XmlTextReader(New StringReader(doc.OuterXml)))
+        Assert.Equal("Ann|Smith", stored.SecuritySettings(0).UserName)
+    End Sub
+
+    <Fact>
+    Public Sub Templates_AreSetUpInAnEmptyFolder()
+        Program.Start()
+        Dim settings As UserData = Program.Application.GetUserData()
+        Dim live As String = settings.LiveDataPath
+        Dim backup As String = settings.BackupDataPath
+        Dim empty As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N"))
+        Try
+            settings.LiveDataPath = empty
+            settings.BackupDataPath = empty & " Backup"
+            Storage.InitializeUsersDataFiles()
+            Assert.True(File.Exists(Path.Combine(empty, "userData.xml")))
+            Assert.True(File.Exists(Path.Combine(empty, "BinarySettings.xml")))
+            Assert.True(Directory.Exists(settings.BinaryFolder))
+            Assert.True(Directory.Exists(settings.BackupDataPath))
+
+            ' The PIM store may not go missing while the security file stays.
+            File.Delete(Path.Combine(empty, "userData.xml"))
+            Assert.Throws(Of Exception)(Sub() Storage.InitializeUsersDataFiles())
+        Finally
+            settings.LiveDataPath = live
+            settings.BackupDataPath = backup
+        End Try
+    End Sub
+
+End Class
