@@ -313,7 +313,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Normal")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Maximized")>  _
         Public Property UserWindowState() As Global.System.Windows.Forms.FormWindowState
             Get
                 Return CType(Me("UserWindowState"),Global.System.Windows.Forms.FormWindowState)
