@@ -19,7 +19,7 @@ rm -f "$results"
 export HOME="$(mktemp -d)"
 export CLIENTS_WEBSERVICE_DIR="$HOME/ClientsWebService"
 bash stubs/ClientsWebService/start.sh 8732 || echo "The online registration stand-in did not start." >&2
-xvfb-run -a mono "$out/xunit.console.exe" "$out/Tests.dll" -noshadow -xml "$results"
+xvfb-run -a mono "$out/xunit.console.exe" "$out/Tests.dll" -noshadow -xml "$results" ${XUNIT_ARGS:-}
 [ -f "$CLIENTS_WEBSERVICE_DIR/pid" ] && kill "$(cat "$CLIENTS_WEBSERVICE_DIR/pid")" 2>/dev/null
 python3 - "$results" <<'PY'
 import sys, xml.etree.ElementTree as ET

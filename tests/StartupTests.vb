@@ -34,6 +34,40 @@ Friend Module Program
         Return e.Cancel
     End Function
 
+    ''' <summary>Opens the main window, as the application framework does after Startup.</summary>
+    Friend Function ShowMainWindow() As frmMain
+        Dim main As New frmMain
+        Application.SetMainForm(main)
+        main.Show()
+        System.Windows.Forms.Application.DoEvents()
+        Return main
+    End Function
+
+    ''' <summary>The screen in the main window's content panel.</summary>
+    Friend Function Panel(Of T As Control)(ByVal main As frmMain) As T
+        Return main.SplitContainerControl1.Panel2.Controls.OfType(Of T)().Single
+    End Function
+
+    ''' <summary>
+    ''' Does something that opens dialogs (message boxes, confirmations), closing each one as it
+    ''' shows; returns their titles.
+    ''' </summary>
+    Friend Function WithDialogs(ByVal action As Action) As List(Of String)
+        Dim titles As New List(Of String)
+        Dim closer As EventHandler = Sub()
+                                         For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms
+                                             If f.Modal Then titles.Add(f.Text) : f.Close() : Exit For
+                                         Next
+                                     End Sub
+        AddHandler System.Windows.Forms.Application.Idle, closer
+        Try
+            action()
+        Finally
+            RemoveHandler System.Windows.Forms.Application.Idle, closer
+        End Try
+        Return titles
+    End Function
+
     Friend ReadOnly Property Security As SecurityData.SecuritySettingsRow
         Get
             Return SecurityInfo.Instance.SettingsRow

@@ -175,6 +175,7 @@ Partial Public Class NewUserWizard
 
             .AcceptChanges()
         End With
+        PimCommon.SecurityInfo.Instance.Save()
 
         UserLocalSettings = My.Application.GetUserData()
         UserLocalSettings.AutoStart = chkAutoStart.Checked
@@ -230,6 +231,7 @@ Partial Public Class NewUserWizard
 
             Catch ex As Exception
                 Framework.ELNEDORServices.WriteEvent(ex, My.Resources.RegFail_Account)
+                My.Application.SetRegistrationServerProblem(True)
                 Framework.ELNEDORServices.MessageBox(My.Resources.RegFail_Account, My.Resources.Licensing_RegFail, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End Try
         End If

@@ -256,41 +256,40 @@ Partial Class frmMain
         '
         'bnExit
         '
-        Me.bnExit.Caption = "&File"
-        Me.bnExit.Hint = "File"
+        Me.bnExit.Caption = "&Log Off"
+        Me.bnExit.Hint = "Log off"
         Me.bnExit.Id = 1
         Me.bnExit.Name = "bnExit"
-        Me.bnExit.Tag = "^f"
+        Me.bnExit.Tag = DataDictionary.Constants.Menu_LogOff
         '
         'ExitApplicationToolStripMenuItem
         '
-        Me.ExitApplicationToolStripMenuItem.Caption = "&Refresh View"
-        Me.ExitApplicationToolStripMenuItem.Hint = "Refresh the current view"
+        Me.ExitApplicationToolStripMenuItem.Caption = "E&xit"
+        Me.ExitApplicationToolStripMenuItem.Hint = "Close the program"
         Me.ExitApplicationToolStripMenuItem.Id = 0
         Me.ExitApplicationToolStripMenuItem.Name = "ExitApplicationToolStripMenuItem"
-        Me.ExitApplicationToolStripMenuItem.Tag = "^r"
+        Me.ExitApplicationToolStripMenuItem.Tag = DataDictionary.Constants.Menu_Exit
         '
         'btnHelp
         '
         Me.btnHelp.Caption = "&Help"
         Me.btnHelp.Glyph = CType(resources.GetObject("btnHelp.Glyph"), System.Drawing.Image)
-        Me.btnHelp.Hint = "Help Documents"
+        Me.btnHelp.Hint = "Help on this screen"
         Me.btnHelp.Id = 2
         Me.btnHelp.Name = "btnHelp"
         Me.btnHelp.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
-        Me.btnHelp.Tag = "^hp"
-        Me.btnHelp.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
+        Me.btnHelp.Tag = DataDictionary.Constants.Menu_PIMHelp
         '
         'FifthButtonItem
         '
         Me.FifthButtonItem.ButtonStyle = DevExpress.XtraBars.BarButtonStyle.DropDown
-        Me.FifthButtonItem.Caption = "He&lp"
+        Me.FifthButtonItem.Caption = "&Services"
         Me.FifthButtonItem.Glyph = CType(resources.GetObject("btnHelpAbout.Glyph"), System.Drawing.Image)
-        Me.FifthButtonItem.Hint = "Information"
+        Me.FifthButtonItem.Hint = "Restricted and hidden items"
         Me.FifthButtonItem.Id = 28
         Me.FifthButtonItem.Name = "btnHelpAbout"
         Me.FifthButtonItem.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
-        Me.FifthButtonItem.Tag = "^h"
+        Me.FifthButtonItem.Tag = ""
         '
         'BarStaticItem7
         '
@@ -300,7 +299,7 @@ Partial Class frmMain
         Me.BarStaticItem7.Id = 13
         Me.BarStaticItem7.Name = "BarStaticItem7"
         Me.BarStaticItem7.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
-        Me.BarStaticItem7.Tag = "^a"
+        Me.BarStaticItem7.Tag = DataDictionary.Constants.Menu_About
         '
         'BarStaticItem9
         '
@@ -314,9 +313,9 @@ Partial Class frmMain
         'BarSubItem1
         '
         Me.BarSubItem1.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Left
-        Me.BarSubItem1.Caption = "&Go To"
+        Me.BarSubItem1.Caption = "Family &member"
         Me.BarSubItem1.Glyph = CType(resources.GetObject("BarSubItem1.Glyph"), System.Drawing.Image)
-        Me.BarSubItem1.Hint = "Go To"
+        Me.BarSubItem1.Hint = "The family member whose records are shown"
         Me.BarSubItem1.Id = 4
         Me.BarSubItem1.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnReportNavMode, True), New DevExpress.XtraBars.LinkPersistInfo(Me.BarListItem1, True)})
         Me.BarSubItem1.Name = "BarSubItem1"
@@ -325,17 +324,16 @@ Partial Class frmMain
         'btnReportNavMode
         '
         Me.btnReportNavMode.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Right
-        Me.btnReportNavMode.Caption = "Report &Navigator"
+        Me.btnReportNavMode.Caption = "&Manage family..."
         Me.btnReportNavMode.Id = 12
         Me.btnReportNavMode.Name = "btnReportNavMode"
         '
         'BarListItem1
         '
-        Me.BarListItem1.Caption = "Tip of the Day..."
+        Me.BarListItem1.Caption = "Members"
         Me.BarListItem1.Id = 11
         Me.BarListItem1.Name = "BarListItem1"
-        Me.BarListItem1.Strings.AddRange(New Object() {"Press Ctrl + N To Edit A New Note", "Press Ctrl + M To Send A New Email"})
-        '
+                '
         'ThirdButtonItem
         '
         Me.ThirdButtonItem.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Right
@@ -345,46 +343,46 @@ Partial Class frmMain
         Me.ThirdButtonItem.Id = 18
         Me.ThirdButtonItem.Name = "BarButtonOptions"
         Me.ThirdButtonItem.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
-        Me.ThirdButtonItem.Tag = "^op"
+        Me.ThirdButtonItem.Tag = DataDictionary.Constants.Menu_Calculator
         '
         'MainButtonItem
         '
         Me.MainButtonItem.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Right
-        Me.MainButtonItem.Caption = "&Employee Management"
+        Me.MainButtonItem.Caption = "&Tips"
         Me.MainButtonItem.Glyph = CType(resources.GetObject("BarButtonItem3.Glyph"), System.Drawing.Image)
-        Me.MainButtonItem.Hint = "Employee Management"
+        Me.MainButtonItem.Hint = "Tips"
         Me.MainButtonItem.Id = 16
         Me.MainButtonItem.Name = "BarButtonItem3"
-        Me.MainButtonItem.Tag = "^e"
+        Me.MainButtonItem.Tag = DataDictionary.Constants.Menu_Tips
         '
         'SixthButtonItem
         '
-        Me.SixthButtonItem.Caption = "Se&curity"
+        Me.SixthButtonItem.Caption = "Tutorial &Videos"
         Me.SixthButtonItem.Glyph = CType(resources.GetObject("HelpAboutToolStripMenuItem.Glyph"), System.Drawing.Image)
         Me.SixthButtonItem.Id = 36
         Me.SixthButtonItem.Name = "HelpAboutToolStripMenuItem"
         Me.SixthButtonItem.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
-        Me.SixthButtonItem.Tag = "^s"
+        Me.SixthButtonItem.Tag = DataDictionary.Constants.Menu_Tutorial
         '
         'BarButtonItem4
         '
         Me.BarButtonItem4.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Right
-        Me.BarButtonItem4.Caption = "&Quick Edit Contacts"
+        Me.BarButtonItem4.Caption = "&Web Site"
         Me.BarButtonItem4.Glyph = CType(resources.GetObject("BarButtonItem4.Glyph"), System.Drawing.Image)
-        Me.BarButtonItem4.Hint = "Quick Edit Suppliers"
+        Me.BarButtonItem4.Hint = "Our web site"
         Me.BarButtonItem4.Id = 3
         Me.BarButtonItem4.Name = "BarButtonItem4"
-        Me.BarButtonItem4.Tag = "^k"
+        Me.BarButtonItem4.Tag = DataDictionary.Constants.Menu_Web
         '
         'SecondButtonItem
         '
-        Me.SecondButtonItem.Caption = ""
+        Me.SecondButtonItem.Caption = "&Print"
         Me.SecondButtonItem.Glyph = CType(resources.GetObject("SecondButtonItem.Glyph"), System.Drawing.Image)
-        Me.SecondButtonItem.Hint = ""
+        Me.SecondButtonItem.Hint = "Print preview of this screen"
         Me.SecondButtonItem.Id = 17
         Me.SecondButtonItem.Name = "SecondButtonItem"
         Me.SecondButtonItem.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
-        Me.SecondButtonItem.Tag = ""
+        Me.SecondButtonItem.Tag = DataDictionary.Constants.Menu_PrintScreen
         '
         'BarDockControlTop
         '
