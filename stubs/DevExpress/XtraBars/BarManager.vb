@@ -138,6 +138,8 @@ Namespace DevExpress.XtraBars
                 Appearance.ApplyTo(_strip)
                 Dim target As BarDockControl = DockControl()
                 If target IsNot Nothing Then target.AddBar(_strip)
+                Dim form As Form = TryCast(Manager.Form, Form)
+                If isMainMenu AndAlso form IsNot Nothing Then form.MainMenuStrip = CType(_strip, MenuStrip)
             End If
             _strip.SuspendLayout()
             _strip.Items.Clear()
@@ -247,6 +249,10 @@ Namespace DevExpress.XtraBars
     ''' <summary>The area at an edge of a form where bars are docked; its height follows the bars in it.</summary>
     Public Class BarDockControl
         Inherits Panel
+
+        Public Sub New()
+            Size = Size.Empty
+        End Sub
 
         Friend Overridable Sub AddBar(strip As ToolStrip)
             Controls.Add(strip)

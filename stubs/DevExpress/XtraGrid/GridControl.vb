@@ -3,7 +3,6 @@
 ' master-detail levels a grid is set up with.
 Imports System.ComponentModel
 Imports System.Drawing
-Imports System.Drawing.Printing
 Imports System.Windows.Forms
 Imports DevExpress.Data
 Imports DevExpress.XtraEditors.Repository
@@ -158,36 +157,31 @@ Namespace DevExpress.XtraGrid
             Dim view As ColumnView = TryCast(_mainView, ColumnView)
             If view Is Nothing Then Return
             Dim columns As List(Of GridColumn) = view.ShownColumns()
-            Dim row As Integer = 0
-            Using document As New PrintDocument()
-                AddHandler document.BeginPrint, Sub() row = 0
-                AddHandler document.PrintPage,
-                    Sub(s, e)
-                        Dim area As Rectangle = e.MarginBounds
-                        Dim width As Integer = area.Width \ Math.Max(1, columns.Count)
-                        Dim lineHeight As Integer = CInt(Font.GetHeight(e.Graphics)) + 4
-                        Dim y As Integer = area.Top
-                        Using bold As New Font(Font, FontStyle.Bold)
-                            For i As Integer = 0 To columns.Count - 1
-                                e.Graphics.DrawString(columns(i).Caption, bold, Brushes.Black, New RectangleF(area.Left + i * width, y, width, lineHeight))
-                            Next
-                        End Using
+            Dim firstRows As New List(Of Integer) From {0}
+            XtraPrinting.PagePreview.Show(FindForm(), "Print Preview",
+                Function(g, area, page, index)
+                    Dim width As Single = CSng(area.Width / Math.Max(1, columns.Count))
+                    Dim lineHeight As Single = Font.GetHeight(g) + 4
+                    Dim y As Single = area.Top
+                    Using bold As New Font(Font, FontStyle.Bold)
+                        For i As Integer = 0 To columns.Count - 1
+                            g.DrawString(columns(i).Caption, bold, Brushes.Black, New RectangleF(area.Left + i * width, y, width, lineHeight))
+                        Next
+                    End Using
+                    y += lineHeight
+                    g.DrawLine(Pens.Black, area.Left, y, area.Right, y)
+                    Dim row As Integer = firstRows(index)
+                    While row < view.RowCount AndAlso y + lineHeight <= area.Bottom
+                        For i As Integer = 0 To columns.Count - 1
+                            Dim text As String = columns(i).DisplayFormat.Format(view.GetRowCellValue(row, columns(i).FieldName))
+                            g.DrawString(text, Font, Brushes.Black, New RectangleF(area.Left + i * width, y, width, lineHeight))
+                        Next
                         y += lineHeight
-                        e.Graphics.DrawLine(Pens.Black, area.Left, y, area.Right, y)
-                        While row < view.RowCount AndAlso y + lineHeight <= area.Bottom
-                            For i As Integer = 0 To columns.Count - 1
-                                Dim text As String = columns(i).DisplayFormat.Format(view.GetRowCellValue(row, columns(i).FieldName))
-                                e.Graphics.DrawString(text, Font, Brushes.Black, New RectangleF(area.Left + i * width, y, width, lineHeight))
-                            Next
-                            y += lineHeight
-                            row += 1
-                        End While
-                        e.HasMorePages = row < view.RowCount
-                    End Sub
-                Using preview As New PrintPreviewDialog With {.Document = document, .Width = 800, .Height = 600}
-                    preview.ShowDialog(FindForm())
-                End Using
-            End Using
+                        row += 1
+                    End While
+                    If index + 1 < firstRows.Count Then firstRows(index + 1) = row Else firstRows.Add(row)
+                    Return row < view.RowCount
+                End Function)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

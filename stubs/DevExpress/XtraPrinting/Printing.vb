@@ -117,43 +117,88 @@ Namespace DevExpress.XtraPrinting
 
         Public ReadOnly Property Graph As New BrickGraphics()
 
-        ''' <summary>Prints the bricks: header and footer bricks on every page, detail bricks down the pages.</summary>
+        ''' <summary>Shows the bricks on pages: header and footer bricks on every page, detail bricks down the pages.</summary>
         Friend Sub ShowPreview(owner As IWin32Window)
-            Dim page As Integer = 0, pageCount As Integer = 1
-            Using document As New PrintDocument()
-                AddHandler document.BeginPrint, Sub() page = 0
-                AddHandler document.PrintPage,
-                    Sub(s, e)
-                        page += 1
-                        Dim area As Rectangle = e.MarginBounds
-                        Dim detail As List(Of TextBrick) = Graph.Bricks.Where(Function(b) b.Modifier = BrickModifier.Detail OrElse b.Modifier = BrickModifier.None).ToList()
-                        pageCount = Math.Max(1, CInt(Math.Ceiling(detail.Select(Function(b) b.Rect.Bottom).DefaultIfEmpty(0).Max() / area.Height)))
-                        For Each b As TextBrick In Graph.Bricks
-                            Dim r As RectangleF = b.Rect
-                            Select Case b.Modifier
-                                Case BrickModifier.MarginalHeader : r.Y += e.PageBounds.Top + 20
-                                Case BrickModifier.MarginalFooter : r.Y += area.Bottom + 10
-                                Case Else
-                                    r.Y += area.Top - (page - 1) * area.Height
-                                    If r.Bottom < area.Top OrElse r.Top > area.Bottom Then Continue For
-                            End Select
-                            r.X += area.Left
-                            Dim text As String = b.TextFor(page, pageCount)
-                            If b.AutoWidth OrElse r.Width <= 0 Then r.Width = area.Width
-                            Using format As New StringFormat(b.Format.Value)
-                                If b.Alignment = BrickAlignment.Far Then format.Alignment = StringAlignment.Far
-                                If b.Alignment = BrickAlignment.Center Then format.Alignment = StringAlignment.Center
-                                Using brush As New SolidBrush(b.ForeColor)
-                                    e.Graphics.DrawString(text, b.Font, brush, r, format)
-                                End Using
-                            End Using
-                        Next
-                        e.HasMorePages = page < pageCount
-                    End Sub
-                Using preview As New PrintPreviewDialog With {.Document = document, .Width = 800, .Height = 600}
-                    preview.ShowDialog(owner)
+            PagePreview.Show(owner, "Print Preview", AddressOf DrawPage)
+        End Sub
+
+        Private Function DrawPage(g As Graphics, area As Rectangle, page As Rectangle, index As Integer) As Boolean
+            Dim detail As List(Of TextBrick) = Graph.Bricks.Where(Function(b) b.Modifier = BrickModifier.Detail OrElse b.Modifier = BrickModifier.None).ToList()
+            Dim pageCount As Integer = Math.Max(1, CInt(Math.Ceiling(detail.Select(Function(b) b.Rect.Bottom).DefaultIfEmpty(0).Max() / area.Height)))
+            For Each b As TextBrick In Graph.Bricks
+                Dim r As RectangleF = b.Rect
+                Select Case b.Modifier
+                    Case BrickModifier.MarginalHeader : r.Y += page.Top + 20
+                    Case BrickModifier.MarginalFooter : r.Y += area.Bottom + 10
+                    Case Else
+                        r.Y += area.Top - index * area.Height
+                        If r.Bottom < area.Top OrElse r.Top > area.Bottom Then Continue For
+                End Select
+                r.X += area.Left
+                If b.AutoWidth OrElse r.Width <= 0 Then r.Width = area.Width
+                If b.Modifier = BrickModifier.Detail OrElse b.Modifier = BrickModifier.None Then g.SetClip(area) Else g.ResetClip()
+                Using format As New StringFormat(b.Format.Value)
+                    If b.Alignment = BrickAlignment.Far Then format.Alignment = StringAlignment.Far
+                    If b.Alignment = BrickAlignment.Center Then format.Alignment = StringAlignment.Center
+                    Using brush As New SolidBrush(b.ForeColor)
+                        g.DrawString(b.TextFor(index + 1, pageCount), b.Font, brush, r, format)
+                    End Using
                 End Using
+            Next
+            Return index + 1 < pageCount
+        End Function
+    End Class
+
+    ''' <summary>
+    ''' A print preview: the pages are drawn as pictures (so no printer is needed to look at them);
+    ''' Print sends the same drawing to a printer.
+    ''' </summary>
+    Friend NotInheritable Class PagePreview
+        ''' <summary>Draws one page (graphics, margin bounds, page bounds, page index); returns whether more pages follow.</summary>
+        Friend Delegate Function PageDrawer(g As Graphics, area As Rectangle, page As Rectangle, index As Integer) As Boolean
+
+        Private Sub New()
+        End Sub
+
+        Friend Shared Sub Show(owner As IWin32Window, title As String, draw As PageDrawer)
+            Dim pageBounds As New Rectangle(0, 0, 850, 1100)
+            Dim area As New Rectangle(100, 100, 650, 900)
+            Dim pages As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True, .FlowDirection = FlowDirection.TopDown, .WrapContents = False, .BackColor = Color.Gray}
+            Dim more As Boolean = True
+            While more AndAlso pages.Controls.Count < 500
+                Dim bmp As New Bitmap(pageBounds.Width, pageBounds.Height)
+                bmp.SetResolution(100, 100)
+                Using g As Graphics = Graphics.FromImage(bmp)
+                    g.Clear(Color.White)
+                    more = draw(g, area, pageBounds, pages.Controls.Count)
+                End Using
+                pages.Controls.Add(New PictureBox With {.Image = bmp, .Size = bmp.Size, .Margin = New Padding(10)})
+            End While
+            Using form As New Form With {.Text = title, .Size = New Size(920, 720), .StartPosition = FormStartPosition.CenterParent, .ShowInTaskbar = False}
+                Dim tools As New ToolStrip With {.GripStyle = ToolStripGripStyle.Hidden}
+                tools.Items.Add("&Print...", Nothing, Sub() Print(form, draw))
+                tools.Items.Add("&Close", Nothing, Sub() form.Close())
+                form.Controls.Add(pages)
+                form.Controls.Add(tools)
+                form.ShowDialog(owner)
             End Using
+        End Sub
+
+        Private Shared Sub Print(owner As Form, draw As PageDrawer)
+            Try
+                Using document As New PrintDocument(), dialog As New PrintDialog()
+                    Dim index As Integer = 0
+                    AddHandler document.BeginPrint, Sub() index = 0
+                    AddHandler document.PrintPage, Sub(s, e)
+                                                       e.HasMorePages = draw(e.Graphics, e.MarginBounds, e.PageBounds, index)
+                                                       index += 1
+                                                   End Sub
+                    dialog.Document = document
+                    If dialog.ShowDialog(owner) = DialogResult.OK Then document.Print()
+                End Using
+            Catch ex As Exception
+                MessageBox.Show(owner, ex.Message, owner.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            End Try
         End Sub
     End Class
 

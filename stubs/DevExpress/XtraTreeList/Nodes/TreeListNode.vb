@@ -31,7 +31,7 @@ Namespace DevExpress.XtraTreeList.Nodes
                 Return IsSelected
             End Get
             Set(value As Boolean)
-                If value Then _tree.SelectedNode = Me
+                If value Then _tree.FocusedNode = Me
             End Set
         End Property
 

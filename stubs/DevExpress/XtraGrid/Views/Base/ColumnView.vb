@@ -102,6 +102,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private _lastRow As Integer = Integer.MinValue
         Private _refreshPending As Boolean
         Private _editor As Control
+        Private _building As Boolean
 
         Public Event CellValueChanged(sender As Object, e As CellValueChangedEventArgs)
         Public Event CellValueChanging(sender As Object, e As CellValueChangedEventArgs)
@@ -161,6 +162,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Sub
 
         Private Sub NoteFocusedRow()
+            If _building Then Return
             Dim row As Integer = FocusedRowHandle
             If row = _lastRow Then Return
             Dim previous As Integer = _lastRow
@@ -200,6 +202,7 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Private Sub BuildColumns()
             If _table Is Nothing Then Return
+            _building = True
             _table.Columns.Clear()
             For Each c As GridColumn In ShownColumns()
                 Dim column As New DataGridViewTextBoxColumn With {.DataPropertyName = c.FieldName, .HeaderText = c.Caption, .Name = c.FieldName,
@@ -209,6 +212,8 @@ Namespace DevExpress.XtraGrid.Views.Base
                 If c.OptionsColumn.FixedWidth Then column.Resizable = DataGridViewTriState.False
                 _table.Columns.Add(column)
             Next
+            _building = False
+            NoteFocusedRow()
         End Sub
 
         Friend Sub BestFit(column As GridColumn)
