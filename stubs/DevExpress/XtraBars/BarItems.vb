@@ -53,7 +53,7 @@ Namespace DevExpress.XtraBars
             For Each info As LinkPersistInfo In links
                 If info.Item Is Nothing OrElse Not info.Visible Then Continue For
                 If info.BeginGroup AndAlso target.Count > 0 Then target.Add(New ToolStripSeparator())
-                For Each link As ToolStripItem In info.Item.CreateLinks(place, info.PaintStyle)
+                For Each link As ToolStripItem In info.Item.CreateLinks(place)
                     target.Add(link)
                 Next
             Next
@@ -127,9 +127,8 @@ Namespace DevExpress.XtraBars
         End Property
 
         ''' <summary>The entries that show this item at one place (one for most items).</summary>
-        Friend Overridable Function CreateLinks(place As LinkPlace, paintStyle As BarItemPaintStyle?) As IEnumerable(Of ToolStripItem)
+        Friend Overridable Function CreateLinks(place As LinkPlace) As IEnumerable(Of ToolStripItem)
             Dim link As ToolStripItem = CreateLink(place)
-            link.Tag = If(paintStyle, Me.PaintStyle)
             AddHandler link.Click, Sub() PerformClick(link)
             _links.Add(link)
             UpdateLink(link)
@@ -245,8 +244,8 @@ Namespace DevExpress.XtraBars
 
         Public ReadOnly Property Strings As New ListItemStrings()
 
-        Friend Overrides Function CreateLinks(place As LinkPlace, paintStyle As BarItemPaintStyle?) As IEnumerable(Of ToolStripItem)
-            If place <> LinkPlace.DropDown Then Return MyBase.CreateLinks(place, paintStyle)
+        Friend Overrides Function CreateLinks(place As LinkPlace) As IEnumerable(Of ToolStripItem)
+            If place <> LinkPlace.DropDown Then Return MyBase.CreateLinks(place)
             Return StringLinks()
         End Function
 

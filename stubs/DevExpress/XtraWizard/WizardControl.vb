@@ -99,6 +99,7 @@ Namespace DevExpress.XtraWizard
 
         Protected Overrides Sub InsertItem(index As Integer, item As BaseWizardPage)
             MyBase.InsertItem(index, item)
+            If Not _owner.Controls.Contains(item) Then _owner.Controls.Add(item)
             _owner.ShowPage()
         End Sub
     End Class
@@ -145,6 +146,12 @@ Namespace DevExpress.XtraWizard
                 ShowPage()
             End Set
         End Property
+
+        Protected Overrides Sub OnControlAdded(e As ControlEventArgs)
+            MyBase.OnControlAdded(e)
+            ' A page fills what the title and the buttons leave: it must come first in docking order.
+            If TypeOf e.Control Is BaseWizardPage Then Controls.SetChildIndex(e.Control, 0)
+        End Sub
 
         Private Sub [GoTo](direction As Integer)
             Dim e As New WizardCommandButtonClickEventArgs(_selectedPage)

@@ -91,7 +91,7 @@ Namespace DevExpress.XtraBars.Docking
 
         Public Overrides Property Text As String
             Get
-                Return _caption.Text
+                Return MyBase.Text
             End Get
             Set(value As String)
                 _caption.Text = "  " & value

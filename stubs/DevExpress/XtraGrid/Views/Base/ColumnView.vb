@@ -140,15 +140,27 @@ Namespace DevExpress.XtraGrid.Views.Base
                 AddHandler _table.HandleCreated, Sub() RefreshColumns()
                 AttachTable(_table)
             End If
+            ShowSettings(_table)
+            _building = True
             _table.DataSource = grid.DataSource
             If Columns.Count = 0 AndAlso grid.DataSource IsNot Nothing Then PopulateColumns(grid.DataSource)
             BuildColumns()
-            NoteFocusedRow()
         End Sub
 
         ''' <summary>Lets a derived view hook the events of the grid it draws into.</summary>
         Protected Overridable Sub AttachTable(table As DataGridView)
         End Sub
+
+        ''' <summary>Lets a derived view show its appearance and options on the grid it draws into.</summary>
+        Protected Overridable Sub ShowSettings(table As DataGridView)
+        End Sub
+
+        ''' <summary>Whether the grid's columns are being made afresh.</summary>
+        Protected ReadOnly Property Building As Boolean
+            Get
+                Return _building
+            End Get
+        End Property
 
         Private Sub WatchEditor(editor As Control)
             If _editor IsNot Nothing Then RemoveHandler _editor.TextChanged, AddressOf EditorTextChanged

@@ -139,8 +139,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Property
 
         Protected Overrides Sub AttachTable(table As DataGridView)
-            AddHandler table.ColumnWidthChanged, Sub() RaiseEvent Layout(Me, EventArgs.Empty)
-            AddHandler table.ColumnDisplayIndexChanged, Sub() RaiseEvent Layout(Me, EventArgs.Empty)
+            AddHandler table.ColumnWidthChanged, Sub() If Not Building Then RaiseEvent Layout(Me, EventArgs.Empty)
+            AddHandler table.ColumnDisplayIndexChanged, Sub() If Not Building Then RaiseEvent Layout(Me, EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub ShowSettings(table As DataGridView)
             Appearance.Row.ApplyTo(table.DefaultCellStyle)
             Appearance.OddRow.ApplyTo(table.AlternatingRowsDefaultCellStyle)
             Appearance.HeaderPanel.ApplyTo(table.ColumnHeadersDefaultCellStyle)
