@@ -102,6 +102,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private _lastRow As Integer = Integer.MinValue
         Private _refreshPending As Boolean
         Private _editor As Control
+        Private _building As Boolean
 
         Public Event CellValueChanged(sender As Object, e As CellValueChangedEventArgs)
         Public Event CellValueChanging(sender As Object, e As CellValueChangedEventArgs)
@@ -139,15 +140,27 @@ Namespace DevExpress.XtraGrid.Views.Base
                 AddHandler _table.HandleCreated, Sub() RefreshColumns()
                 AttachTable(_table)
             End If
+            ShowSettings(_table)
+            _building = True
             _table.DataSource = grid.DataSource
             If Columns.Count = 0 AndAlso grid.DataSource IsNot Nothing Then PopulateColumns(grid.DataSource)
             BuildColumns()
-            NoteFocusedRow()
         End Sub
 
         ''' <summary>Lets a derived view hook the events of the grid it draws into.</summary>
         Protected Overridable Sub AttachTable(table As DataGridView)
         End Sub
+
+        ''' <summary>Lets a derived view show its appearance and options on the grid it draws into.</summary>
+        Protected Overridable Sub ShowSettings(table As DataGridView)
+        End Sub
+
+        ''' <summary>Whether the grid's columns are being made afresh.</summary>
+        Protected ReadOnly Property Building As Boolean
+            Get
+                Return _building
+            End Get
+        End Property
 
         Private Sub WatchEditor(editor As Control)
             If _editor IsNot Nothing Then RemoveHandler _editor.TextChanged, AddressOf EditorTextChanged
@@ -161,6 +174,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Sub
 
         Private Sub NoteFocusedRow()
+            If _building Then Return
             Dim row As Integer = FocusedRowHandle
             If row = _lastRow Then Return
             Dim previous As Integer = _lastRow
@@ -200,6 +214,7 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Private Sub BuildColumns()
             If _table Is Nothing Then Return
+            _building = True
             _table.Columns.Clear()
             For Each c As GridColumn In ShownColumns()
                 Dim column As New DataGridViewTextBoxColumn With {.DataPropertyName = c.FieldName, .HeaderText = c.Caption, .Name = c.FieldName,
@@ -209,6 +224,8 @@ Namespace DevExpress.XtraGrid.Views.Base
                 If c.OptionsColumn.FixedWidth Then column.Resizable = DataGridViewTriState.False
                 _table.Columns.Add(column)
             Next
+            _building = False
+            NoteFocusedRow()
         End Sub
 
         Friend Sub BestFit(column As GridColumn)
