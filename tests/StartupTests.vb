@@ -68,6 +68,38 @@ Friend Module Program
         Return titles
     End Function
 
+    ''' <summary>
+    ''' Starts the program with an account whose password is "Secret#2026", opens the main window and
+    ''' logs in.
+    ''' </summary>
+    Friend Function LoggedInMainWindow() As frmMain
+        Start(True)
+        Security.UserName = "Ann|Smith"
+        Security.Password = "Secret#2026"
+        SecurityInfo.Instance.Save()
+        Start()
+        Dim main As frmMain = ShowMainWindow()
+        Dim login As LoginScreen = Panel(Of LoginScreen)(main)
+        login.txtPassword.Text = "Secret#2026"
+        WithDialogs(Sub() login.btnLogin.PerformClick())
+        Return main
+    End Function
+
+    ''' <summary>Clicks an entry of the main window's menu, found by its caption.</summary>
+    Friend Sub ClickMenu(ByVal main As frmMain, ByVal caption As String)
+        Dim items As New Stack(Of ToolStripItem)(main.MainMenuStrip.Items.Cast(Of ToolStripItem))
+        While items.Count > 0
+            Dim item As ToolStripItem = items.Pop
+            If item.Text = caption Then item.PerformClick() : Return
+            If TypeOf item Is ToolStripDropDownItem Then
+                For Each child As ToolStripItem In CType(item, ToolStripDropDownItem).DropDownItems
+                    items.Push(child)
+                Next
+            End If
+        End While
+        Throw New ArgumentException("No menu entry " & caption)
+    End Sub
+
     Friend ReadOnly Property Security As SecurityData.SecuritySettingsRow
         Get
             Return SecurityInfo.Instance.SettingsRow

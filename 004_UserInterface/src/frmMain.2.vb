@@ -224,7 +224,7 @@ Partial Public Class frmMain
 #End Region
 
     Private Sub SetMainMenuEnabled(ByVal Enable As Boolean)
-        BarStaticItem9.Enabled = Enable
+        bnExit.Enabled = Enable
 
     End Sub
     Private Sub SetSecondaryMenuEnabled(e As Boolean)

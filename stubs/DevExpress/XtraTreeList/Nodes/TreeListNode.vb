@@ -71,6 +71,9 @@ Namespace DevExpress.XtraTreeList.Nodes
             Dim column As Columns.TreeListColumn = _tree.Columns.ColumnByFieldName(field)
             Dim value As Object = GetValue(field)
             Text = If(column Is Nothing, Convert.ToString(value), column.Format.Format(value))
+            ' The node's picture is the record's image index, when it has one.
+            Dim image As Object = GetValue(_tree.ImageIndexFieldName)
+            If TypeOf image Is Integer Then ImageIndex = CInt(image) : SelectedImageIndex = CInt(image)
         End Sub
     End Class
 

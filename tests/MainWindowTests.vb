@@ -1,0 +1,77 @@
+Imports DataDictionary
+Imports UserInterface
+Imports Xunit
+
+Public Class MainWindowTests
+
+    <Fact>
+    Public Sub LogOff_ShowsTheLoginScreen_AndLoggingInAgainReturns()
+        Dim main As frmMain = Program.LoggedInMainWindow()
+        Assert.Equal(LoginState.FirstLogin, main.LoggedIn)
+        Program.ClickMenu(main, "&Log Off")
+        Dim login As LoginScreen = main.Controls.OfType(Of LoginScreen).Single
+        Assert.False(main.SplitContainerControl1.Visible)
+        Assert.False(main.bnExit.Enabled)
+
+        login.txtPassword.Text = "Secret#2026"
+        Program.WithDialogs(Sub() login.btnLogin.PerformClick())
+        Assert.Equal(LoginState.ReturningLogin, main.LoggedIn)
+        Assert.Empty(main.Controls.OfType(Of LoginScreen))
+        Assert.True(main.SplitContainerControl1.Visible)
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub FamilyMembers_AreFoundByNameAndMemberOneIsTheAccountHolder()
+        Dim data As New XMLData
+        data.MyFamilyMember.Rows.Add(2, "Tom")
+        MyFamilyData.Instance.SetData(data)
+        MyFamilyData.Instance.SetDefaultName("Ann|Smith")
+        Assert.Equal("Ann Smith", MyFamilyData.Instance.GetDefaultName)
+        Assert.Equal({"Ann Smith", "Tom"}, MyFamilyData.Instance.MemberList)
+        Assert.Equal(2, MyFamilyData.Instance.FindFamilyIDByName("Tom"))
+        Assert.Equal(1, MyFamilyData.Instance.FindFamilyIDByName("Nobody"))
+        Assert.True(MyFamilyData.Instance.DoesSupportMultipleUserByPanel(PanelDisplayName.My_Contacts))
+        Assert.False(MyFamilyData.Instance.DoesSupportMultipleUserByPanel(PanelDisplayName.Nett_Worth))
+    End Sub
+
+    <Fact>
+    Public Sub ServicesList_HoldsTheRestrictedAndHiddenItems()
+        Dim data As New XMLData
+        data.SideBarRestricted.Rows.Add(CInt(InfoItemDef.My_Contacts), True)
+        data.SideBarRestricted.Rows.Add(CInt(InfoItemDef.My_Addresses), False)
+        data.SideBarHidden.Rows.Add(CInt(InfoItemDef.My_Shares), True)
+        data.SideBarHidden.Rows.Add(CInt(InfoItemDef.My_Contacts), True)
+        Dim items As Object() = New ServicesMenuHandler(data.SideBarRestricted, data.SideBarHidden).Items
+        Assert.Equal({InfoItemDef.My_Contacts, InfoItemDef.My_Shares}, items.Cast(Of ServiceMenuItem).Select(Function(i) i.Panel).ToArray)
+        Assert.Equal("My Shares", items(1).ToString)
+    End Sub
+
+    <Fact>
+    Public Sub Reminders_AreDueOnTheirDayAndOverdueAfterIt()
+        Dim today As New Date(2026, 12, 15)
+        Assert.Equal(MyReminders.ReminderState.Upcoming, MyReminders.GetState(today.AddDays(1), False, today))
+        Assert.Equal(MyReminders.ReminderState.Due, MyReminders.GetState(today.AddHours(9), False, today))
+        Assert.Equal(MyReminders.ReminderState.Overdue, MyReminders.GetState(today.AddDays(-1), False, today))
+        Assert.Equal(MyReminders.ReminderState.Completed, MyReminders.GetState(today.AddDays(-1), True, today))
+    End Sub
+
+    <Fact>
+    Public Sub MenuImage_ShowsWhetherTheItemHoldsData()
+        Dim data As New XMLData
+        Dim views As New PIMDataSet
+        Dim node As PIMDataSet.vwSideBarRow = views.vwSideBar.NewvwSideBarRow
+        node.SideBarID = 28
+        node.InformationItemDefinitionID = CInt(InfoItemDef.My_Bank_Accounts)
+        views.vwSideBar.AddvwSideBarRow(node)
+        MenuImageHandler.UpdateMenuImage(data, views, InfoItemDef.My_Bank_Accounts)
+        Assert.Equal(MenuImageHandler.EmptyImage, node("ImageIndex"))
+        Dim item As XMLData.InformationItemRow = data.InformationItem.NewInformationItemRow
+        item.InformationItemDefinitionID = CInt(InfoItemDef.My_Bank_Accounts)
+        item.FamilyMemberID = 1
+        data.InformationItem.AddInformationItemRow(item)
+        MenuImageHandler.UpdateMenuImage(data, views, InfoItemDef.My_Bank_Accounts)
+        Assert.Equal(MenuImageHandler.DataImage, node("ImageIndex"))
+    End Sub
+
+End Class
