@@ -150,14 +150,6 @@ Partial Public Class frmMain
                     SetMainMenuEnabled(True)
 
                     SelectMenuNodeItem(InfoItemDef.My_Information)
-
-                    If My.Application.GetUserData().FirstTimeRun Then
-                        ' On the first run the menus are disabled while the video tutorials are
-                        ' shown.
-                        My.Application.GetMainForm().ToggleMenuEnabled(False)
-
-                        Me.ShowVideoTutorials()
-                    End If
                 ElseIf _loginState = LoginState.ReturningLogin Then
                     UpdateLoginState(LoginState.ReturningLogin)
                 End If
@@ -178,6 +170,13 @@ Partial Public Class frmMain
                 ' This runs for every state, NotLoggedIn included.
                 SetMainMenuBarEnabled(True)
                 ShowMainMenuBar(True)
+
+                If _loginState = LoginState.FirstLogin AndAlso My.Application.GetUserData().FirstTimeRun Then
+                    ' On the first run the menus are disabled while the video tutorials are
+                    ' shown; the panel enables them again when the user is done.
+                    Me.ShowVideoTutorials()
+                    My.Application.GetMainForm().ToggleMenuEnabled(False)
+                End If
 
             Catch ex As Exception
                 ELNEDORServices.WriteEvent(ex, "")
