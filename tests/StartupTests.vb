@@ -69,8 +69,8 @@ Friend Module Program
     End Function
 
     ''' <summary>
-    ''' Starts the program with an account whose password is "Secret#2026", opens the main window and
-    ''' logs in.
+    ''' Starts the program with an account whose password is "Secret#2026" and whose first run is
+    ''' over, opens the main window and logs in.
     ''' </summary>
     Friend Function LoggedInMainWindow() As frmMain
         Start(True)
@@ -78,6 +78,7 @@ Friend Module Program
         Security.Password = "Secret#2026"
         SecurityInfo.Instance.Save()
         Start()
+        Application.GetUserData().FirstTimeRun = False
         Dim main As frmMain = ShowMainWindow()
         Dim login As LoginScreen = Panel(Of LoginScreen)(main)
         login.txtPassword.Text = "Secret#2026"

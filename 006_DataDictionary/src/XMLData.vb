@@ -1194,7 +1194,7 @@ Partial Public Class XMLData
     End Class
 
     ''' <summary>
-    ''' The diary pages.
+    ''' The diary pages: one page of text per family member and date.
     ''' </summary>
     <Global.System.Serializable()>  _
     Partial Public Class MyDiaryDataTable
@@ -1210,6 +1210,28 @@ Partial Public Class XMLData
             Me.BeginInit
             Me.InitClass
             Me.EndInit
+        End Sub
+
+        Public ReadOnly Property FamilyMemberIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me._familyMemberIDColumn
+            End Get
+        End Property
+
+        Public ReadOnly Property DiaryDateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me._diaryDateColumn
+            End Get
+        End Property
+
+        Public ReadOnly Property DiaryTextColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me._diaryTextColumn
+            End Get
+        End Property
+
+        Public Overloads Sub AddMyDiaryRow(ByVal row As MyDiaryRow)
+            Me.Rows.Add(row)
         End Sub
 
         Private Sub InitClass()
@@ -1818,6 +1840,31 @@ Partial Public Class XMLData
             MyBase.New(rb)
             Me.tableMyDiary = CType(Me.Table,MyDiaryDataTable)
         End Sub
+
+        Public WriteOnly Property FamilyMemberID() As Integer
+            Set(ByVal value As Integer)
+                Me(Me.tableMyDiary.FamilyMemberIDColumn) = value
+            End Set
+        End Property
+
+        Public WriteOnly Property DiaryDate() As Date
+            Set(ByVal value As Date)
+                Me(Me.tableMyDiary.DiaryDateColumn) = value
+            End Set
+        End Property
+
+        Public Property DiaryText() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableMyDiary.DiaryTextColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'DiaryText' in table 'MyDiary' is DBNull.", e)
+                End Try
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMyDiary.DiaryTextColumn) = value
+            End Set
+        End Property
     End Class
 
     ''' <summary>

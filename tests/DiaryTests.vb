@@ -1,0 +1,37 @@
+Imports DataDictionary
+Imports UserInterface
+Imports Xunit
+
+Public Class DiaryTests
+
+    <Fact>
+    Public Sub Pages_AreKeptPerDateAndMember_AndSurviveARestart()
+        Dim main As frmMain = Program.LoggedInMainWindow()
+        main.SelectMenuNodeItem(InfoItemDef.My_Diary)
+        Dim diary As MyDiary = Program.Panel(Of MyDiary)(main)
+        diary.TEXTEdit1.Text = "Today's page"
+        diary.DateEdit1.DateTime = Today.AddDays(1)
+        Assert.Equal("", diary.TEXTEdit1.Text)
+        diary.TEXTEdit1.Text = "Tomorrow's page"
+        diary.DateEdit1.DateTime = Today
+        Assert.Equal("Today's page", diary.TEXTEdit1.Text)
+        diary.ChangeFamilyMember(2)
+        Assert.Equal("", diary.TEXTEdit1.Text)
+        diary.ChangeFamilyMember(1)
+
+        ' A print preview shows the page.
+        Assert.Single(Program.WithDialogs(Sub() diary.PrintPreview()))
+
+        ' Closing the window saves the store; the next login finds the pages.
+        main.Close()
+        Program.Start()
+        main = Program.ShowMainWindow()
+        Dim login As LoginScreen = Program.Panel(Of LoginScreen)(main)
+        login.txtPassword.Text = "Secret#2026"
+        Program.WithDialogs(Sub() login.btnLogin.PerformClick())
+        Assert.Equal("Tomorrow's page", MyDiary.FindPage(main.XMLData, 1, Today.AddDays(1)).DiaryText)
+        Assert.Equal(2, main.XMLData.MyDiary.Rows.Count)
+        main.Dispose()
+    End Sub
+
+End Class
