@@ -59,7 +59,7 @@ Partial Public Class RegistrationWizard
 
 #Region "EventHandlers"
 
-    Private Sub ImageSelected(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
+    Private Sub ImageSelected(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles imgLogonPicture.ButtonClick
 
         Try
 
@@ -74,8 +74,8 @@ Partial Public Class RegistrationWizard
 
                     ' Both the picture and Tag are cleared, so a blank picture never keeps an
                     ' encrypted item from an earlier choice.
-                    picImage.EditValue = Nothing
-                    picImage.Tag = Nothing
+                    imgLogonPicture.EditValue = Nothing
+                    imgLogonPicture.Tag = Nothing
 
                 ElseIf Val = "File" Then
 
@@ -106,9 +106,9 @@ Partial Public Class RegistrationWizard
                                 ' next to it.
                                 Dim Val2 As SecureData.SecureItem.EncryptedItem = UserInterface.UserStorage.Storage.SaveFileSystemEncryptedImage(Image.FromFile(e1), "")
 
-                                picImage.Image = CType(Val2.GetImage, Image)
+                                imgLogonPicture.Image = CType(Val2.GetImage, Image)
 
-                                picImage.Tag = Val2
+                                imgLogonPicture.Tag = Val2
 
                             End If
                         End If
@@ -145,7 +145,7 @@ Partial Public Class RegistrationWizard
 
                     ' Creating and deleting use the same shortcut name, so the delete finds
                     ' the shortcut made here. True creates it and False removes it.
-                    s.CreateShortcut(IPLWIhost.ScriptHost.SpecialFolder.Desktop, "IPLSP Shortcut", path, "DesktopLink.exe", "Desktop shortcut")
+                    s.CreateShortcut(IPLWIhost.ScriptHost.SpecialFolder.Desktop, "IPLSP Shortcut", path, IO.Path.GetFileName(Application.ExecutablePath), "Desktop shortcut")
 
                 Else
 
@@ -164,14 +164,14 @@ Partial Public Class RegistrationWizard
 
     End Sub
 
-    Private Sub HandleOpenDataButtonPressed(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
+    Private Sub HandleOpenDataButtonPressed(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles beLiveDataFilePath.ButtonClick
 
         If e.Button.Tag IsNot Nothing AndAlso CType(e.Button.Tag, String) = "open" Then
 
             Try
 
                 ' Any error while opening the folder is dropped without being logged.
-                My.Application.OpenDataFolder(DataFolderEdit.EditValue.ToString())
+                My.Application.OpenDataFolder(beLiveDataFilePath.EditValue.ToString())
 
             Catch ex As Exception
 
@@ -183,7 +183,7 @@ Partial Public Class RegistrationWizard
 
 #Region "Store Path"
 
-    Private Sub HandleFolderButtonPressed(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
+    Private Sub HandleFolderButtonPressed(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles beLiveDataFilePath.ButtonClick
 
         Try
 
@@ -201,10 +201,10 @@ Partial Public Class RegistrationWizard
                 Case "def"
 
                     _isValidated = False
-                    OriginalStorePath = My.Application.StoreManager.LiveDataPath
+                    OriginalStorePath = My.Application.GetUserData().LiveDataPath
                     _backupPath = UserStorage.UserUtil.DefaultUserStoreFolder()
 
-                    PathEdit.Text = _backupPath
+                    beLiveDataFilePath.Text = _backupPath
 
                     ' Apply only copies when the default folder differs from the live data
                     ' path.
@@ -214,11 +214,15 @@ Partial Public Class RegistrationWizard
 
                     End If
 
+                Case "open"
+
+                    ' The folder is opened by HandleOpenDataButtonPressed.
+
                 Case Else
 
                     _isValidated = False
 
-                    Dim shw As FolderBrowserDialog = GetFolderBrowser
+                    Dim shw As FolderBrowserDialog = dlgFolderLocation
                     shw.Description = "UserStore Management - Set New Store Path"
                     shw.ShowNewFolderButton = True
                     shw.RootFolder = Environment.SpecialFolder.MyComputer
@@ -233,14 +237,14 @@ Partial Public Class RegistrationWizard
 
                         ' Here the old path comes from the text box. The "def" branch uses the
                         ' live data path instead.
-                        OriginalStorePath = PathEdit.Text
+                        OriginalStorePath = beLiveDataFilePath.Text
 
                         ' Picking the folder already shown leaves _isValidated False, so Apply
                         ' copies nothing.
                         If _backupPath <> OriginalStorePath Then
 
                             _isValidated = True
-                            PathEdit.Text = _backupPath
+                            beLiveDataFilePath.Text = _backupPath
 
                         Else
 
@@ -351,20 +355,20 @@ Partial Public Class RegistrationWizard
 
 #Region "Backup Folder"
 
-    Private Sub HandleBackupFolderButtonPressed(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
+    Private Sub HandleBackupFolderButtonPressed(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles beBackupDataFilePath.ButtonClick
 
         Try
 
             If CType(e.Button.Tag, String) = "def" Then
 
                 ' The default only fills the text box and copies nothing.
-                BrowseEdit.Text = UserStorage.UserUtil.DefaultUserBackupFolder()
+                beBackupDataFilePath.Text = UserStorage.UserUtil.DefaultUserBackupFolder()
 
             Else
 
                 Dim DefaultPath As String
 
-                Dim shw As FolderBrowserDialog = GetFolderBrowser
+                Dim shw As FolderBrowserDialog = dlgFolderLocation
                 shw.Description = "UserStore Management - Set Backup Path"
                 shw.ShowNewFolderButton = True
                 shw.RootFolder = Environment.SpecialFolder.MyComputer
@@ -376,7 +380,7 @@ Partial Public Class RegistrationWizard
                     ' The chosen folder gets a "UserStore Backup" subfolder.
                     DefaultPath = My.Computer.FileSystem.CombinePath(DefaultPath, "UserStore Backup")
 
-                    BrowseEdit.Text = DefaultPath
+                    beBackupDataFilePath.Text = DefaultPath
 
                 End If
 
@@ -396,7 +400,7 @@ Partial Public Class RegistrationWizard
 
 #Region "Deploy on Removable Storage Device Drives"
 
-    Private Sub HandleRefreshDrivesButtonPressed(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
+    Private Sub HandleRefreshDrivesButtonPressed(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles cboPenDrive.ButtonClick
 
         Try
 
@@ -425,7 +429,7 @@ Partial Public Class RegistrationWizard
 
 
         ' The list is cleared first so a refresh does not add the same drives twice.
-        ProfileCombo.Properties.Items.Clear()
+        cboPenDrive.Properties.Items.Clear()
 
         Dim vFS As Microsoft.VisualBasic.MyServices.FileSystemProxy = My.Computer.FileSystem
 
@@ -436,7 +440,7 @@ Partial Public Class RegistrationWizard
                 ' A:\ is left out even when it reports as removable.
                 If item.Name <> "A:\" Then
 
-                    ProfileCombo.Properties.Items.Add(item.Name)
+                    cboPenDrive.Properties.Items.Add(item.Name)
 
                 End If
 
@@ -446,25 +450,25 @@ Partial Public Class RegistrationWizard
 
         vFS = Nothing
 
-        If ProfileCombo.Properties.Items.Count > 0 Then
+        If cboPenDrive.Properties.Items.Count > 0 Then
 
             ' The first drive is selected so the copy can run without picking one.
-            ProfileCombo.SelectedIndex = 0
+            cboPenDrive.SelectedIndex = 0
 
         End If
 
     End Sub
 
-    Private Sub MoveDataToSelectedDrive(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MoveDataToSelectedDrive(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCopyToUSB.Click
 
         Try
             ' The image index marks the outcome: -1 while running, 0 on success, 1 when
             ' refused or failed.
-            CancelButton.ImageIndex = -1
+            btnCopyToUSB.ImageIndex = -1
 
-            If ProfileCombo.SelectedIndex <> -1 Then
+            If cboPenDrive.SelectedIndex <> -1 Then
 
-                Dim SelectedItem As String = CType(ProfileCombo.EditValue, String)
+                Dim SelectedItem As String = CType(cboPenDrive.EditValue, String)
 
                 ' Find the Current Drive we are running on
 
@@ -485,11 +489,11 @@ Partial Public Class RegistrationWizard
 
                     Dim SourceData As String = My.Computer.FileSystem.CombinePath(DriveTwo, "Live Data")
 
-                    CopyFolder(My.Application.StoreManager.LiveDataPath, SourceData, FileIO.UIOption.OnlyErrorDialogs)
+                    CopyFolder(My.Application.GetUserData().LiveDataPath, SourceData, FileIO.UIOption.OnlyErrorDialogs)
 
                     Dim vFs As Microsoft.VisualBasic.MyServices.FileSystemProxy = My.Computer.FileSystem
 
-                    Dim SourceFile As String = vFs.CombinePath(UserStorage.UserUtil.AppStartPath(), "IUserAdministration.exe")
+                    Dim SourceFile As String = vFs.CombinePath(UserStorage.UserUtil.AppStartPath(), IO.Path.GetFileName(Application.ExecutablePath))
 
                     Dim DestinationFile As String = vFs.CombinePath(SelectedItem, "RestoreData.exe")
 
@@ -503,7 +507,7 @@ Partial Public Class RegistrationWizard
 
                     End If
 
-                    CancelButton.ImageIndex = 0
+                    btnCopyToUSB.ImageIndex = 0
 
 
                     ELNEDORServices.MessageBox("Removable Device data deployment complete.", "IUserAdministration", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -513,7 +517,7 @@ Partial Public Class RegistrationWizard
 
                 Else
 
-                    CancelButton.ImageIndex = 1
+                    btnCopyToUSB.ImageIndex = 1
 
                     ELNEDORServices.MessageBox("You cannot backup data to the UserStore drive you are working on." + vbCrLf + _
                                 "Select a non UserStore removable drive.", "IUserAdministration", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -529,7 +533,7 @@ Partial Public Class RegistrationWizard
 
         Catch ex As Exception
 
-            CancelButton.ImageIndex = 1
+            btnCopyToUSB.ImageIndex = 1
 
             ELNEDORServices.WriteEvent(ex, "")
 
@@ -540,7 +544,9 @@ Partial Public Class RegistrationWizard
 
 #Region "SetSideBarAccess ToolPanel"
 
-    Private Sub ShowLinkBrowser(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ShowLinkBrowser(ByVal sender As Object, ByVal e As System.EventArgs) Handles butLinkPrivacy.Click, butPurchase.Click, butQuestions.Click, _
+        butVideoReminder.Click, butVideoPassword.Click, butVideoSettings.Click, butVideoMyHealth.Click, butVideoMyAssets.Click, butVideoIncomeExpend.Click, _
+        butVideoMyFinances.Click, butVideoMyGoals.Click, btnVideoMyLife.Click, butVideoMyInformation.Click, btnVideoBackup.Click
 
         Dim btn As SimpleButton = CType(sender, SimpleButton)
 
@@ -561,7 +567,7 @@ Partial Public Class RegistrationWizard
 
         For Each Val In _sideBarRestrictedHandler
 
-            OptionsList.Items.Add(Val, Val.Restricted)
+            clbRestrictedAccess.Items.Add(Val, Val.Restricted)
 
         Next
 

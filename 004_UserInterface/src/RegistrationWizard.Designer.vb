@@ -29,6 +29,9 @@ Partial Public Class RegistrationWizard
     Friend WithEvents lblEmailAddress As DevExpress.XtraEditors.LabelControl
     Friend WithEvents lblSurname As DevExpress.XtraEditors.LabelControl
     Friend WithEvents lblFirstName As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblAlternatePC As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtAlternatePC As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents ckMainUser As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents pageSettings As DevExpress.XtraWizard.WizardPage
     Friend WithEvents pageVideos As DevExpress.XtraWizard.WizardPage
     Friend WithEvents pageSupport As DevExpress.XtraWizard.WizardPage

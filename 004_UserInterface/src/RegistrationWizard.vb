@@ -5,23 +5,6 @@ Partial Public Class RegistrationWizard
   Inherits DevExpress.XtraEditors.XtraUserControl
   Implements PimView.IView
 
-  Friend WithEvents questionsButton As DevExpress.XtraEditors.SimpleButton
-  Friend WithEvents statusLabel As DevExpress.XtraEditors.LabelControl
-  Friend WithEvents usingHelpGroup As DevExpress.XtraEditors.GroupControl
-  Friend WithEvents usingHelpLabel As DevExpress.XtraEditors.LabelControl
-  Friend WithEvents hintsTipsPictureBox As System.Windows.Forms.PictureBox
-  Friend WithEvents onlineHelpPictureBox As System.Windows.Forms.PictureBox
-  Friend WithEvents exitingGroup As DevExpress.XtraEditors.GroupControl
-  Friend WithEvents exitingLabel As DevExpress.XtraEditors.LabelControl
-  Friend WithEvents loggingOffGroup As DevExpress.XtraEditors.GroupControl
-  Friend WithEvents loggingLabel As DevExpress.XtraEditors.LabelControl
-  Friend WithEvents exitPictureBox As System.Windows.Forms.PictureBox
-  Friend WithEvents autoLogoutLabel As DevExpress.XtraEditors.LabelControl
-  Friend WithEvents logoffPictureBox As System.Windows.Forms.PictureBox
-  Friend WithEvents purchaseButton As DevExpress.XtraEditors.SimpleButton
-  Friend WithEvents purchaseLabel As DevExpress.XtraEditors.LabelControl
-  Friend WithEvents folderLocationDialog As System.Windows.Forms.FolderBrowserDialog
-  Friend WithEvents passwordErrorProvider As DevExpress.XtraEditors.DXErrorProvider.DXErrorProvider
 
   Private _isLoading As Boolean = False
 
@@ -57,15 +40,15 @@ Partial Public Class RegistrationWizard
   ''' If the chosen skin differs from the stored one, the stored skin is reapplied. Then the menu
   ''' panel is shown and My Information is selected.
   ''' </summary>
-  Private Sub OnSkinPageValidating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+  Private Sub OnSkinPageValidating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles wzRegistration.CancelClick
     Try
-      Dim oHost As Startup.AppHost = ClientApp.MyShortcuts.Host
+      Dim oHost As My.MyApplication = My.Application
 
-      If oHost.GetUserData().SkinName <> ddlSkinList.Text Then
+      If oHost.GetUserData().SkinName <> cboSkin.Text Then
         oHost.ApplySkin(oHost.GetUserData().SkinName)
       End If
 
-      oHost.GetMainForm().pnlMenu.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Both
+      oHost.GetMainForm().SplitContainerControl1.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Both
 
       oHost.GetMainForm().SelectMenuNodeItem(InfoItemDef.My_Information)
 
@@ -84,32 +67,32 @@ Partial Public Class RegistrationWizard
   ''' <param name="sender">The sender.</param>
   ''' <param name="e">The <see cref="System.ComponentModel.CancelEventArgs"/> instance containing the event data.</param>
   ''' <remarks></remarks>
-  Private Sub OnRegistrationPageValidating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+  Private Sub OnRegistrationPageValidating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles wzRegistration.FinishClick
 
     Dim lsUserName As String
 
 
     Try
 
-      passwordErrorProvider.ClearErrors()
+      errPassword.ClearErrors()
       ' Registration runs only while _isLoading is False and at least one of name, surname or
       ' alternate PC username has text. Leaving all three blank skips this block entirely.
-      If Not _isLoading And (txtName.Text.Trim <> String.Empty Or txtSurname.Text.Trim <> String.Empty Or txtAlternatePC.Text.Trim <> String.Empty) Then
-        If txtName.Text.Trim = String.Empty Then
-          passwordErrorProvider.SetError(txtName, "Name must be entered.")
+      If Not _isLoading And (txtFirstName.Text.Trim <> String.Empty Or txtSurname.Text.Trim <> String.Empty Or txtAlternatePC.Text.Trim <> String.Empty) Then
+        If txtFirstName.Text.Trim = String.Empty Then
+          errPassword.SetError(txtFirstName, "Name must be entered.")
         End If
         If txtSurname.Text.Trim = String.Empty Then
-          passwordErrorProvider.SetError(txtSurname, "Surname must be entered.")
+          errPassword.SetError(txtSurname, "Surname must be entered.")
         End If
         If txtAlternatePC.Text.Trim = String.Empty Then
-          passwordErrorProvider.SetError(txtAlternatePC, "Alternate PC Username must be entered.")
+          errPassword.SetError(txtAlternatePC, "Alternate PC Username must be entered.")
         End If
-        If Not passwordErrorProvider.HasErrors Then
+        If Not errPassword.HasErrors Then
           Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
-          If RegisterUser(txtName.Text.Trim, txtSurname.Text.Trim, txtAlternatePC.Text.Trim, ckMainUser.Checked) Then
+          If RegisterUser(txtFirstName.Text.Trim, txtSurname.Text.Trim, txtAlternatePC.Text.Trim, ckMainUser.Checked) Then
             ' For example, "Ann" and "Lee" give "Ann Lee". This combined name goes to the security
             ' row, the family default name and the main form.
-            lsUserName = txtName.Text.Trim & " " & txtSurname.Text.Trim
+            lsUserName = txtFirstName.Text.Trim & " " & txtSurname.Text.Trim
             _securitySettingsRow.BeginEdit()
             _securitySettingsRow.UserName = lsUserName
             ' AcceptChanges marks the row unchanged in memory. SecurityInfo.Instance().Save is
@@ -118,7 +101,7 @@ Partial Public Class RegistrationWizard
 
             MyFamilyData.Instance.SetDefaultName(lsUserName)
 
-            ClientApp.MyShortcuts.Host.GetMainForm().SelectedName = lsUserName
+            My.Application.GetMainForm().SelectedName = lsUserName
             ' Setting _isLoading here stops this registration block from running again on a later
             ' validation of the page.
             _isLoading = True
@@ -131,30 +114,30 @@ Partial Public Class RegistrationWizard
           ''reset cursor 
           Me.Cursor = Me.DefaultCursor
         Else
-          wizardControl1.SelectedPage = pageUserDetails
+          wzRegistration.SelectedPage = pageRegistration
         End If
       End If
       ' The password changes only when either box has text, so both blank keeps the current one.
       ' The comparison uses untrimmed text, so trailing spaces must match too.
-      If txtPassword.Text.Trim <> String.Empty Or txtConfirm.Text.Trim <> String.Empty Then
-        If txtPassword.Text = txtConfirm.Text Then
+      If txtPasswordOne.Text.Trim <> String.Empty Or txtPasswordTwo.Text.Trim <> String.Empty Then
+        If txtPasswordOne.Text = txtPasswordTwo.Text Then
 
           _securitySettingsRow.BeginEdit()
-          _securitySettingsRow.Password = txtPassword.Text
+          _securitySettingsRow.Password = txtPasswordOne.Text
           _securitySettingsRow.AcceptChanges()
 
         Else
-          passwordErrorProvider.SetError(txtConfirm, "Password & Confirm Password do not match", DevExpress.XtraEditors.DXErrorProvider.ErrorType.Critical)
-          wizardControl1.SelectedPage = pageUserDetails
+          errPassword.SetError(txtPasswordTwo, "Password & Confirm Password do not match", DevExpress.XtraEditors.DXErrorProvider.ErrorType.Critical)
+          wzRegistration.SelectedPage = pageRegistration
         End If
       End If
 
       ' An error from either the name checks or the password check cancels the page change.
       ' Otherwise the settings are saved and My Information is opened.
-      If Not passwordErrorProvider.HasErrors Then
+      If Not errPassword.HasErrors Then
         SaveSettingsFromControls()
-        With ClientApp.MyShortcuts.Host
-          .GetMainForm().pnlMenu.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Both
+        With My.Application
+          .GetMainForm().SplitContainerControl1.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Both
           .GetMainForm().SelectMenuNodeItem(InfoItemDef.My_Information)
         End With
 
@@ -167,7 +150,7 @@ Partial Public Class RegistrationWizard
     End Try
   End Sub
 
-  Private Sub OnWizardCommandButtonClick(sender As System.Object, e As DevExpress.XtraWizard.WizardCommandButtonClickEventArgs)
+  Private Sub OnWizardCommandButtonClick(sender As System.Object, e As DevExpress.XtraWizard.WizardCommandButtonClickEventArgs) Handles wzRegistration.NextClick, wzRegistration.PrevClick
     Dim WizardName As String = CType(sender, DevExpress.XtraWizard.WizardControl).SelectedPage.Name
 
     ''have we finished
@@ -186,26 +169,26 @@ Partial Public Class RegistrationWizard
       ' Skins are appended on every load. The list is filled before EditValue is set from the
       ' stored SkinName.
       For Each scTemp As DevExpress.Skins.SkinContainer In DevExpress.Skins.SkinManager.Default.Skins
-        ddlSkinList.Properties.Items.Add(scTemp.SkinName)
+        cboSkin.Properties.Items.Add(scTemp.SkinName)
       Next
 
-      With ClientApp.MyShortcuts.Host.GetUserData()
+      With My.Application.GetUserData()
 
-        ddlSkinList.EditValue = .SkinName
-        chkAutoLogout.EditValue = .LogoutActive
-        spinLogout.EditValue = .LogOutDelay
-        chkMenuRight.EditValue = .MenuOnLHS
+        cboSkin.EditValue = .SkinName
+        EnableAutoLogoffCheckEdit.EditValue = .LogoutActive
+        AutoLogoutTimeSpinEdit.EditValue = .LogOutDelay
+        chkMenuPosition.EditValue = .MenuOnLHS
 
         ' These are point sizes. SaveSettingsFromControls reads the choice back with CSng.
-        cbFontSize.Properties.Items.AddRange(New Object() {8.25, 9.0, 9.75, 11.25, 12.0, 14.25, 15.75})
-        cbFontSize.EditValue = .FontSize
+        cboFontSize.Properties.Items.AddRange(New Object() {8.25, 9.0, 9.75, 11.25, 12.0, 14.25, 15.75})
+        cboFontSize.EditValue = .FontSize
 
-        BrowseEdit.EditValue = .BackupDataPath
-        PathEdit.EditValue = .LiveDataPath
-        AcceptCheck.EditValue = .AutoBackupOnExit
-        ckRunOnStartup.Checked = .AutoStart
-        colReminderDue.Color = .ReminderDueColour
-        colReminderOverdue.Color = .ReminderOverDueColour
+        beBackupDataFilePath.EditValue = .BackupDataPath
+        beLiveDataFilePath.EditValue = .LiveDataPath
+        chkAutoBackup.EditValue = .AutoBackupOnExit
+        StartupAutomaticallyCheckEdit.Checked = .AutoStart
+        ReminderDueTodaycolorEdit.Color = .ReminderDueColour
+        ReminderOverdueColorEdit.Color = .ReminderOverDueColour
 
       End With
 
@@ -218,8 +201,8 @@ Partial Public Class RegistrationWizard
         If Not .IsImageFileNull() AndAlso .ImageFile.Length <> 0 Then
           Try
             Dim eiUserImage As SecureData.SecureItem.EncryptedItem = UserStorage.Storage.GetFileSystemDecryptedItem(.ImageFile)
-            Me.pbPersonal.Tag = eiUserImage
-            Me.pbPersonal.Image = eiUserImage.GetImage
+            Me.imgLogonPicture.Tag = eiUserImage
+            Me.imgLogonPicture.Image = eiUserImage.GetImage
 
           Catch ex1 As System.IO.FileNotFoundException
             DevExpress.XtraEditors.XtraMessageBox.Show("Could not retrieve image for user '" + _securitySettingsRow.ImageFile, "Error Loading Image", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -234,7 +217,7 @@ Partial Public Class RegistrationWizard
       End With
 
       ' FirstTimeRun is cleared only when every step above finished without an exception.
-      ClientApp.MyShortcuts.Host.GetUserData().FirstTimeRun = False
+      My.Application.GetUserData().FirstTimeRun = False
     Catch ex As Exception
       Framework.ELNEDORServices.WriteEvent(ex, "")
     End Try
@@ -251,10 +234,10 @@ Partial Public Class RegistrationWizard
         .BeginEdit()
         ' With a picture shown, Tag has to hold an EncryptedItem, because its File becomes the
         ' stored ImageFile.
-        If pbPersonal.Image Is Nothing Then
+        If imgLogonPicture.Image Is Nothing Then
           .SetImageFileNull()
         Else
-          Dim eiImageToSave As SecureData.SecureItem.EncryptedItem = CType(Me.pbPersonal.Tag, SecureData.SecureItem.EncryptedItem)
+          Dim eiImageToSave As SecureData.SecureItem.EncryptedItem = CType(Me.imgLogonPicture.Tag, SecureData.SecureItem.EncryptedItem)
           .ImageFile = eiImageToSave.File
         End If
         .EndEdit()
@@ -264,33 +247,33 @@ Partial Public Class RegistrationWizard
         PimCommon.SecurityInfo.Instance().Save()
       End With
 
-      With ClientApp.MyShortcuts.Host.GetUserData()
-        .SkinName = ddlSkinList.EditValue.ToString
-        .LogoutActive = chkAutoLogout.Checked
+      With My.Application.GetUserData()
+        .SkinName = cboSkin.EditValue.ToString
+        .LogoutActive = EnableAutoLogoffCheckEdit.Checked
         ' Value is Decimal and CInt rounds halves to even, so 2.5 gives 2 and 3.5 gives 4.
-        .LogOutDelay = CInt(spinLogout.Value)
-        .MenuOnLHS = chkMenuRight.Checked
-        .FontSize = CSng(cbFontSize.EditValue)
-        .AutoBackupOnExit = AcceptCheck.Checked
-        .BackupDataPath = BrowseEdit.Text
-        .LiveDataPath = PathEdit.Text
-        .AutoStart = ckRunOnStartup.Checked
-        .ReminderDueColour = colReminderDue.Color
-        .ReminderOverDueColour = colReminderOverdue.Color
+        .LogOutDelay = CInt(AutoLogoutTimeSpinEdit.Value)
+        .MenuOnLHS = chkMenuPosition.Checked
+        .FontSize = CSng(cboFontSize.EditValue)
+        .AutoBackupOnExit = chkAutoBackup.Checked
+        .BackupDataPath = beBackupDataFilePath.Text
+        .LiveDataPath = beLiveDataFilePath.Text
+        .AutoStart = StartupAutomaticallyCheckEdit.Checked
+        .ReminderDueColour = ReminderDueTodaycolorEdit.Color
+        .ReminderOverDueColour = ReminderOverdueColorEdit.Color
         .Save()
       End With
 
 
       ' The skin, auto-logout and menu side are applied only after the user data has been saved.
-      ClientApp.MyShortcuts.Host.ApplySkin(ddlSkinList.EditValue.ToString)
+      My.Application.ApplySkin(cboSkin.EditValue.ToString)
 
-      ClientApp.MyShortcuts.Host.GetMainForm().SetupAutoLogout()
+      My.Application.GetMainForm().SetupAutoLogout()
 
-      ClientApp.MyShortcuts.Host.GetMainForm().MenuOnRight = chkMenuRight.Checked
-      ClientApp.MyShortcuts.Host.GetMainForm().LoadPanel(PanelDisplayName.PIM_Services, InfoItemDef.Unknown, "", False)
-      SetStartupShortcut(ckRunOnStartup.Checked)
+      My.Application.GetMainForm().MenuOnRight = chkMenuPosition.Checked
+      My.Application.GetMainForm().LoadPanel(PanelDisplayName.PIM_Services, InfoItemDef.Unknown, "", False)
+      SetStartupShortcut(StartupAutomaticallyCheckEdit.Checked)
 
-      _sideBarRestrictedHandler.SaveRestrictions(OptionsList.Items)
+      _sideBarRestrictedHandler.SaveRestrictions(clbRestrictedAccess.Items)
     Catch ex As Exception
       Framework.ELNEDORServices.WriteEvent(ex, "")
     End Try

@@ -91,6 +91,11 @@ Partial Friend Class MyApplication
         Me._registrationServerProblem = value
     End Sub
 
+    ''' <summary>Opens a folder in the system's file manager.</summary>
+    Public Sub OpenDataFolder(ByVal folder As String)
+        Process.Start(folder)
+    End Sub
+
     ''' <summary>Gives a form the user's font.</summary>
     Public Sub PostFonts(ByVal form As Form)
         form.Font = Me.GetUserData().Font

@@ -266,6 +266,15 @@ Namespace DevExpress.XtraEditors
             End Get
         End Property
 
+        Public Property Image As Image
+            Get
+                Return TryCast(EditValue, Image)
+            End Get
+            Set(value As Image)
+                EditValue = value
+            End Set
+        End Property
+
         Protected Overrides Sub ShowValue(value As Object)
             CType(Inner, PictureBox).Image = TryCast(value, Image)
         End Sub
