@@ -20,21 +20,21 @@ Namespace DevExpress.Data
         Finalize
     End Enum
 
-    ''' <summary>Arguments of a custom summary: Start, one Calculate per row, Finalize.</summary>
+    ''' <summary>
+    ''' Arguments of a custom summary: one object goes through Start, one Calculate per row (with the
+    ''' row's handle and value) and Finalize (with the group row's handle); TotalValue is what shows.
+    ''' </summary>
     Public Class CustomSummaryEventArgs
         Inherits EventArgs
 
-        Public Sub New(item As Object, process As CustomSummaryProcess, rowHandle As Integer, fieldValue As Object)
+        Public Sub New(item As Object)
             Me.Item = item
-            SummaryProcess = process
-            Me.RowHandle = rowHandle
-            Me.FieldValue = fieldValue
         End Sub
 
         Public ReadOnly Property Item As Object
-        Public ReadOnly Property SummaryProcess As CustomSummaryProcess
-        Public ReadOnly Property RowHandle As Integer
-        Public ReadOnly Property FieldValue As Object
+        Public Property SummaryProcess As CustomSummaryProcess
+        Public Property RowHandle As Integer
+        Public Property FieldValue As Object
         Public Property TotalValue As Object
     End Class
 

@@ -1,5 +1,5 @@
 ' Stand-in for DevExpress.XtraGrid.GridControl of the DevExpress WinForms controls: the control that
-' shows its main view's data, here in a WinForms DataGridView; also the summary items and
+' hosts its main view (and a detail level's view) over its data source; also the summary items and
 ' master-detail levels a grid is set up with.
 Imports System.ComponentModel
 Imports System.Drawing
@@ -91,28 +91,25 @@ Namespace DevExpress.XtraGrid
         Public Property Name As String = ""
     End Class
 
+    ''' <summary>
+    ''' Shows its main view's rows; with a detail level (a LevelTree node), the rows its relation gives
+    ''' for the focused master row are shown below, in the level's template view.
+    ''' </summary>
     Public Class GridControl
         Inherits Control
         Implements ISupportInitialize
 
-        Private ReadOnly _table As New DataGridView With {.Dock = DockStyle.Fill, .AutoGenerateColumns = False, .AllowUserToAddRows = False,
-            .AllowUserToDeleteRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False,
-            .BackgroundColor = SystemColors.Window, .RowHeadersWidth = 24}
+        Private ReadOnly _detail As New Panel With {.Dock = DockStyle.Bottom, .Visible = False, .BorderStyle = BorderStyle.Fixed3D}
         Private _dataSource As Object
         Private _mainView As BaseView
+        Private _detailView As ColumnView
+        Private _relation As String
+        Private _focusedView As BaseView
         Private _initializing As Boolean
 
         Public Sub New()
-            Controls.Add(_table)
-            AddHandler _table.DataError, Sub(s, e) e.ThrowException = False
+            Controls.Add(_detail)
         End Sub
-
-        ''' <summary>The WinForms grid the main view draws into.</summary>
-        Friend ReadOnly Property Table As DataGridView
-            Get
-                Return _table
-            End Get
-        End Property
 
         Public Property DataSource As Object
             Get
@@ -129,16 +126,18 @@ Namespace DevExpress.XtraGrid
                 Return _mainView
             End Get
             Set(value As BaseView)
+                Dim previous As ColumnView = TryCast(_mainView, ColumnView)
+                If previous IsNot Nothing AndAlso previous IsNot value Then Controls.Remove(previous.ViewControl)
                 _mainView = value
                 If value IsNot Nothing Then value.GridControl = Me
                 Bind()
             End Set
         End Property
 
-        ''' <summary>The view the user works in (the main view; detail levels come with the full grid).</summary>
+        ''' <summary>The view the user last worked in: the main view or the detail view.</summary>
         Public ReadOnly Property FocusedView As BaseView
             Get
-                Return _mainView
+                Return If(_focusedView, _mainView)
             End Get
         End Property
 
@@ -148,39 +147,68 @@ Namespace DevExpress.XtraGrid
         Public ReadOnly Property EmbeddedNavigator As New ControlNavigator()
 
         Private Sub Bind()
-            If _initializing OrElse _mainView Is Nothing Then Return
-            _mainView.Attach(Me)
+            Dim view As ColumnView = TryCast(_mainView, ColumnView)
+            If _initializing OrElse view Is Nothing Then Return
+            If view.ViewControl.Parent IsNot Me Then
+                Controls.Add(view.ViewControl)
+                view.ViewControl.BringToFront()
+                AddHandler view.ViewControl.Enter, Sub() _focusedView = view
+            End If
+            Dim level As GridLevelNode = LevelTree.Nodes.FirstOrDefault(Function(n) TypeOf n.LevelTemplate Is ColumnView)
+            If level IsNot Nothing AndAlso _detailView Is Nothing Then
+                _detailView = CType(level.LevelTemplate, ColumnView)
+                _relation = level.RelationName
+                Dim cards As Views.Layout.LayoutView = TryCast(_detailView, Views.Layout.LayoutView)
+                _detail.Height = If(cards IsNot Nothing AndAlso cards.DetailHeight > 0, cards.DetailHeight, 200)
+                _detail.Controls.Add(_detailView.ViewControl)
+                _detail.Visible = True
+                AddHandler _detailView.ViewControl.Enter, Sub() _focusedView = _detailView
+                AddHandler view.FocusedRowChanged, Sub() ShowDetail()
+            End If
+            view.SetDataSource(_dataSource)
+            ShowDetail()
         End Sub
 
-        ''' <summary>Shows the main view's visible columns and rows, as a table, in a print preview.</summary>
+        ''' <summary>Shows the detail rows of the focused master row.</summary>
+        Private Sub ShowDetail()
+            If _detailView Is Nothing Then Return
+            Dim master As ColumnView = CType(_mainView, ColumnView)
+            Dim row As DataRowView = TryCast(master.GetRow(master.FocusedRowHandle), DataRowView)
+            _detailView.SetDataSource(If(row Is Nothing, Nothing, row.CreateChildView(_relation)))
+        End Sub
+
+        ''' <summary>Shows the main view's rows, as a table, in a print preview.</summary>
         Public Sub ShowPrintPreview()
             Dim view As ColumnView = TryCast(_mainView, ColumnView)
             If view Is Nothing Then Return
-            Dim columns As List(Of GridColumn) = view.ShownColumns()
-            Dim firstRows As New List(Of Integer) From {0}
+            Dim lines As List(Of String()) = view.PrintLines()
+            Dim firstLines As New List(Of Integer) From {1}
             XtraPrinting.PagePreview.Show(FindForm(), "Print Preview",
                 Function(g, area, page, index)
-                    Dim width As Single = CSng(area.Width / Math.Max(1, columns.Count))
+                    Dim width As Single = CSng(area.Width / Math.Max(1, lines(0).Length))
                     Dim lineHeight As Single = Font.GetHeight(g) + 4
                     Dim y As Single = area.Top
                     Using bold As New Font(Font, FontStyle.Bold)
-                        For i As Integer = 0 To columns.Count - 1
-                            g.DrawString(columns(i).Caption, bold, Brushes.Black, New RectangleF(area.Left + i * width, y, width, lineHeight))
-                        Next
-                    End Using
-                    y += lineHeight
-                    g.DrawLine(Pens.Black, area.Left, y, area.Right, y)
-                    Dim row As Integer = firstRows(index)
-                    While row < view.RowCount AndAlso y + lineHeight <= area.Bottom
-                        For i As Integer = 0 To columns.Count - 1
-                            Dim text As String = columns(i).DisplayFormat.Format(view.GetRowCellValue(row, columns(i).FieldName))
-                            g.DrawString(text, Font, Brushes.Black, New RectangleF(area.Left + i * width, y, width, lineHeight))
+                        For i As Integer = 0 To lines(0).Length - 1
+                            g.DrawString(lines(0)(i), bold, Brushes.Black, New RectangleF(area.Left + i * width, y, width, lineHeight))
                         Next
                         y += lineHeight
-                        row += 1
-                    End While
-                    If index + 1 < firstRows.Count Then firstRows(index + 1) = row Else firstRows.Add(row)
-                    Return row < view.RowCount
+                        g.DrawLine(Pens.Black, area.Left, y, area.Right, y)
+                        Dim line As Integer = firstLines(index)
+                        While line < lines.Count AndAlso y + lineHeight <= area.Bottom
+                            If lines(line).Length = 1 AndAlso lines(0).Length > 1 Then
+                                g.DrawString(lines(line)(0), bold, Brushes.Black, New RectangleF(area.Left, y, area.Width, lineHeight))
+                            Else
+                                For i As Integer = 0 To lines(line).Length - 1
+                                    g.DrawString(lines(line)(i), Font, Brushes.Black, New RectangleF(area.Left + i * width, y, width, lineHeight))
+                                Next
+                            End If
+                            y += lineHeight
+                            line += 1
+                        End While
+                        If index + 1 < firstLines.Count Then firstLines(index + 1) = line Else firstLines.Add(line)
+                        Return line < lines.Count
+                    End Using
                 End Function)
         End Sub
 

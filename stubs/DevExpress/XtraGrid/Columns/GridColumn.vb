@@ -1,6 +1,6 @@
 ' Stand-in for DevExpress.XtraGrid.Columns of the DevExpress WinForms controls: the columns of a grid
 ' view (field, caption, visibility, order, width, formats, editing options, summaries); a change is
-' shown by the view at once.
+' shown by the view.
 Imports System.ComponentModel
 Imports DevExpress.Data
 Imports DevExpress.Utils
@@ -99,6 +99,7 @@ Namespace DevExpress.XtraGrid.Columns
                 Return _fieldName
             End Get
             Set(value As String)
+                If SummaryItem.FieldName = _fieldName Then SummaryItem.FieldName = If(value, "")
                 _fieldName = If(value, "") : Changed()
             End Set
         End Property
@@ -130,6 +131,12 @@ Namespace DevExpress.XtraGrid.Columns
             End Set
         End Property
 
+        ''' <summary>Takes a width or position the user gave the column on screen.</summary>
+        Friend Sub NoteLayout(width As Integer, visibleIndex As Integer)
+            _width = width
+            _visibleIndex = visibleIndex
+        End Sub
+
         ''' <summary>Left: the column stays in view when the grid scrolls sideways.</summary>
         Public Property Fixed As FixedStyle
             Get
@@ -142,8 +149,12 @@ Namespace DevExpress.XtraGrid.Columns
 
         ''' <summary>Makes the column as wide as its caption and values need.</summary>
         Public Sub BestFit()
-            If View IsNot Nothing Then View.BestFit(Me)
+            FitsContents = True
+            Changed()
         End Sub
+
+        ''' <summary>Whether the column is made as wide as its contents each time it is shown.</summary>
+        Friend FitsContents As Boolean
 
         Private Sub Changed()
             If View IsNot Nothing Then View.RefreshColumns()

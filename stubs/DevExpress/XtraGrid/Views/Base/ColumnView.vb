@@ -1,6 +1,8 @@
 ' Stand-in for DevExpress.XtraGrid.Views.Base of the DevExpress WinForms controls: the views of a
-' grid. A column view shows the rows of the grid's data source in the grid's DataGridView, with its
-' columns; row handles are the rows' positions in the bound list (negative: no row).
+' grid. A column view shows the rows of a list (a DataTable's view or a BindingSource) with its
+' columns, in a WinForms control of its own. Row handles are the rows' positions in that list;
+' negative handles are group rows. Edits are written to the list's rows and reported; the focused
+' row is the current row of a BindingSource data source.
 Imports System.ComponentModel
 Imports System.IO
 Imports System.Windows.Forms
@@ -77,9 +79,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Property ViewCaption As String = ""
         Public Property GridControl As GridControl
 
-        ''' <summary>Shows the grid's data in the grid control.</summary>
-        Friend MustOverride Sub Attach(grid As GridControl)
-
         ''' <summary>Writes the view's layout (its columns' visibility, order and width).</summary>
         Public Overridable Sub SaveLayoutToStream(stream As Stream)
         End Sub
@@ -98,11 +97,16 @@ Namespace DevExpress.XtraGrid.Views.Base
     Public MustInherit Class ColumnView
         Inherits BaseView
 
-        Private _table As DataGridView
-        Private _lastRow As Integer = Integer.MinValue
-        Private _refreshPending As Boolean
-        Private _editor As Control
-        Private _building As Boolean
+        ''' <summary>The handle of no row.</summary>
+        Protected Const NoRow As Integer = Integer.MinValue
+
+        Private _list As IList
+        Private _properties As PropertyDescriptorCollection
+        Private _manager As CurrencyManager
+        Private _focused As Integer = NoRow
+        Private _focusedKey As Object
+        Private _newKey As Object
+        Private _pending, _valuesOnly, _raising As Boolean
 
         Public Event CellValueChanged(sender As Object, e As CellValueChangedEventArgs)
         Public Event CellValueChanging(sender As Object, e As CellValueChangedEventArgs)
@@ -118,120 +122,85 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         ''' <summary>Whether the view's cells can be edited.</summary>
         Protected MustOverride ReadOnly Property Editable As Boolean
+        ''' <summary>The control the view draws its rows in.</summary>
+        Friend MustOverride ReadOnly Property ViewControl As Control
+        ''' <summary>Shows the rows afresh (after rows or columns came, went or moved).</summary>
+        Protected MustOverride Sub ShowRows()
+        ''' <summary>Shows the rows' current values where they are.</summary>
+        Protected MustOverride Sub ShowValues()
+        ''' <summary>Ends the cell editor, writing its value.</summary>
+        Protected MustOverride Sub EndEditing()
+        ''' <summary>The rows as printed: the captions first; a line of one text spans the page.</summary>
+        Friend MustOverride Function PrintLines() As List(Of String())
 
-        Protected ReadOnly Property Table As DataGridView
+        ''' <summary>Whether rows added to the data are focused.</summary>
+        Protected Overridable ReadOnly Property FocusesNewRows As Boolean
             Get
-                Return _table
+                Return True
             End Get
         End Property
 
-        Friend Overrides Sub Attach(grid As GridControl)
-            If _table IsNot grid.Table Then
-                _table = grid.Table
-                AddHandler _table.CellValueChanged, Sub(s, e) If e.RowIndex >= 0 Then RaiseEvent CellValueChanged(Me, New CellValueChangedEventArgs(e.RowIndex, ColumnOf(e.ColumnIndex), _table(e.ColumnIndex, e.RowIndex).Value))
-                AddHandler _table.CellBeginEdit, Sub(s, e)
-                                                     Dim args As New CancelEventArgs()
-                                                     RaiseEvent ShowingEditor(Me, args)
-                                                     e.Cancel = args.Cancel
-                                                 End Sub
-                AddHandler _table.EditingControlShowing, Sub(s, e) WatchEditor(e.Control)
-                AddHandler _table.CurrentCellChanged, Sub() NoteFocusedRow()
-                AddHandler _table.CellFormatting, AddressOf FormatCell
-                AddHandler _table.HandleCreated, Sub() RefreshColumns()
-                AttachTable(_table)
+        ''' <summary>Shows a data source's rows (Nothing: none).</summary>
+        Friend Sub SetDataSource(dataSource As Object)
+            Dim bindingList As IBindingList = TryCast(_list, IBindingList)
+            If bindingList IsNot Nothing Then RemoveHandler bindingList.ListChanged, AddressOf ListChanged
+            _list = If(dataSource Is Nothing, Nothing, TryCast(ListBindingHelper.GetList(dataSource), IList))
+            Dim provider As ICurrencyManagerProvider = TryCast(dataSource, ICurrencyManagerProvider)
+            _manager = If(provider Is Nothing, Nothing, provider.CurrencyManager)
+            bindingList = TryCast(_list, IBindingList)
+            If bindingList IsNot Nothing Then AddHandler bindingList.ListChanged, AddressOf ListChanged
+            _properties = If(_list Is Nothing, Nothing, ListBindingHelper.GetListItemProperties(_list))
+            If Columns.Count = 0 AndAlso _list IsNot Nothing Then PopulateColumns(_list)
+            RefreshRows()
+        End Sub
+
+        Private Sub ListChanged(sender As Object, e As ListChangedEventArgs)
+            If e.ListChangedType = ListChangedType.PropertyDescriptorChanged OrElse e.ListChangedType = ListChangedType.Reset Then
+                _properties = ListBindingHelper.GetListItemProperties(_list)
+                If Columns.Count = 0 Then PopulateColumns(_list)
             End If
-            ShowSettings(_table)
-            _building = True
-            _table.DataSource = grid.DataSource
-            If Columns.Count = 0 AndAlso grid.DataSource IsNot Nothing Then PopulateColumns(grid.DataSource)
-            BuildColumns()
+            If e.ListChangedType = ListChangedType.ItemAdded AndAlso FocusesNewRows AndAlso e.NewIndex < _list.Count Then _newKey = KeyOf(_list(e.NewIndex))
+            Schedule(e.ListChangedType = ListChangedType.ItemChanged)
         End Sub
-
-        ''' <summary>Lets a derived view hook the events of the grid it draws into.</summary>
-        Protected Overridable Sub AttachTable(table As DataGridView)
-        End Sub
-
-        ''' <summary>Lets a derived view show its appearance and options on the grid it draws into.</summary>
-        Protected Overridable Sub ShowSettings(table As DataGridView)
-        End Sub
-
-        ''' <summary>Whether the grid's columns are being made afresh.</summary>
-        Protected ReadOnly Property Building As Boolean
-            Get
-                Return _building
-            End Get
-        End Property
-
-        Private Sub WatchEditor(editor As Control)
-            If _editor IsNot Nothing Then RemoveHandler _editor.TextChanged, AddressOf EditorTextChanged
-            _editor = editor
-            AddHandler _editor.TextChanged, AddressOf EditorTextChanged
-        End Sub
-
-        Private Sub EditorTextChanged(sender As Object, e As EventArgs)
-            If _table.CurrentCell Is Nothing OrElse Not _table.IsCurrentCellInEditMode Then Return
-            RaiseEvent CellValueChanging(Me, New CellValueChangedEventArgs(FocusedRowHandle, ColumnOf(_table.CurrentCell.ColumnIndex), _editor.Text))
-        End Sub
-
-        Private Sub NoteFocusedRow()
-            If _building Then Return
-            Dim row As Integer = FocusedRowHandle
-            If row = _lastRow Then Return
-            Dim previous As Integer = _lastRow
-            _lastRow = row
-            RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(previous, row))
-        End Sub
-
-        Protected Overridable Sub FormatCell(sender As Object, e As DataGridViewCellFormattingEventArgs)
-            Dim column As GridColumn = ColumnOf(e.ColumnIndex)
-            If column Is Nothing OrElse e.RowIndex < 0 Then Return
-            If column.DisplayFormat.FormatString.Length > 0 AndAlso e.Value IsNot Nothing AndAlso Not IsDBNull(e.Value) Then
-                e.Value = column.DisplayFormat.Format(e.Value)
-                e.FormattingApplied = True
-            End If
-        End Sub
-
-        Protected Function ColumnOf(index As Integer) As GridColumn
-            If _table Is Nothing OrElse index < 0 OrElse index >= _table.Columns.Count Then Return Nothing
-            Return TryCast(_table.Columns(index).Tag, GridColumn)
-        End Function
-
-        ''' <summary>The visible columns in display order.</summary>
-        Friend Function ShownColumns() As List(Of GridColumn)
-            Return Columns.Where(Function(c) c.Visible).OrderBy(Function(c) If(c.VisibleIndex < 0, Integer.MaxValue, c.VisibleIndex)).ToList()
-        End Function
 
         ''' <summary>Shows column changes; several changes in a row are shown together.</summary>
         Friend Sub RefreshColumns()
-            If _table Is Nothing OrElse _refreshPending Then Return
-            If Not _table.IsHandleCreated Then Return
-            _refreshPending = True
-            _table.BeginInvoke(New MethodInvoker(Sub()
-                                                     _refreshPending = False
-                                                     BuildColumns()
-                                                 End Sub))
+            Schedule(False)
         End Sub
 
-        Private Sub BuildColumns()
-            If _table Is Nothing Then Return
-            _building = True
-            _table.Columns.Clear()
-            For Each c As GridColumn In ShownColumns()
-                Dim column As New DataGridViewTextBoxColumn With {.DataPropertyName = c.FieldName, .HeaderText = c.Caption, .Name = c.FieldName,
-                    .Width = Math.Max(c.Width, Math.Max(c.MinWidth, 5)), .Tag = c, .Frozen = (c.Fixed = FixedStyle.Left),
-                    .ReadOnly = Not Editable OrElse c.OptionsColumn.ReadOnly OrElse Not c.OptionsColumn.AllowEdit}
-                c.AppearanceCell.ApplyTo(column.DefaultCellStyle)
-                If c.OptionsColumn.FixedWidth Then column.Resizable = DataGridViewTriState.False
-                _table.Columns.Add(column)
-            Next
-            _building = False
-            NoteFocusedRow()
+        Private Sub RefreshRows()
+            _pending = False
+            ShowRows()
         End Sub
 
-        Friend Sub BestFit(column As GridColumn)
-            If _table Is Nothing OrElse Not _table.Columns.Contains(column.FieldName) Then Return
-            _table.AutoResizeColumn(_table.Columns(column.FieldName).Index, DataGridViewAutoSizeColumnMode.AllCells)
+        ''' <summary>Shows changes once the current event is over (or when the view first shows).</summary>
+        Private Sub Schedule(valuesOnly As Boolean)
+            If _pending Then
+                _valuesOnly = _valuesOnly AndAlso valuesOnly
+                Return
+            End If
+            _pending = True
+            _valuesOnly = valuesOnly
+            If Not ViewControl.IsHandleCreated Then Return
+            ViewControl.BeginInvoke(New MethodInvoker(Sub()
+                                                          If Not _pending OrElse ViewControl.IsDisposed Then Return
+                                                          If _valuesOnly Then _pending = False : ShowValues() Else RefreshRows()
+                                                      End Sub))
         End Sub
+
+        ''' <summary>Lets a view show what changed before its control had a window.</summary>
+        Protected Sub ShowPending()
+            If _pending Then RefreshRows()
+        End Sub
+
+        ''' <summary>The visible columns in display order, fixed ones first.</summary>
+        Friend Overridable Function ShownColumns() As List(Of GridColumn)
+            Return Columns.Where(Function(c) c.Visible).OrderBy(Function(c) If(c.Fixed = FixedStyle.Left, 0, 1)).ThenBy(Function(c) If(c.VisibleIndex < 0, Integer.MaxValue, c.VisibleIndex)).ToList()
+        End Function
+
+        Protected Function CanEdit(column As GridColumn) As Boolean
+            Return Editable AndAlso Not column.OptionsColumn.ReadOnly AndAlso column.OptionsColumn.AllowEdit
+        End Function
 
         ''' <summary>One column per field of the data source.</summary>
         Public Sub PopulateColumns(dataSource As Object)
@@ -241,95 +210,148 @@ Namespace DevExpress.XtraGrid.Views.Base
             Next
         End Sub
 
+        ''' <summary>The number of data rows.</summary>
         Public ReadOnly Property RowCount As Integer
             Get
-                Return If(_table Is Nothing, 0, _table.Rows.Count)
+                Return If(_list Is Nothing, 0, _list.Count)
             End Get
         End Property
 
-        ''' <summary>The handle of the focused row (the row's position), or a negative number when none.</summary>
+        Protected Function [Property](fieldName As String) As PropertyDescriptor
+            Return If(_properties Is Nothing, Nothing, _properties.Find(fieldName, True))
+        End Function
+
+        ''' <summary>The row object (e.g. a DataRowView) of a data row, or Nothing.</summary>
+        Friend Function GetRow(rowHandle As Integer) As Object
+            Return If(IsDataRow(rowHandle), _list(rowHandle), Nothing)
+        End Function
+
+        Private Shared Function KeyOf(item As Object) As Object
+            Dim view As DataRowView = TryCast(item, DataRowView)
+            Return If(view Is Nothing, item, view.Row)
+        End Function
+
+        ''' <summary>The handle of the focused row: a data row's position, a group row's negative handle, or NoRow.</summary>
         Public ReadOnly Property FocusedRowHandle As Integer
             Get
-                If _table Is Nothing OrElse _table.CurrentCell Is Nothing Then Return Integer.MinValue
-                Return _table.CurrentCell.RowIndex
+                Return _focused
             End Get
         End Property
 
-        Public ReadOnly Property FocusedColumn As GridColumn
-            Get
-                If _table Is Nothing OrElse _table.CurrentCell Is Nothing Then Return Nothing
-                Return ColumnOf(_table.CurrentCell.ColumnIndex)
-            End Get
-        End Property
+        ''' <summary>The data row to focus after the rows were shown afresh: a new row, else the one focused before.</summary>
+        Protected Function RowToFocus() As Integer
+            For Each key As Object In {_newKey, _focusedKey}
+                If key Is Nothing Then Continue For
+                For i As Integer = 0 To RowCount - 1
+                    If KeyOf(_list(i)) Is key Then _newKey = Nothing : Return i
+                Next
+            Next
+            _newKey = Nothing
+            Return NoRow
+        End Function
+
+        ''' <summary>Notes the row the user is on; a data row becomes the current row of a BindingSource.</summary>
+        Protected Sub NoteFocus(rowHandle As Integer)
+            If IsDataRow(rowHandle) Then
+                _focusedKey = KeyOf(_list(rowHandle))
+                If _manager IsNot Nothing AndAlso _manager.Position <> rowHandle AndAlso rowHandle < _manager.Count Then _manager.Position = rowHandle
+            End If
+            If rowHandle = _focused Then Return
+            Dim previous As Integer = _focused
+            _focused = rowHandle
+            RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(previous, rowHandle))
+        End Sub
 
         Public Function IsDataRow(rowHandle As Integer) As Boolean
             Return rowHandle >= 0 AndAlso rowHandle < RowCount
         End Function
 
-        Private Function RowObject(rowHandle As Integer) As Object
-            If Not IsDataRow(rowHandle) Then Return Nothing
-            Return _table.Rows(rowHandle).DataBoundItem
-        End Function
-
         ''' <summary>The DataRow of a row, or Nothing for no data row.</summary>
         Public Function GetDataRow(rowHandle As Integer) As DataRow
-            Dim view As DataRowView = TryCast(RowObject(rowHandle), DataRowView)
+            Dim view As DataRowView = TryCast(GetRow(rowHandle), DataRowView)
             Return If(view Is Nothing, Nothing, view.Row)
         End Function
 
-        Public Function GetRowCellValue(rowHandle As Integer, fieldName As String) As Object
-            Dim item As Object = RowObject(rowHandle)
-            If item Is Nothing Then Return Nothing
-            Dim p As PropertyDescriptor = TypeDescriptor.GetProperties(item).Find(fieldName, True)
-            Return If(p Is Nothing, Nothing, p.GetValue(item))
+        ''' <summary>A cell's value; for a group row, the group's value of its grouping field.</summary>
+        Public Overridable Function GetRowCellValue(rowHandle As Integer, fieldName As String) As Object
+            Dim item As Object = GetRow(rowHandle)
+            Dim p As PropertyDescriptor = [Property](fieldName)
+            If item Is Nothing OrElse p Is Nothing Then Return Nothing
+            Return p.GetValue(item)
         End Function
 
         Public Function GetRowCellValue(rowHandle As Integer, column As GridColumn) As Object
             Return GetRowCellValue(rowHandle, column.FieldName)
         End Function
 
-        ''' <summary>Writes a value into the focused cell.</summary>
-        Public Sub SetFocusedValue(value As Object)
-            If _table Is Nothing OrElse _table.CurrentCell Is Nothing Then Return
-            Dim cell As DataGridViewCell = _table.CurrentCell
-            If _table.IsCurrentCellInEditMode AndAlso _editor IsNot Nothing Then
-                _editor.Text = If(value Is Nothing OrElse IsDBNull(value), "", Convert.ToString(value))
-            Else
-                cell.Value = value
-            End If
+        ''' <summary>
+        ''' Writes a value (text is converted, empty text is no value) into a row and reports it with
+        ''' CellValueChanged; returns False when the row's field takes no such value.
+        ''' </summary>
+        Protected Function WriteValue(rowHandle As Integer, column As GridColumn, value As Object) As Boolean
+            Dim p As PropertyDescriptor = [Property](column.FieldName)
+            If Not IsDataRow(rowHandle) OrElse p Is Nothing OrElse p.IsReadOnly Then Return False
+            If value Is Nothing OrElse (TypeOf value Is String AndAlso CStr(value).Length = 0 AndAlso p.PropertyType IsNot GetType(String)) Then value = DBNull.Value
+            Try
+                If Object.Equals(p.GetValue(_list(rowHandle)), value) Then Return True
+                p.SetValue(_list(rowHandle), value)
+            Catch ex As Exception When TypeOf ex Is ArgumentException OrElse TypeOf ex Is FormatException OrElse TypeOf ex Is InvalidCastException
+                Return False
+            End Try
+            _raising = True
+            Try
+                RaiseEvent CellValueChanged(Me, New CellValueChangedEventArgs(rowHandle, column, p.GetValue(_list(rowHandle))))
+            Finally
+                _raising = False
+            End Try
+            Return True
+        End Function
+
+        ''' <summary>Reports a value being typed into a cell.</summary>
+        Protected Sub OnCellValueChanging(column As GridColumn, value As Object)
+            RaiseEvent CellValueChanging(Me, New CellValueChangedEventArgs(_focused, column, value))
+        End Sub
+
+        ''' <summary>Asks whether the focused cell's editor may open.</summary>
+        Protected Function OnShowingEditor() As Boolean
+            Dim e As New CancelEventArgs()
+            RaiseEvent ShowingEditor(Me, e)
+            Return Not e.Cancel
+        End Function
+
+        ''' <summary>The focused column (Nothing when none).</summary>
+        Public MustOverride ReadOnly Property FocusedColumn As GridColumn
+
+        ''' <summary>Writes a value into the focused cell (into its editor while one is open).</summary>
+        Public Overridable Sub SetFocusedValue(value As Object)
+            If FocusedColumn IsNot Nothing Then WriteValue(_focused, FocusedColumn, value)
         End Sub
 
         ''' <summary>Ends the cell editor, keeping its value.</summary>
         Public Sub CloseEditor()
-            If _table IsNot Nothing Then _table.EndEdit()
+            If Not _raising Then EndEditing()
         End Sub
 
-        ''' <summary>Commits the focused row's edits to its data row.</summary>
+        ''' <summary>Ends the cell editor and commits the focused row's edits to its data row.</summary>
         Public Sub UpdateCurrentRow()
-            If _table Is Nothing Then Return
-            _table.EndEdit()
-            If _table.DataSource IsNot Nothing AndAlso _table.BindingContext IsNot Nothing Then
-                Dim manager As CurrencyManager = TryCast(_table.BindingContext(_table.DataSource, _table.DataMember), CurrencyManager)
-                If manager IsNot Nothing Then manager.EndCurrentEdit()
-            End If
+            CloseEditor()
+            If _manager IsNot Nothing Then _manager.EndCurrentEdit()
         End Sub
 
-        ''' <summary>Deletes the selected data rows (or the focused one) from the data source.</summary>
+        ''' <summary>Deletes the focused data row from the data source.</summary>
         Public Sub DeleteSelectedRows()
-            If _table Is Nothing Then Return
-            Dim rows As List(Of Integer) = _table.SelectedRows.Cast(Of DataGridViewRow)().Select(Function(r) r.Index).ToList()
-            If rows.Count = 0 AndAlso IsDataRow(FocusedRowHandle) Then rows.Add(FocusedRowHandle)
-            For Each index As Integer In rows.OrderByDescending(Function(i) i)
-                Dim view As DataRowView = TryCast(RowObject(index), DataRowView)
-                If view IsNot Nothing Then view.Delete()
-            Next
+            Dim item As Object = GetRow(_focused)
+            If TypeOf item Is DataRowView Then
+                CType(item, DataRowView).Delete()
+            ElseIf item IsNot Nothing Then
+                _list.RemoveAt(_focused)
+            End If
         End Sub
 
         Public Overrides Sub SaveLayoutToStream(stream As Stream)
             Dim writer As New StreamWriter(stream)
             For Each c As GridColumn In Columns
-                Dim shown As DataGridViewColumn = If(_table IsNot Nothing AndAlso _table.Columns.Contains(c.FieldName), _table.Columns(c.FieldName), Nothing)
-                writer.WriteLine(String.Join("|", c.FieldName, c.Visible.ToString(), c.VisibleIndex.ToString(), If(shown Is Nothing, c.Width, shown.Width).ToString()))
+                writer.WriteLine(String.Join("|", c.FieldName, c.Visible.ToString(), c.VisibleIndex.ToString(), c.Width.ToString()))
             Next
             writer.Flush()
         End Sub
