@@ -214,7 +214,8 @@ Public Class DAtmpDataTable
         Try
 
             If changes IsNot Nothing Then
-                For Each dr As DataRow In changes.Rows
+                ' The table's own rows, so that Insert can give a new row its item's ID.
+                For Each dr As DataRow In dt.Rows
                     Select Case dr.RowState
                         ' An added row creates a new information item for the table's family
                         ' member.
@@ -318,6 +319,7 @@ Public Class DAtmpDataTable
         ' The item row is added before its attribute rows are created.
         dsXML.InformationItem.Rows.Add(newInfoItemRow)
         dsXML.InformationItem.AcceptChanges()
+        dr("InformationItemID") = itemid
 
         vals = dr.ItemArray
         i = vals.Length

@@ -1,20 +1,13 @@
 ''' <summary>
-''' PLACEHOLDER: The records of an item definition as cards (issue 7).
+''' The records of an item definition as cards: the screen of GridViewScreen with its records in a
+''' card view.
 ''' </summary>
 Public Class CardViewScreen
-    Inherits DevExpress.XtraEditors.XtraUserControl
-    Implements PimView.IView
+    Inherits GridViewScreen
 
-    Public Sub New(ByVal panel As PanelDisplayName, ByVal item As InfoItemDef, ByVal views As DataDictionary.PIMDataSet, ByVal data As DataDictionary.XMLData, ByVal familyMember As Integer)
-    End Sub
-
-    Public Sub PrintPreview() Implements PimView.IView.PrintPreview
-    End Sub
-
-    Public Sub SaveData() Implements PimView.IView.SaveData
-    End Sub
-
-    Public Sub ChangeFamilyMember(ByVal familyMemberID As Integer) Implements PimView.IView.ChangeFamilyMember
+    Public Sub New(ByVal PanelDisplay As PanelDisplayName, ByVal infoItem As InfoItemDef, ByVal DS As DataDictionary.PIMDataSet, ByVal dsXMLData As DataDictionary.XMLData, ByVal familyMember As Integer)
+        MyBase.New(PanelDisplay, infoItem, DS, dsXMLData, familyMember)
+        InitializeComponent()
     End Sub
 
 End Class

@@ -1,0 +1,112 @@
+Imports DataAccess
+Imports DataDictionary
+Imports UserInterface
+Imports Xunit
+
+Public Class RecordScreenTests
+
+    ''' <summary>Clicks an entry of a screen's own bar, found by its caption.</summary>
+    Private Shared Sub ClickBar(ByVal screen As Control, ByVal caption As String)
+        Dim strips As New Stack(Of Control)({screen})
+        While strips.Count > 0
+            Dim c As Control = strips.Pop
+            If TypeOf c Is ToolStrip Then
+                Dim item As ToolStripItem = CType(c, ToolStrip).Items.Cast(Of ToolStripItem).FirstOrDefault(Function(i) i.Text = caption)
+                If item IsNot Nothing Then item.PerformClick() : Return
+            End If
+            For Each child As Control In c.Controls
+                strips.Push(child)
+            Next
+        End While
+        Throw New ArgumentException("No bar entry " & caption)
+    End Sub
+
+    ''' <summary>Opens a navigation item; returns the table its screen shows.</summary>
+    Private Shared Function Open(ByVal main As frmMain, ByVal item As InfoItemDef) As DataTable
+        main.tlQuickDates.FocusedNode = main.tlQuickDates.FindNodeByKeyID(item)
+        main.ChangeMenuItem()
+        System.Windows.Forms.Application.DoEvents()
+        Return main.PIMDataSet1.Tables(TableNames.MeasurementData)
+    End Function
+
+    <Fact>
+    Public Sub Records_AddedEditedAndDeletedInGridAndCards_AreKeptAcrossPanelsAndARestart()
+        Dim main As frmMain = Program.LoggedInMainWindow()
+        Dim addresses As DataTable = Open(main, InfoItemDef.My_Addresses)
+        Dim grid As GridViewScreen = Program.Panel(Of GridViewScreen)(main)
+        ClickBar(grid, "New record")
+        ClickBar(grid, "New record")
+        addresses.Rows(0)("Description") = "Home"
+        addresses.Rows(0)("City") = "Leeds"
+        addresses.Rows(1)("Description") = "Work"
+
+        Dim contacts As DataTable = Open(main, InfoItemDef.My_Contacts)
+        Dim cards As CardViewScreen = Program.Panel(Of CardViewScreen)(main)
+        ClickBar(cards, "New record")
+        ClickBar(cards, "New record")
+        contacts.Rows(0)("Name") = "Ann"
+        contacts.Rows(1)("Name") = "Bob"
+
+        ' Back on each item, the records are there; one is edited and one deleted.
+        addresses = Open(main, InfoItemDef.My_Addresses)
+        Assert.Equal({"Home", "Work"}, addresses.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Description"))).OrderBy(Function(s) s).ToArray)
+        addresses.Select("Description = 'Home'")(0)("City") = "York"
+        addresses.Select("Description = 'Work'")(0).Delete()
+        contacts = Open(main, InfoItemDef.My_Contacts)
+        contacts.Select("Name = 'Bob'")(0).Delete()
+        contacts.Select("Name = 'Ann'")(0)("Phone") = "0113 496 0000"
+        main.Close()
+        main.Dispose()
+
+        Program.Start()
+        main = Program.ShowMainWindow()
+        Program.Panel(Of LoginScreen)(main).txtPassword.Text = "Secret#2026"
+        Program.WithDialogs(Sub() Program.Panel(Of LoginScreen)(main).btnLogin.PerformClick())
+        addresses = Open(main, InfoItemDef.My_Addresses)
+        Assert.Equal("Home|York", String.Join("|", addresses.Rows.Cast(Of DataRow).Select(Function(r) r("Description").ToString & "|" & r("City").ToString)))
+        contacts = Open(main, InfoItemDef.My_Contacts)
+        Assert.Equal("Ann|0113 496 0000", String.Join("|", contacts.Rows.Cast(Of DataRow).Select(Function(r) r("Name").ToString & "|" & r("Phone").ToString)))
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Save_GivesANewRecordItsItem_SoALaterEditIsSaved()
+        Dim store As XMLData = AttributeTableTests.StoreWithDefinitions()
+        Dim views As New PIMDataSet
+        Dim da As New DAtmpDataTable
+        da.Create(store, views, 10, 1)
+        Dim records As DataTable = views.Tables(da.TempTableName)
+        records.Rows.Add(Nothing, "Ann")
+        da.Save(records, 10, store)
+        records.Rows(0)("Salary") = 12D
+        Assert.True(da.Save(records, 10, store))
+
+        da.Create(store, views, 10, 1)
+        da.Load(store, views, 10)
+        Assert.Equal(12D, views.Tables(da.TempTableName).Rows(0)("Salary"))
+    End Sub
+
+    <Fact>
+    Public Sub RestrictedItem_OpensOnlyWithThePassword()
+        Dim main As frmMain = Program.LoggedInMainWindow()
+        main.XMLData.SideBarRestricted.Select("SideBarID = " & CInt(InfoItemDef.My_Contacts))(0)("HasRestrictedAccess") = True
+        For Each password As String In {"wrong", "Secret#2026"}
+            Dim asked As Boolean = False
+            Dim answer As EventHandler = Sub()
+                                             Dim dialog As frmConfirmPassword = System.Windows.Forms.Application.OpenForms.OfType(Of frmConfirmPassword).FirstOrDefault
+                                             If dialog Is Nothing Then Return
+                                             asked = True
+                                             dialog.txtPassword.Text = password
+                                             dialog.Close()
+                                         End Sub
+            AddHandler System.Windows.Forms.Application.Idle, answer
+            Open(main, InfoItemDef.My_Contacts)
+            RemoveHandler System.Windows.Forms.Application.Idle, answer
+            Assert.True(asked)
+            Assert.Equal(password <> "wrong", main.SplitContainerControl1.Panel2.Controls.OfType(Of CardViewScreen).Any)
+            Open(main, InfoItemDef.My_Addresses)
+        Next
+        main.Dispose()
+    End Sub
+
+End Class
