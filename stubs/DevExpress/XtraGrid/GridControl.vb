@@ -126,6 +126,8 @@ Namespace DevExpress.XtraGrid
                 Return _mainView
             End Get
             Set(value As BaseView)
+                Dim previous As ColumnView = TryCast(_mainView, ColumnView)
+                If previous IsNot Nothing AndAlso previous IsNot value Then Controls.Remove(previous.ViewControl)
                 _mainView = value
                 If value IsNot Nothing Then value.GridControl = Me
                 Bind()

@@ -182,12 +182,12 @@ Namespace DevExpress.XtraGrid.Views.Layout
             NoteFocus(CInt(box.Parent.Tag))
         End Sub
 
-        ''' <summary>Writes an editor's text into its row if it changed (text the field cannot take is undone).</summary>
+        ''' <summary>Writes what the user typed into an editor into its row (text the field cannot take is undone).</summary>
         Private Sub Commit(box As TextBox)
-            If box.IsDisposed OrElse box.ReadOnly OrElse box.Parent Is Nothing Then Return
+            If box.IsDisposed OrElse Not box.Modified OrElse box.Parent Is Nothing Then Return
+            box.Modified = False
             Dim rowHandle As Integer = CInt(box.Parent.Tag), column As GridColumn = CType(box.Tag, GridColumn)
-            Dim shown As String = column.DisplayFormat.Format(GetRowCellValue(rowHandle, column.FieldName))
-            If box.Text <> shown AndAlso Not WriteValue(rowHandle, column, box.Text) Then box.Text = shown
+            If Not WriteValue(rowHandle, column, box.Text) Then box.Text = column.DisplayFormat.Format(GetRowCellValue(rowHandle, column.FieldName))
         End Sub
 
         Protected Overrides Sub ShowValues()
