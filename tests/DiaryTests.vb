@@ -34,4 +34,22 @@ Public Class DiaryTests
         main.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub HealthRecords_AreWrittenByTheScreenWhenTheWholeStoreIsSaved()
+        Dim main As frmMain = Program.LoggedInMainWindow()
+        main.tlQuickDates.FocusedNode = main.tlQuickDates.FindNodeByKeyID(InfoItemDef.My_Health)
+        main.ChangeMenuItem()
+        Assert.NotNull(Program.Panel(Of MyHealth)(main))
+        main.PIMDataSet1.Tables(TableNames.MeasurementData).Rows.Add(Nothing, "Asthma", "Dr Brown")
+        main.SelectMenuNodeItem(InfoItemDef.My_Diary)
+
+        Dim stored As New XMLData
+        Dim doc As Xml.XmlDocument = UserInterface.UserStorage.Storage.GetXMLDocument(UserInterface.UserStorage.Storage.StorageName.PIMData)
+        Framework.ELNEDORServices.XMLEncryptDecrypt(doc, Framework.ELNEDORServices.CryptoAction.Decrypt)
+        stored.ReadXml(New Xml.XmlTextReader(New IO.StringReader(doc.OuterXml)))
+        Dim item As DataRow = stored.InformationItem.Select("InformationItemDefinitionID = " & CInt(InfoItemDef.My_Health)).Single
+        Assert.Equal({"Asthma", "Dr Brown"}, stored.ItemAttribute.Select("InformationItemID = " & item("ID").ToString, "ItemAttributeDefinitionID").Select(Function(r) r("AttributeValue")).ToArray)
+        main.Dispose()
+    End Sub
+
 End Class

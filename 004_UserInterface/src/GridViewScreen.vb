@@ -89,7 +89,7 @@ Public Class GridViewScreen
     End Sub
 
     ''' <summary>Commits what is being typed; frmMain then saves the table.</summary>
-    Public Sub SaveData() Implements PimView.IView.SaveData
+    Public Overridable Sub SaveData() Implements PimView.IView.SaveData
         RecordsView.CloseEditor()
         RecordsView.UpdateCurrentRow()
     End Sub
@@ -97,11 +97,16 @@ Public Class GridViewScreen
     ''' <summary>Saves the records shown into the PIM data, then shows those of the other member.</summary>
     Public Sub ChangeFamilyMember(ByVal familyMemberID As Integer) Implements PimView.IView.ChangeFamilyMember
         SaveData()
-        Dim dbOps As New DataAccess.DAtmpDataTable
-        dbOps.Save(mdtRecords, mInfoItem, mXMLDS)
+        SaveRecords()
         miFamilyMember = familyMemberID
         LoadRecords()
     End Sub
 #End Region
+
+    ''' <summary>Writes the records' changes into the PIM data.</summary>
+    Protected Sub SaveRecords()
+        Dim dbOps As New DataAccess.DAtmpDataTable
+        dbOps.Save(mdtRecords, mInfoItem, mXMLDS)
+    End Sub
 
 End Class

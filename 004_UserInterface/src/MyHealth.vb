@@ -1,20 +1,18 @@
 ''' <summary>
-''' PLACEHOLDER: The health records (issue 14).
+''' The health records: the records screen of the My Health item. frmMain saves the whole PIM store
+''' for this panel rather than its attribute table, so the screen writes its records into the PIM
+''' data itself when it saves.
 ''' </summary>
 Public Class MyHealth
-    Inherits DevExpress.XtraEditors.XtraUserControl
-    Implements PimView.IView
+    Inherits GridViewScreen
 
-    Public Sub New(ByVal panel As PanelDisplayName, ByVal item As InfoItemDef, ByVal views As DataDictionary.PIMDataSet, ByVal data As DataDictionary.XMLData, ByVal familyMember As Integer)
+    Public Sub New(ByVal PanelDisplay As PanelDisplayName, ByVal infoItem As InfoItemDef, ByVal DS As DataDictionary.PIMDataSet, ByVal dsXMLData As DataDictionary.XMLData, ByVal familyMember As Integer)
+        MyBase.New(PanelDisplay, infoItem, DS, dsXMLData, familyMember)
     End Sub
 
-    Public Sub PrintPreview() Implements PimView.IView.PrintPreview
-    End Sub
-
-    Public Sub SaveData() Implements PimView.IView.SaveData
-    End Sub
-
-    Public Sub ChangeFamilyMember(ByVal familyMemberID As Integer) Implements PimView.IView.ChangeFamilyMember
+    Public Overrides Sub SaveData()
+        MyBase.SaveData()
+        SaveRecords()
     End Sub
 
 End Class
