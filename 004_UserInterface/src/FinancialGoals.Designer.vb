@@ -396,6 +396,34 @@ Partial Class FinancialGoals
         Me.BarEditItemPredefinedGoalList.Name = "BarEditItemPredefinedGoalList"
         Me.BarEditItemPredefinedGoalList.Tag = "predefined_goal"
         '
+        'barDockControlTop
+        '
+        Me.barDockControlTop.CausesValidation = False
+        Me.barDockControlTop.Dock = System.Windows.Forms.DockStyle.Top
+        Me.barDockControlTop.Location = New System.Drawing.Point(0, 0)
+        Me.barDockControlTop.Size = New System.Drawing.Size(873, 26)
+        '
+        'barDockControlBottom
+        '
+        Me.barDockControlBottom.CausesValidation = False
+        Me.barDockControlBottom.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.barDockControlBottom.Location = New System.Drawing.Point(0, 492)
+        Me.barDockControlBottom.Size = New System.Drawing.Size(873, 0)
+        '
+        'barDockControlLeft
+        '
+        Me.barDockControlLeft.CausesValidation = False
+        Me.barDockControlLeft.Dock = System.Windows.Forms.DockStyle.Left
+        Me.barDockControlLeft.Location = New System.Drawing.Point(0, 26)
+        Me.barDockControlLeft.Size = New System.Drawing.Size(0, 466)
+        '
+        'barDockControlRight
+        '
+        Me.barDockControlRight.CausesValidation = False
+        Me.barDockControlRight.Dock = System.Windows.Forms.DockStyle.Right
+        Me.barDockControlRight.Location = New System.Drawing.Point(873, 26)
+        Me.barDockControlRight.Size = New System.Drawing.Size(0, 466)
+        '
         'FinancialGoals
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)

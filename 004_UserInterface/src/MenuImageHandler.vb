@@ -18,6 +18,8 @@ Public NotInheritable Class MenuImageHandler
                 rowCount = data.NettWorth.Rows.Count
             Case InfoItemDef.My_Goals, InfoItemDef.My_GoalsF
                 rowCount = data.GoalDetails.Rows.Count
+                ' The goals' node carries the definition My_GoalsF, whichever name the screen passes.
+                item = InfoItemDef.My_GoalsF
             Case InfoItemDef.My_Diary
                 rowCount = data.MyDiary.Rows.Count
             Case Else

@@ -67,7 +67,7 @@ Public Class MyProperty
 
 
         Try
-            Dim dt As New DataAccess.DAtmpDataTable
+            Dim dt As New DataAccess.DAtmpDataTable("SomePagesTable")
             dt.Create(mdsXMLData, mdsPim, CInt(itemDef), mFamilyMemberID)
             dt.Load(mdsXMLData, mdsPim, CInt(itemDef))
 
@@ -105,12 +105,12 @@ Public Class MyProperty
     Private Function GetItemTitle(ByVal itemDef As InfoItemDef) As String
         'Get the title from the vwSideBar view
         Dim dv As New DataView(mdsPim.vwSideBar)
-        dv.RowFilter = "IMCategoryID = " & CInt(itemDef)
+        dv.RowFilter = "ItemClassificationID = " & CInt(itemDef)
 
         ' Zero or several matching sidebar rows fall back to "Title", and such categories then
         ' share one group.
         If dv.Count = 1 Then
-            Return CStr(dv.Item(0)("SideBarTitle"))
+            Return CStr(dv.Item(0)("Title"))
         End If
         Return "Title"
     End Function

@@ -190,12 +190,12 @@ Partial Public Class frmMain
     End Sub
     Public Sub SelectMenuNodeItem(ByVal NodeID As InfoItemDef)
         If Me.tlQuickDates.CanSelect Then
-            ' The ElseIf keeps the mapping to one step: My_GoalsF selects the My_Goals node, and
-            ' My_Goals selects My_Finances, so My_GoalsF never ends up at My_Finances.
-            If NodeID = InfoItemDef.My_GoalsF Then
+            ' The tree is keyed by side-bar ID (PanelDisplayName): My_Finances selects node 4, and the
+            ' ElseIf keeps My_Goals to one step, to node 46 (My_GoalsF), so neither ends up at the other.
+            If NodeID = InfoItemDef.My_Finances Then
                 NodeID = InfoItemDef.My_Goals
             ElseIf NodeID = InfoItemDef.My_Goals Then
-                NodeID = InfoItemDef.My_Finances
+                NodeID = InfoItemDef.My_GoalsF
             End If
             Dim trlNode As DevExpress.XtraTreeList.Nodes.TreeListNode
             trlNode = Me.tlQuickDates.FindNodeByKeyID(CInt(NodeID))

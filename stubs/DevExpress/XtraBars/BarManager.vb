@@ -268,6 +268,7 @@ Namespace DevExpress.XtraBars
                 If c.Visible Then total += c.Height
             Next
             If Dock = DockStyle.Top OrElse Dock = DockStyle.Bottom Then Height = total
+            If Parent IsNot Nothing Then Parent.PerformLayout()
         End Sub
     End Class
 

@@ -250,13 +250,14 @@ Namespace DevExpress.XtraGrid.Views.Base
             Return NoRow
         End Function
 
-        ''' <summary>Notes the row the user is on; a data row becomes the current row of a BindingSource.</summary>
+        ''' <summary>Notes the row the user is on (FocusedRowChanged when its handle or the row under it changes); a data row becomes the current row of a BindingSource.</summary>
         Protected Sub NoteFocus(rowHandle As Integer)
+            Dim previousKey As Object = _focusedKey
             If IsDataRow(rowHandle) Then
                 _focusedKey = KeyOf(_list(rowHandle))
                 If _manager IsNot Nothing AndAlso _manager.Position <> rowHandle AndAlso rowHandle < _manager.Count Then _manager.Position = rowHandle
             End If
-            If rowHandle = _focused Then Return
+            If rowHandle = _focused AndAlso Object.Equals(_focusedKey, previousKey) Then Return
             Dim previous As Integer = _focused
             _focused = rowHandle
             RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(previous, rowHandle))
