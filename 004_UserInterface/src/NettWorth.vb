@@ -127,17 +127,20 @@ Public Class NettWorth
                 ' zero cell removes the stored value rather than keeping a zero.
                 If (IsDBNull(e.Value)) OrElse CType(e.Value, Integer) = 0 Then
                     NettWorthValues.DeleteRow(_dsXMLData, nettWorthID, nettWorthYear)
+                    ' The cleared year and those after it are projected again from the year
+                    ' before it (from the cleared year itself in the first year).
+                    nettWorthYear = Math.Max(nettWorthYear - 1, GetMaxHistoryYear)
                 Else
                     NettWorthValues.AddUpdateRow(_dsXMLData, nettWorthID, nettWorthYear, CType(e.Value, Decimal))
                 End If
 
                 NettWorthData.CalculateRow(_dsXMLData, _nettWorthDataTable, nettWorthID, nettWorthYear, GetMinProjectYear)
 
-            Case "CALCTOTALASSET"
+            Case "DEFAULTGROWTHRATE"
 
                 NettWorthData.CalculateRow(_dsXMLData, _nettWorthDataTable, nettWorthID, GetMaxHistoryYear, GetMinProjectYear)
 
-            Case "LOANSETUP"
+            Case "LOANAMOUNT"
 
                 If (IsDBNull(e.Value)) OrElse CType(e.Value, Integer) = 0 Then
                     NettWorthValues.DeleteByParentRow(_dsXMLData, nettWorthID)
@@ -176,6 +179,8 @@ Public Class NettWorth
         ' The ID is read before the grid rows are removed, while the focused row is still the one
         ' the user chose.
         DeleteRow(CInt(FinanceView.GetRowCellValue(FinanceView.FocusedRowHandle, "ID")))
+        ' A cancelled delete leaves the row in the store, so it stays in the grid too.
+        If Not IsNothing(_dsXMLData.NettWorth.FindByID(CInt(FinanceView.GetRowCellValue(FinanceView.FocusedRowHandle, "ID")))) Then Exit Sub
         FinanceView.DeleteSelectedRows()
     End Sub
 
@@ -202,7 +207,7 @@ Public Class NettWorth
                     If e.SummaryProcess = DevExpress.Data.CustomSummaryProcess.Finalize Then
                         ' Reads Type from the group row being summarised, so each group footer
                         ' gets its own label.
-                        If CStr(view.GetRowCellValue(e.RowHandle, "Type")) = "A" Then
+                        If CStr(view.GetRowCellValue(e.RowHandle, "Type")) = "Asset" Then
                             e.TotalValue = "APPRECIATION"
                         Else
                             e.TotalValue = "LOAN COST"
@@ -212,9 +217,9 @@ Public Class NettWorth
                 Case "TOTALASSETLIABILITY"
 
                     If e.SummaryProcess = DevExpress.Data.CustomSummaryProcess.Finalize Then
-                        ' The LoanSetupValue footer cell carries the label for the net worth
+                        ' The Description footer cell carries the label for the net worth
                         ' figures beside it.
-                        If columnName = "LoanSetupValue" Then
+                        If columnName = "Description" Then
                             e.TotalValue = "TOTAL NETT WORTH"  'specify total nett worth on this cell
                         Else
                             ' The result is assets minus liabilities for this column; 250,000 in
@@ -327,6 +332,14 @@ Public Class NettWorth
 
                     Case "NO_OF_LOAN_YEARS"
                         col.Visible = False
+
+                    Case "LoanBeginsYear"
+                        col.Visible = False
+
+                    Case Constants._TotalLiability
+                        col.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+                        col.DisplayFormat.FormatString = "c2"
+                        col.OptionsColumn.AllowEdit = False
 
                     Case "LoanSetupValue"
                         col.Caption = "Loan Amount"
@@ -447,7 +460,7 @@ Public Class NettWorth
     End Property
 
     ''' <summary>
-    ''' Returns the largest field name among columns tagged PROJECTEDYEARVALUE, or -1 if there are
+    ''' Returns the largest field name among columns tagged NEWTYEARVALUE, or -1 if there are
     ''' none.
     ''' </summary>
     Private ReadOnly Property GetMinProjectYear() As Integer
@@ -456,7 +469,7 @@ Public Class NettWorth
             Dim minYear As Integer = -1
             For Each col As GridColumn In FinanceView.Columns
                 If Not col.Tag Is Nothing Then
-                    If CType(col.Tag, String) = "PROJECTEDYEARVALUE" Then
+                    If CType(col.Tag, String) = "NEWTYEARVALUE" Then
 
                         If minYear = -1 Then
                             minYear = CType(col.FieldName, Integer)
@@ -630,7 +643,7 @@ Public Class NettWorth
         Dim columnName As String = e.Column.FieldName
         Dim row As DataRow = FinanceView.GetDataRow(e.RowHandle)
         If Not row Is Nothing Then
-            If CStr(row("Type")) = "A" Then
+            If CStr(row("Type")) = "Asset" Then
                 If columnName = "appreciationrate" Or columnName = "LoanSetupValue" Then
                     e.Appearance.BackColor = Color.WhiteSmoke
                 End If
@@ -653,7 +666,7 @@ Public Class NettWorth
         Dim row As DataRow = FinanceView.GetDataRow(FinanceView.FocusedRowHandle)
         If Not row Is Nothing Then
 
-            If CStr(row("Type")) = "A" Then
+            If CStr(row("Type")) = "Asset" Then
                 If FinanceView.FocusedColumn.FieldName = "appreciationrate" Then
                     e.Cancel = True
                 End If

@@ -267,7 +267,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 _table.Columns.Clear()
                 For Each c As GridColumn In ShownColumns()
                     Dim p As System.ComponentModel.PropertyDescriptor = [Property](c.FieldName)
-                    Dim column As New DataGridViewTextBoxColumn With {.Name = c.FieldName, .HeaderText = c.Caption, .Tag = c,
+                    Dim column As New DataGridViewTextBoxColumn With {.Name = c.FieldName, .HeaderText = c.Caption, .Tag = c, .CellTemplate = New TextCell(),
                         .SortMode = DataGridViewColumnSortMode.NotSortable, .ValueType = If(p Is Nothing, GetType(String), p.PropertyType),
                         .Width = Math.Max(c.Width, Math.Max(c.MinWidth, 5)), .FillWeight = Math.Max(c.Width, 1), .Frozen = (c.Fixed = FixedStyle.Left),
                         .ReadOnly = Not CanEdit(c)}
@@ -304,6 +304,16 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End If
             NoteFocus(CurrentHandle())
         End Sub
+
+        ''' <summary>A text cell whose empty text is no value, also in a column of numbers.</summary>
+        Private Class TextCell
+            Inherits DataGridViewTextBoxCell
+
+            Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle, formattedValueTypeConverter As System.ComponentModel.TypeConverter, valueTypeConverter As System.ComponentModel.TypeConverter) As Object
+                If "".Equals(formattedValue) AndAlso ValueType IsNot GetType(String) Then Return DBNull.Value
+                Return MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter)
+            End Function
+        End Class
 
         Private Shared Function IsNumber(type As Type) As Boolean
             Return {GetType(Decimal), GetType(Double), GetType(Single), GetType(Integer), GetType(Long), GetType(Short)}.Contains(type)
