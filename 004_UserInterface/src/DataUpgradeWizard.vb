@@ -1,11 +1,34 @@
+Imports Framework
+
 ''' <summary>
-''' PLACEHOLDER: The upgrade screen (issue 12).
+''' The upgrade page of the services menu: shows the licence the program runs under and opens the
+''' purchase address, where a licence key for a longer subscription is bought. Cancel returns to
+''' the services page.
 ''' </summary>
 Public Class DataUpgradeWizard
-    Inherits DevExpress.XtraEditors.XtraUserControl
     Implements PimView.IView
 
-    Public Sub New()
+    Private Sub DataUpgradeWizard_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            Dim row As DataDictionary.SecurityData.SecuritySettingsRow = PimCommon.SecurityInfo.Instance.SettingsRow
+            For Each licence As DataRow In PimCommon.SecurityInfo.Instance.RegistrationTypeLookup.Select("RegistrationTypeID = " & row.RegistrationTypeID)
+                lblLicence.Text = "Your licence: " & licence("RegistrationType").ToString & ", registered to " & row.RegisteredToDate.ToShortDateString & "."
+            Next
+        Catch ex As Exception
+            ELNEDORServices.WriteEvent(ex, "")
+        End Try
+    End Sub
+
+    Private Sub butPurchase_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butPurchase.Click
+        Try
+            Process.Start(My.Settings.WebURL_Purchase)
+        Catch ex As Exception
+            ELNEDORServices.WriteEvent(ex, "")
+        End Try
+    End Sub
+
+    Private Sub butCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butCancel.Click
+        My.Application.GetMainForm().LoadPanel(PanelDisplayName.PIM_Services, InfoItemDef.Unknown, "Settings", False)
     End Sub
 
     Public Sub PrintPreview() Implements PimView.IView.PrintPreview

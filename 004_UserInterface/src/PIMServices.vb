@@ -71,7 +71,7 @@ Public Class PIMServices
 
         End Try
     End Sub
-    Private Sub Link_OpenLink(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.OpenLinkEventArgs)
+    Private Sub Link_OpenLink(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.OpenLinkEventArgs) Handles ContactLink.OpenLink, TellFriendsLink.OpenLink
         Try
             Dim regKey As String
             Try
@@ -91,8 +91,8 @@ Public Class PIMServices
 
 
     ''' <summary>
-    ''' Trial mode disables both the account and upgrade buttons. TrialHandler then chooses between
-    ''' the buy-a-key wording and the activate-now wording for their labels.
+    ''' Trial mode disables both the account and upgrade buttons. The grace period then chooses
+    ''' between the buy-a-key wording and the activate-now wording for their labels.
     ''' </summary>
     Private Sub PIMServices_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Disable account button if we are in Trial Demo Mode.
@@ -110,7 +110,7 @@ Public Class PIMServices
             AccountInfoButton.Enabled = True
             AccountLabel.Text = "Account Information  - View or purchase your account information."
             UpgradeButton.Enabled = True
-            UpgradeLabel.Text = "Account Information - View or purchase your account information."
+            UpgradeLabel.Text = "Upgrade Wizard - Upgrade your Subscription here."
 
         End If
 
@@ -151,7 +151,7 @@ Public Class PIMServices
                     ' date equal to today therefore lands in different branches for the two
                     ' groups.
                     If row.RegisteredToDate >= Today Then
-                        dateDisplay = "Your subscription has expired. Please renew today to restore access to your data.  Expiration Date: " & _
+                        dateDisplay = "Your subscription is current. Please renew before it expires to keep access to your data.  Expiration Date: " & _
                             row.RegisteredToDate.ToShortDateString
                         ' Annual never sets the expiring flag. Only family and life do.
                         expriring = False

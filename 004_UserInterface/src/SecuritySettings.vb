@@ -112,6 +112,7 @@ Public Class SecuritySettings
             End With
             PimCommon.SecurityInfo.Instance.Save()
             _sidebarRestricted.SaveRestrictions(clbRestrictedAccess.Items)
+            My.Application.GetMainForm().ReloadServicesMenu()
         Catch ex As Exception
             ELNEDORServices.WriteEvent(ex, "")
             returnval = False

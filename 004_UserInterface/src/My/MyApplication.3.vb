@@ -93,6 +93,9 @@ Partial Class MyApplication
 
     Private Sub MyApplication_Startup(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
         Try
+            ' Without the Windows Forms context on the UI thread, Mono's web service calls made
+            ' there can't wait on a message loop that is not running (they would time out).
+            WindowsFormsSynchronizationContext.AutoInstall = False
             ' make sure there is a local temp folder
             UserUtil.CreateLocalTempfolder()
             _runningOnUSB = UserUtil.StartupDriveInfo.DriveType = DriveType.Removable
