@@ -85,11 +85,11 @@ Public Class Finances
         ' than the old one.
         Me.FinanceView.UpdateCurrentRow()
 
-        If Not e.Column.Tag Is Nothing AndAlso CType(e.Column.Tag, String) = "Description" Then
+        If Not e.Column.Tag Is Nothing AndAlso CType(e.Column.Tag, String) <> "Description" Then
             If IsDBNull(e.Value) Then
                 mDA.CalculateRow(mdtJobs, CType(FinanceView.GetRowCellValue(e.RowHandle, "ID"), Integer), e.Column.FieldName, 0)
             Else
-                mDA.CalculateRow(mdtJobs, CType(FinanceView.GetRowCellValue(e.RowHandle, "FinanceType"), Integer), e.Column.FieldName, CDec(e.Value))
+                mDA.CalculateRow(mdtJobs, CType(FinanceView.GetRowCellValue(e.RowHandle, "ID"), Integer), e.Column.FieldName, CDec(e.Value))
             End If
         End If
     End Sub
@@ -143,14 +143,17 @@ Public Class Finances
                 If e.SummaryProcess = DevExpress.Data.CustomSummaryProcess.Finalize Then
                     ' The group label relies on FinanceType holding the text "Expenditure". Any
                     ' other value, including null, is labelled as income.
+                    ' Once the table is there, the label ends with the number of lines of its type in it.
                     If CType(view.GetRowCellValue(e.RowHandle, "FinanceType"), String) = "Expenditure" Then
                         e.TotalValue = "Expense count: "
+                        If mdtJobs IsNot Nothing Then e.TotalValue = CStr(e.TotalValue) & mdtJobs.Select("FinanceType = 'Expenditure'").Length
                     Else
                         e.TotalValue = "Income count: "
+                        If mdtJobs IsNot Nothing Then e.TotalValue = CStr(e.TotalValue) & mdtJobs.Select("FinanceType = 'Income'").Length
                     End If
                 End If
 
-            Case "WeeklyValue"
+            Case "WeeklyValue", "FortnightlyValue", "MonthlyValue", "AnnualValue"
                 ' process summary
                 If fieldName = "FinanceType" Then
                     ' The total is only set at the Finalize stage. The Start and Calculate passes
@@ -193,7 +196,7 @@ Public Class Finances
 
         dbOps.Create(Me.mXMLDS, Me.mDS, Me.miInfoItem, Me.miFamilyMember)
         dbOps.Load(Me.mXMLDS, Me.mDS, Me.miInfoItem)
-        mdtJobs = mDS.Tables("tmpDataTable")
+        mdtJobs = mDS.Tables(dbOps.TempTableName)
         Me.IncomeGrid.DataSource = mdtJobs
 
         ' The saved layout is restored only after the grid is bound, so it applies to columns that

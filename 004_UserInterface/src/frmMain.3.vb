@@ -368,6 +368,8 @@ Partial Public Class frmMain
                         ' My_Finances always opens on the income and expenditure budget and
                         ' ignores infoItemDef.
                         _pimView = New Finances(PIMDataSet1, XMLData, InfoItemDef.Income_and_Expenditure_Budget, GetSelectedUserIDByPanel(DisplayPanel))
+                        ' Its lines are saved under the budget's item too, as the node has no item of its own.
+                        _currentInfoItem = InfoItemDef.Income_and_Expenditure_Budget
                         p = _pimView
 
                         SecondSplitPanel.Controls.Add(p)

@@ -268,6 +268,9 @@ Namespace DevExpress.XtraBars
                 If c.Visible Then total += c.Height
             Next
             If Dock = DockStyle.Top OrElse Dock = DockStyle.Bottom Then Height = total
+            ' The parent lays its docked controls out again: else bars that show once a hidden parent shows
+            ' stay over the controls docked under them.
+            If Parent IsNot Nothing Then Parent.PerformLayout()
         End Sub
     End Class
 

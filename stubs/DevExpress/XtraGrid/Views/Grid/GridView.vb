@@ -171,6 +171,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Private ReadOnly _groups As New List(Of RowGroup)
         Private ReadOnly _toggled As New HashSet(Of Object)
         Private _building As Boolean
+        Private _pressed As Boolean
         Private _editor As Control
         Private _inplace As PopupBaseEdit
         Private _inplaceColumn As GridColumn
@@ -189,6 +190,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
             AddHandler _table.CellValueChanged, AddressOf CellEdited
             AddHandler _table.CurrentCellChanged, Sub() If Not _building Then CloseInplace() : NoteFocus(CurrentHandle())
             AddHandler _table.MouseClick, AddressOf ClickGroupButton
+            ' A press counts until its mouse-up is handled (Mono applies a dragged width after MouseUp).
+            AddHandler _table.MouseDown, Sub() _pressed = True
+            AddHandler _table.MouseUp, Sub() _table.BeginInvoke(New MethodInvoker(Sub() _pressed = False))
             AddHandler _table.CellDoubleClick, Sub(s, e) If e.RowIndex >= 0 AndAlso _lines(e.RowIndex).Kind = LineKind.Group Then Toggle(_lines(e.RowIndex).Group)
             AddHandler _table.ColumnWidthChanged, Sub() NoteLayout()
             AddHandler _table.ColumnDisplayIndexChanged, Sub() NoteLayout()
@@ -550,9 +554,15 @@ Namespace DevExpress.XtraGrid.Views.Grid
         ''' <summary>Takes the widths and order the user gave the columns, and reports them with Layout.</summary>
         Private Sub NoteLayout()
             If _building Then Return
+            ' Widths the Fill mode gives when the grid is sized are not the user's: only a change made
+            ' with the mouse (dragging a divider or a caption) counts, and becomes the fill weights.
+            If Not _pressed Then _footer.Invalidate() : Return
+            _building = True
             For Each column As DataGridViewColumn In _table.Columns
                 CType(column.Tag, GridColumn).NoteLayout(column.Width, column.DisplayIndex)
+                column.FillWeight = Math.Max(column.Width, 1)
             Next
+            _building = False
             _footer.Invalidate()
             RaiseEvent Layout(Me, EventArgs.Empty)
         End Sub
