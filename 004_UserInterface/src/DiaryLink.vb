@@ -56,7 +56,7 @@ Public Class DiaryLink
     Protected Overrides Sub CreateDetail(ByVal gr As DevExpress.XtraPrinting.BrickGraphics)
         gr.StringFormat = New BrickStringFormat()
         gr.StringFormat = gr.StringFormat.ChangeLineAlignment(StringAlignment.Near)
-        gr.Font = New Font(My.Forms.frmMain.Font.FontFamily, 10, FontStyle.Regular)
+        gr.Font = New Font(My.Application.GetMainForm().Font.FontFamily, 10, FontStyle.Regular)
         ' The text is laid out in a fixed 600 by 1000 box starting at the top-left of the detail
         ' area.
         Dim textBrickString As TextBrick = gr.DrawString(Me._Diary.TEXTEdit1.Text, gr.ForeColor, New RectangleF(0, 0, 600, 1000), BorderSide.None)

@@ -96,7 +96,7 @@ Public Class GridViewScreen
 
     ''' <summary>Saves the records shown into the PIM data, then shows those of the other member.</summary>
     Public Sub ChangeFamilyMember(ByVal familyMemberID As Integer) Implements PimView.IView.ChangeFamilyMember
-        SaveData()
+        MyClass.SaveData()
         SaveRecords()
         miFamilyMember = familyMemberID
         LoadRecords()

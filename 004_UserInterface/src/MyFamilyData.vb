@@ -7,7 +7,7 @@ Imports DataDictionary
 Public Class MyFamilyData
 
     Private Shared _instance As New MyFamilyData
-    Private _table As XMLData.MyFamilyMemberDataTable = New XMLData().MyFamilyMember
+    Private _table As New XMLData.MyFamilyMemberDataTable
 
     Public Const DefaultMemberID As Integer = 1
 

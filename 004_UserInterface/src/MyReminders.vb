@@ -13,14 +13,12 @@ Public Class MyReminders
         Completed
     End Enum
 
-    Private ReadOnly _tasks As XMLData.MyReminderDataTable
     Private ReadOnly _appointments As DataView
 
     ''' <param name="tasks">All reminders.</param>
     ''' <param name="appointments">The open reminders, by date.</param>
     Public Sub New(ByVal tasks As XMLData.MyReminderDataTable, ByVal appointments As DataView)
         InitializeComponent()
-        _tasks = tasks
         _appointments = appointments
         AddHandler _appointments.ListChanged, AddressOf Appointments_ListChanged
         RefreshReminders()

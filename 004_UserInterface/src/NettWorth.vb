@@ -64,7 +64,7 @@ Public Class NettWorth
     Private Sub SetFormatting()
 
         'use the main form's font
-        Dim f As Font = My.Forms.frmMain.Font
+        Dim f As Font = My.Application.GetMainForm().Font
         Me.Appearance.Font = f
         Me.Appearance.Options.UseFont = True
 

@@ -164,7 +164,7 @@ Partial Public Class RegistrationWizard
 
     End Sub
 
-    Private Sub HandleOpenDataButtonPressed(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles beLiveDataFilePath.ButtonClick
+    Private Sub HandleOpenDataButtonPressed(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
 
         If e.Button.Tag IsNot Nothing AndAlso CType(e.Button.Tag, String) = "open" Then
 
@@ -216,7 +216,7 @@ Partial Public Class RegistrationWizard
 
                 Case "open"
 
-                    ' The folder is opened by HandleOpenDataButtonPressed.
+                    HandleOpenDataButtonPressed(sender, e)
 
                 Case Else
 

@@ -150,7 +150,7 @@ Partial Public Class RegistrationWizard
     End Try
   End Sub
 
-  Private Sub OnWizardCommandButtonClick(sender As System.Object, e As DevExpress.XtraWizard.WizardCommandButtonClickEventArgs) Handles wzRegistration.NextClick, wzRegistration.PrevClick
+  Private Sub OnWizardCommandButtonClick(sender As System.Object, e As DevExpress.XtraWizard.WizardCommandButtonClickEventArgs)
     Dim WizardName As String = CType(sender, DevExpress.XtraWizard.WizardControl).SelectedPage.Name
 
     ''have we finished

@@ -43,24 +43,13 @@ End Class
 ''' A side-bar item and whether it asks for the password; a list shows its name.
 ''' </summary>
 Public Class SideBarItem
-
-    Private ReadOnly _panel As InfoItemDef
+    Inherits ServiceMenuItem
 
     Public Sub New(ByVal panel As InfoItemDef, ByVal restricted As Boolean)
-        _panel = panel
+        MyBase.New(panel)
         Me.Restricted = restricted
     End Sub
 
-    Public ReadOnly Property Panel() As InfoItemDef
-        Get
-            Return _panel
-        End Get
-    End Property
-
     Public Property Restricted() As Boolean
-
-    Public Overrides Function ToString() As String
-        Return _panel.ToString.Replace("_", " ")
-    End Function
 
 End Class

@@ -29,7 +29,7 @@ Partial Public Class frmMain
     Private mCurrentTreeNode As DevExpress.XtraTreeList.Nodes.TreeListNode
 
 #Region "Form Event Handlers"
-    Private Sub OnMainFormLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub OnMainFormLoad(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
     Private Sub HandleFormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Me.LoggedIn <> LoginState.NotLoggedIn Then

@@ -30,6 +30,7 @@ Public NotInheritable Class ELNEDORServices
     ' The program's own key: the data folder can move to another machine or a removable drive.
     Private Shared ReadOnly _salt As Byte() = Encoding.UTF8.GetBytes("PIM-Data-Store-Salt")
     Private Const _passphrase As String = "Personal Information Manager data store"
+    Private Shared ReadOnly _key As Byte() = New Rfc2898DeriveBytes(_passphrase, _salt, 1000).GetBytes(32)
 
     Private Sub New()
     End Sub
@@ -90,9 +91,7 @@ Public NotInheritable Class ELNEDORServices
 
     Private Shared Function CreateAes() As Aes
         Dim aes As Aes = Aes.Create()
-        Using keyMaker As New Rfc2898DeriveBytes(_passphrase, _salt, 1000)
-            aes.Key = keyMaker.GetBytes(32)
-        End Using
+        aes.Key = _key
         Return aes
     End Function
 

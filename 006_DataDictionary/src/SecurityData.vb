@@ -165,10 +165,6 @@ Partial Public Class SecurityData
             MyBase.Columns.Add(Me._registrationKeyColumn)
         End Sub
 
-        Public Function NewSecuritySettingsRow() As SecuritySettingsRow
-            Return CType(Me.NewRow,SecuritySettingsRow)
-        End Function
-
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
             Return New SecuritySettingsRow(builder)
         End Function
@@ -210,10 +206,6 @@ Partial Public Class SecurityData
             Me._registrationTypeIDColumn.AllowDBNull = false
             Me._registrationTypeIDColumn.Unique = true
         End Sub
-
-        Public Function NewdtRegistrationTypeRow() As dtRegistrationTypeRow
-            Return CType(Me.NewRow,dtRegistrationTypeRow)
-        End Function
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
             Return New dtRegistrationTypeRow(builder)

@@ -251,10 +251,6 @@ Partial Public Class XMLData
             MyBase.Columns.Add(Me._valueColumn)
         End Sub
 
-        Public Function NewCountriesRow() As CountriesRow
-            Return CType(Me.NewRow,CountriesRow)
-        End Function
-
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
             Return New CountriesRow(builder)
         End Function
@@ -294,10 +290,6 @@ Partial Public Class XMLData
             Me._sideBarTitleIDColumn.AllowDBNull = false
             Me._sideBarTitleIDColumn.Unique = true
         End Sub
-
-        Public Function NewSideBarTitleRow() As SideBarTitleRow
-            Return CType(Me.NewRow,SideBarTitleRow)
-        End Function
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
             Return New SideBarTitleRow(builder)
@@ -343,10 +335,6 @@ Partial Public Class XMLData
             Me._parentIDColumn.DefaultValue = CType(0,Object)
             Me._selectedColumn.DefaultValue = CType(False,Object)
         End Sub
-
-        Public Function NewItemClassificationRow() As ItemClassificationRow
-            Return CType(Me.NewRow,ItemClassificationRow)
-        End Function
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
             Return New ItemClassificationRow(builder)
@@ -436,10 +424,6 @@ Partial Public Class XMLData
             MyBase.Columns.Add(Me._hasRestrictedAccessColumn)
         End Sub
 
-        Public Function NewSideBarRestrictedRow() As SideBarRestrictedRow
-            Return CType(Me.NewRow,SideBarRestrictedRow)
-        End Function
-
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
             Return New SideBarRestrictedRow(builder)
         End Function
@@ -482,10 +466,6 @@ Partial Public Class XMLData
             Me._informationItemDefinitionIDColumn.AllowDBNull = false
             Me._informationItemDefinitionIDColumn.Unique = true
         End Sub
-
-        Public Function NewInformationItemDefinitionRow() As InformationItemDefinitionRow
-            Return CType(Me.NewRow,InformationItemDefinitionRow)
-        End Function
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
             Return New InformationItemDefinitionRow(builder)
@@ -558,10 +538,6 @@ Partial Public Class XMLData
             Me._isItemAttributeColumn.DefaultValue = CType(True,Object)
             Me._allowListAssignmentColumn.DefaultValue = CType(False,Object)
         End Sub
-
-        Public Function NewItemAttributeDefinitionRow() As ItemAttributeDefinitionRow
-            Return CType(Me.NewRow,ItemAttributeDefinitionRow)
-        End Function
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
             Return New ItemAttributeDefinitionRow(builder)
@@ -766,10 +742,6 @@ Partial Public Class XMLData
             Me._descriptionAttributeDefinitionIDColumn = New Global.System.Data.DataColumn("DescriptionAttributeDefinitionID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._descriptionAttributeDefinitionIDColumn)
         End Sub
-
-        Public Function NewMyReminderDefinitionRow() As MyReminderDefinitionRow
-            Return CType(Me.NewRow,MyReminderDefinitionRow)
-        End Function
 
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
             Return New MyReminderDefinitionRow(builder)

@@ -72,10 +72,6 @@ Partial Public Class dsMyProperty
             MyBase.Columns.Add(Me._currentValuationColumn)
         End Sub
 
-        Public Function NewdtSummaryRow() As dtSummaryRow
-            Return CType(Me.NewRow,dtSummaryRow)
-        End Function
-
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
             Return New dtSummaryRow(builder)
         End Function
