@@ -38,4 +38,14 @@ Namespace DevExpress.Data
         Public Property TotalValue As Object
     End Class
 
+    ''' <summary>How the data-aware controls order two field values: empty ones first, then by value.</summary>
+    Friend Module Values
+        Friend Function Compare(a As Object, b As Object) As Integer
+            Dim aNull As Boolean = a Is Nothing OrElse IsDBNull(a), bNull As Boolean = b Is Nothing OrElse IsDBNull(b)
+            If aNull OrElse bNull Then Return If(aNull, 0, 1) - If(bNull, 0, 1)
+            If TypeOf a Is IComparable AndAlso a.GetType() Is b.GetType() Then Return CType(a, IComparable).CompareTo(b)
+            Return String.Compare(Convert.ToString(a), Convert.ToString(b), StringComparison.CurrentCulture)
+        End Function
+    End Module
+
 End Namespace

@@ -52,11 +52,8 @@ Namespace DevExpress.Utils
     Public Class Images
         Inherits List(Of Image)
 
-        Private ReadOnly _keys As New Dictionary(Of Integer, String)
-
-        ''' <summary>Names an image; an index past the images (a missing resource) is only remembered.</summary>
+        ''' <summary>Names an image; the program looks its images up by index only.</summary>
         Public Sub SetKeyName(index As Integer, name As String)
-            _keys(index) = name
         End Sub
 
         ''' <summary>The image at an index, or Nothing when there is none.</summary>

@@ -202,8 +202,6 @@ Namespace DevExpress.XtraBars
         Inherits Component
         Implements ISupportInitialize
 
-        Private _initializing As Boolean
-
         ''' <summary>Raised for a click on any item of this manager.</summary>
         Public Event ItemClick(sender As Object, e As ItemClickEventArgs)
 
@@ -234,12 +232,10 @@ Namespace DevExpress.XtraBars
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-            _initializing = True
         End Sub
 
         ''' <summary>Builds the strips of all bars once the designer has set everything up.</summary>
         Public Sub EndInit() Implements ISupportInitialize.EndInit
-            _initializing = False
             For Each bar As Bar In Bars
                 bar.Build()
             Next

@@ -281,9 +281,7 @@ Namespace DevExpress.XtraEditors
 
         Protected Overrides Sub OnButtonClick(e As ButtonPressedEventArgs)
             If e.Button.Kind <> ButtonPredefines.Combo Then MyBase.OnButtonClick(e) : Return
-            Using dialog As New OpenFileDialog With {.Filter = "Images|*.bmp;*.gif;*.jpg;*.jpeg;*.png"}
-                If dialog.ShowDialog(FindForm()) = DialogResult.OK Then EditValue = Image.FromFile(dialog.FileName)
-            End Using
+            LoadImageFromFile()
         End Sub
     End Class
 
@@ -420,7 +418,7 @@ Namespace DevExpress.XtraEditors
             Picture.BorderStyle = If(Properties.BorderStyle = BorderStyles.NoBorder, System.Windows.Forms.BorderStyle.None, System.Windows.Forms.BorderStyle.FixedSingle)
             If Properties.ShowMenu AndAlso Not Properties.ReadOnly Then
                 Dim menu As New ContextMenuStrip()
-                menu.Items.Add("Load...", Nothing, Sub() LoadFromFile())
+                menu.Items.Add("Load...", Nothing, Sub() LoadImageFromFile())
                 menu.Items.Add("Clear", Nothing, Sub() EditValue = Nothing)
                 Picture.ContextMenuStrip = menu
             Else
@@ -428,12 +426,6 @@ Namespace DevExpress.XtraEditors
             End If
             FitImage()
             Picture.Invalidate()
-        End Sub
-
-        Private Sub LoadFromFile()
-            Using dialog As New OpenFileDialog With {.Filter = "Images|*.bmp;*.gif;*.jpg;*.jpeg;*.png"}
-                If dialog.ShowDialog(FindForm()) = DialogResult.OK Then EditValue = Image.FromFile(dialog.FileName)
-            End Using
         End Sub
     End Class
 

@@ -9,14 +9,6 @@ Namespace DevExpress.XtraWizard
 
     Public Class WizardCommandButtonClickEventArgs
         Inherits EventArgs
-
-        Public Sub New(page As BaseWizardPage)
-            Me.Page = page
-        End Sub
-
-        Public ReadOnly Property Page As BaseWizardPage
-        ''' <summary>Set to stop the wizard from changing the page.</summary>
-        Public Property Handled As Boolean
     End Class
 
     Public MustInherit Class BaseWizardPage
@@ -116,8 +108,6 @@ Namespace DevExpress.XtraWizard
         Private ReadOnly _back As New Button With {.Text = "< &Back"}
         Private _selectedPage As BaseWizardPage
 
-        Public Event PrevClick(sender As Object, e As WizardCommandButtonClickEventArgs)
-        Public Event NextClick(sender As Object, e As WizardCommandButtonClickEventArgs)
         Public Event FinishClick(sender As Object, e As CancelEventArgs)
         Public Event CancelClick(sender As Object, e As CancelEventArgs)
 
@@ -154,10 +144,8 @@ Namespace DevExpress.XtraWizard
         End Sub
 
         Private Sub [GoTo](direction As Integer)
-            Dim e As New WizardCommandButtonClickEventArgs(_selectedPage)
-            If direction < 0 Then RaiseEvent PrevClick(Me, e) Else RaiseEvent NextClick(Me, e)
             Dim index As Integer = Pages.IndexOf(_selectedPage) + direction
-            If Not e.Handled AndAlso index >= 0 AndAlso index < Pages.Count Then SelectedPage = Pages(index)
+            If index >= 0 AndAlso index < Pages.Count Then SelectedPage = Pages(index)
         End Sub
 
         ''' <summary>Shows the selected page (the first one if none is) and sets the buttons for it.</summary>

@@ -60,29 +60,17 @@ Namespace DevExpress.XtraEditors.Controls
             Me.Width = width
             _enabled = enabled
             _visible = visible
-            Me.IsLeft = isLeft
-            Me.ImageLocation = imageLocation
             Me.Image = image
-            Me.Shortcut = shortcut
-            Me.Appearance = appearance
             Me.ToolTip = If(String.IsNullOrEmpty(toolTip) AndAlso superTip IsNot Nothing, superTip.ToString(), toolTip)
             Me.Tag = tag
-            Me.SuperTip = superTip
-            Me.EnableImageTransparency = enableImageTransparency
         End Sub
 
         Public Property Kind As ButtonPredefines
         Public Property Caption As String = ""
         Public Property Width As Integer = -1
-        Public Property IsLeft As Boolean
-        Public Property ImageLocation As ImageLocation
         Public Property Image As Image
-        Public Property Shortcut As KeyShortcut
-        Public Property Appearance As AppearanceObject
         Public Property ToolTip As String = ""
         Public Property Tag As Object
-        Public Property SuperTip As SuperToolTip
-        Public Property EnableImageTransparency As Boolean
 
         Public Property Visible As Boolean
             Get

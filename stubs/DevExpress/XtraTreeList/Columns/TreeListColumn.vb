@@ -86,8 +86,7 @@ Namespace DevExpress.XtraTreeList.Columns
 
         Public Sub AddRange(columns As TreeListColumn())
             For Each c As TreeListColumn In columns
-                MyBase.InsertItem(Count, c)
-                c.Owner = _owner
+                Add(c)
             Next
             _owner.RefreshNodes()
         End Sub

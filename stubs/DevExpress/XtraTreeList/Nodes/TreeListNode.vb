@@ -67,12 +67,10 @@ Namespace DevExpress.XtraTreeList.Nodes
         End Function
 
         Friend Sub ShowText()
-            Dim field As String = _tree.DisplayFieldName()
-            Dim column As Columns.TreeListColumn = _tree.Columns.ColumnByFieldName(field)
-            Dim value As Object = GetValue(field)
-            Text = If(column Is Nothing, Convert.ToString(value), column.Format.Format(value))
+            Dim column As Columns.TreeListColumn = _tree.DisplayColumn()
+            Text = If(column Is Nothing, "", column.Format.Format(GetValue(column.FieldName)))
             ' The node's picture is the record's image index, when it has one.
-            Dim image As Object = GetValue(_tree.ImageIndexFieldName)
+            Dim image As Object = GetValue(TreeList.ImageIndexFieldName)
             If TypeOf image Is Integer Then ImageIndex = CInt(image) : SelectedImageIndex = CInt(image)
         End Sub
     End Class

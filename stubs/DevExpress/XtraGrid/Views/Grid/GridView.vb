@@ -349,7 +349,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Dim order As List(Of Integer) = Enumerable.Range(0, RowCount).ToList()
             order.Sort(Function(a, b)
                            For Each key As GridColumnSortInfo In keys
-                               Dim result As Integer = CompareValues(SortValue(a, key.Column), SortValue(b, key.Column))
+                               Dim result As Integer = DevExpress.Data.Values.Compare(SortValue(a, key.Column), SortValue(b, key.Column))
                                If result <> 0 Then Return If(key.SortOrder = ColumnSortOrder.Descending, -result, result)
                            Next
                            Return a.CompareTo(b)
@@ -373,13 +373,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Private Function SortValue(rowHandle As Integer, column As GridColumn) As Object
             Dim value As Object = MyBase.GetRowCellValue(rowHandle, column.FieldName)
             Return If(column.SortMode = ColumnSortMode.DisplayText, column.DisplayFormat.Format(value), value)
-        End Function
-
-        Private Shared Function CompareValues(a As Object, b As Object) As Integer
-            Dim aNull As Boolean = a Is Nothing OrElse IsDBNull(a), bNull As Boolean = b Is Nothing OrElse IsDBNull(b)
-            If aNull OrElse bNull Then Return If(aNull, 0, 1) - If(bNull, 0, 1)
-            If TypeOf a Is IComparable AndAlso a.GetType() Is b.GetType() Then Return CType(a, IComparable).CompareTo(b)
-            Return String.Compare(Convert.ToString(a), Convert.ToString(b), StringComparison.CurrentCulture)
         End Function
 
         Private Function IsExpanded(g As RowGroup) As Boolean
