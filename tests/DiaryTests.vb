@@ -23,12 +23,7 @@ Public Class DiaryTests
         Assert.Single(Program.WithDialogs(Sub() diary.PrintPreview()))
 
         ' Closing the window saves the store; the next login finds the pages.
-        main.Close()
-        Program.Start()
-        main = Program.ShowMainWindow()
-        Dim login As LoginScreen = Program.Panel(Of LoginScreen)(main)
-        login.txtPassword.Text = "Secret#2026"
-        Program.WithDialogs(Sub() login.btnLogin.PerformClick())
+        main = Program.Restart(main)
         Assert.Equal("Tomorrow's page", MyDiary.FindPage(main.XMLData, 1, Today.AddDays(1)).DiaryText)
         Assert.Equal(2, main.XMLData.MyDiary.Rows.Count)
         main.Dispose()

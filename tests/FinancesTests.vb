@@ -38,17 +38,7 @@ Public Class FinancesTests
 
     ''' <summary>Does something that asks for a confirmation, answering OK.</summary>
     Private Shared Sub Confirm(ByVal action As Action)
-        Dim ok As EventHandler = Sub()
-                                     For Each f As Form In System.Windows.Forms.Application.OpenForms
-                                         If f.Modal Then f.AcceptButton.PerformClick() : Exit For
-                                     Next
-                                 End Sub
-        AddHandler System.Windows.Forms.Application.Idle, ok
-        Try
-            action()
-        Finally
-            RemoveHandler System.Windows.Forms.Application.Idle, ok
-        End Try
+        Program.WithDialogs(action, Sub(f) f.AcceptButton.PerformClick())
         System.Windows.Forms.Application.DoEvents()
     End Sub
 
@@ -102,12 +92,7 @@ Public Class FinancesTests
         Assert.Equal(1, main.XMLData.InformationItem.Select("InformationItemDefinitionID = 25").Length)
 
         ' Closing the window saves the store; after the next login My Finances shows the line.
-        main.Close()
-        Program.Start()
-        main = Program.ShowMainWindow()
-        Dim login As LoginScreen = Program.Panel(Of LoginScreen)(main)
-        login.txtPassword.Text = "Secret#2026"
-        Program.WithDialogs(Sub() login.btnLogin.PerformClick())
+        main = Program.Restart(main)
         screen = Open(main, PanelDisplayName.My_Finances)
         Assert.Equal(rent, Shown(screen)(2))
 

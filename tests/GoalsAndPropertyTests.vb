@@ -18,7 +18,7 @@ Public Class GoalsAndPropertyTests
         ' Deleting asks first; the focused goal goes with its card only when confirmed.
         Program.WithDialogs(Sub() ClickMenu(goals, "Delete"))
         Assert.Equal(3, main.XMLData.GoalDetails.Rows.Count)
-        Answer(DialogResult.OK, Sub() ClickMenu(goals, "Delete"))
+        Program.WithDialogs(Sub() ClickMenu(goals, "Delete"), Sub(f) f.DialogResult = DialogResult.OK)
         Assert.Equal({"2", "3"}, Column(main.XMLData.GoalDetails, "ID"))
         Assert.Equal({"2", "3"}, Column(main.XMLData.GoalSMARTR, "GoalID"))
 
@@ -28,7 +28,7 @@ Public Class GoalsAndPropertyTests
         main.SelectMenuNodeItem(InfoItemDef.My_Property)
         Assert.Equal(MenuImageHandler.DataImage, main.PIMDataSet1.vwSideBar.Select("SideBarID = 46")(0)("ImageIndex"))
 
-        main = Restart(main)
+        main = Program.Restart(main)
         Assert.Equal({"Save for travel", "Save for retirement"}, Column(main.XMLData.GoalDetails, "Description"))
         Assert.Equal({"Ten thousand", ""}, Column(main.XMLData.GoalSMARTR, "Specific"))
         main.Dispose()
@@ -87,32 +87,5 @@ Public Class GoalsAndPropertyTests
         End While
         Throw New ArgumentException("No menu entry " & caption)
     End Sub
-
-    ''' <summary>Does something that asks a question, answering it.</summary>
-    Private Shared Sub Answer(ByVal result As DialogResult, ByVal action As Action)
-        Dim answerer As EventHandler = Sub()
-                                           For Each f As Form In System.Windows.Forms.Application.OpenForms
-                                               If f.Modal Then f.DialogResult = result : Exit For
-                                           Next
-                                       End Sub
-        AddHandler System.Windows.Forms.Application.Idle, answerer
-        Try
-            action()
-        Finally
-            RemoveHandler System.Windows.Forms.Application.Idle, answerer
-        End Try
-    End Sub
-
-    ''' <summary>Closes the window (it saves), starts the program again and logs in.</summary>
-    Private Shared Function Restart(ByVal main As frmMain) As frmMain
-        main.Close()
-        Program.Start()
-        Program.Application.GetUserData().FirstTimeRun = False
-        main = Program.ShowMainWindow()
-        Dim login As LoginScreen = Program.Panel(Of LoginScreen)(main)
-        login.txtPassword.Text = "Secret#2026"
-        Program.WithDialogs(Sub() login.btnLogin.PerformClick())
-        Return main
-    End Function
 
 End Class

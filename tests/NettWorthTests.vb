@@ -52,21 +52,13 @@ Public Class NettWorthScreenTests
     ''' <summary>Answers the dialogs an action opens: types the answers into their text boxes and presses OK.</summary>
     Private Shared Sub Answering(ByVal action As Action, ByVal ParamArray answers As String())
         Dim count As Integer = 0
-        Dim answer As EventHandler = Sub()
-                                         Dim f As Form = System.Windows.Forms.Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Modal)
-                                         If f Is Nothing Then Return
-                                         For Each box As TextBox In All(f).OfType(Of TextBox)()
-                                             box.Text = answers(count)
-                                         Next
-                                         count += 1
-                                         All(f).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
-                                     End Sub
-        AddHandler System.Windows.Forms.Application.Idle, answer
-        Try
-            action()
-        Finally
-            RemoveHandler System.Windows.Forms.Application.Idle, answer
-        End Try
+        Program.WithDialogs(action, Sub(f)
+                                        For Each box As TextBox In All(f).OfType(Of TextBox)()
+                                            box.Text = answers(count)
+                                        Next
+                                        count += 1
+                                        All(f).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
+                                    End Sub)
     End Sub
 
     <Fact>
@@ -127,13 +119,7 @@ Public Class NettWorthScreenTests
         Assert.Equal(1, screen.FinanceView.RowCount)
 
         ' Closing the window saves the store; the next login shows the row again.
-        main.Close()
-        Program.Start()
-        Program.Application.GetUserData().FirstTimeRun = False
-        main = Program.ShowMainWindow()
-        Dim login As LoginScreen = Program.Panel(Of LoginScreen)(main)
-        login.txtPassword.Text = "Secret#2026"
-        Program.WithDialogs(Sub() login.btnLogin.PerformClick())
+        main = Program.Restart(main)
         Assert.Equal("Sell the car", main.XMLData.MyReminder.Single.Description)
         screen = Open(main)
         Assert.Equal("Car", Cell(screen, 1, "Description"))

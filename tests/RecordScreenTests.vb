@@ -58,10 +58,7 @@ Public Class RecordScreenTests
         main.Close()
         main.Dispose()
 
-        Program.Start()
-        main = Program.ShowMainWindow()
-        Program.Panel(Of LoginScreen)(main).txtPassword.Text = "Secret#2026"
-        Program.WithDialogs(Sub() Program.Panel(Of LoginScreen)(main).btnLogin.PerformClick())
+        main = Program.LogIn()
         addresses = Open(main, InfoItemDef.My_Addresses)
         Assert.Equal("Home|York", String.Join("|", addresses.Rows.Cast(Of DataRow).Select(Function(r) r("Description").ToString & "|" & r("City").ToString)))
         contacts = Open(main, InfoItemDef.My_Contacts)
@@ -92,16 +89,12 @@ Public Class RecordScreenTests
         main.XMLData.SideBarRestricted.Select("SideBarID = " & CInt(InfoItemDef.My_Contacts))(0)("HasRestrictedAccess") = True
         For Each password As String In {"wrong", "Secret#2026"}
             Dim asked As Boolean = False
-            Dim answer As EventHandler = Sub()
-                                             Dim dialog As frmConfirmPassword = System.Windows.Forms.Application.OpenForms.OfType(Of frmConfirmPassword).FirstOrDefault
-                                             If dialog Is Nothing Then Return
-                                             asked = True
-                                             dialog.txtPassword.Text = password
-                                             dialog.Close()
-                                         End Sub
-            AddHandler System.Windows.Forms.Application.Idle, answer
-            Open(main, InfoItemDef.My_Contacts)
-            RemoveHandler System.Windows.Forms.Application.Idle, answer
+            Program.WithDialogs(Sub() Open(main, InfoItemDef.My_Contacts),
+                                Sub(f)
+                                    Dim dialog As frmConfirmPassword = TryCast(f, frmConfirmPassword)
+                                    If dialog IsNot Nothing Then asked = True : dialog.txtPassword.Text = password
+                                    f.Close()
+                                End Sub)
             Assert.True(asked)
             Assert.Equal(password <> "wrong", main.SplitContainerControl1.Panel2.Controls.OfType(Of CardViewScreen).Any)
             Open(main, InfoItemDef.My_Addresses)

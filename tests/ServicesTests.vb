@@ -10,9 +10,7 @@ Public Class ServicesTests
     Private Shared Function LogIn() As frmMain
         Program.Start()
         Program.Application.GetUserData().FirstTimeRun = False
-        Dim main As New frmMain
-        Program.Application.SetMainForm(main)
-        main.Show()
+        Dim main As frmMain = Program.ShowMainWindow()
         main.LoggedIn = LoginState.FirstLogin
         Return main
     End Function
@@ -28,17 +26,10 @@ Public Class ServicesTests
 
     ''' <summary>Runs an action with the modal dialog of type T once it shows; then closes it.</summary>
     Private Shared Sub OnDialog(Of T As System.Windows.Forms.Form)(ByVal action As Action(Of T), ByVal run As Action)
-        Dim handler As EventHandler = Sub()
-                                          For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms
-                                              If TypeOf f Is T Then action(CType(f, T)) : f.Close() : Exit For
-                                          Next
-                                      End Sub
-        AddHandler System.Windows.Forms.Application.Idle, handler
-        Try
-            run()
-        Finally
-            RemoveHandler System.Windows.Forms.Application.Idle, handler
-        End Try
+        Program.WithDialogs(run, Sub(f)
+                                     If TypeOf f Is T Then action(CType(f, T))
+                                     f.Close()
+                                 End Sub)
     End Sub
 
     <Fact>

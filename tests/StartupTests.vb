@@ -50,13 +50,17 @@ Friend Module Program
 
     ''' <summary>
     ''' Does something that opens dialogs (message boxes, confirmations), closing each one as it
-    ''' shows; returns their titles.
+    ''' shows, or handing it to answer; returns their titles.
     ''' </summary>
-    Friend Function WithDialogs(ByVal action As Action) As List(Of String)
+    Friend Function WithDialogs(ByVal action As Action, Optional ByVal answer As Action(Of Form) = Nothing) As List(Of String)
         Dim titles As New List(Of String)
         Dim closer As EventHandler = Sub()
                                          For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms
-                                             If f.Modal Then titles.Add(f.Text) : f.Close() : Exit For
+                                             If f.Modal Then
+                                                 titles.Add(f.Text)
+                                                 If answer Is Nothing Then f.Close() Else answer(f)
+                                                 Exit For
+                                             End If
                                          Next
                                      End Sub
         AddHandler System.Windows.Forms.Application.Idle, closer
@@ -77,13 +81,24 @@ Friend Module Program
         Security.UserName = "Ann|Smith"
         Security.Password = "Secret#2026"
         SecurityInfo.Instance.Save()
+        Return LogIn()
+    End Function
+
+    ''' <summary>Starts the program again (its first run over), opens the main window and logs in.</summary>
+    Friend Function LogIn() As frmMain
         Start()
         Application.GetUserData().FirstTimeRun = False
         Dim main As frmMain = ShowMainWindow()
-        Dim login As LoginScreen = Panel(Of LoginScreen)(main)
-        login.txtPassword.Text = "Secret#2026"
-        WithDialogs(Sub() login.btnLogin.PerformClick())
+        Dim screen As LoginScreen = Panel(Of LoginScreen)(main)
+        screen.txtPassword.Text = "Secret#2026"
+        WithDialogs(Sub() screen.btnLogin.PerformClick())
         Return main
+    End Function
+
+    ''' <summary>Closes the window (it saves), starts the program again and logs in.</summary>
+    Friend Function Restart(ByVal main As frmMain) As frmMain
+        main.Close()
+        Return LogIn()
     End Function
 
     ''' <summary>Clicks an entry of the main window's menu, found by its caption.</summary>
@@ -127,17 +142,11 @@ Public Class StartupTests
         Security.RegisteredToDate = Today
         SecurityInfo.Instance.Save()
         Dim shown As Boolean = False
-        Dim closeDialog As EventHandler = Sub()
-                                              For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms
-                                                  If TypeOf f Is frmLicenseActivation Then shown = True : f.Close() : Exit For
-                                              Next
-                                          End Sub
-        AddHandler System.Windows.Forms.Application.Idle, closeDialog
-        Try
-            Assert.True(Program.Start())
-        Finally
-            RemoveHandler System.Windows.Forms.Application.Idle, closeDialog
-        End Try
+        Program.WithDialogs(Sub() Assert.True(Program.Start()),
+                            Sub(f)
+                                If TypeOf f Is frmLicenseActivation Then shown = True
+                                f.Close()
+                            End Sub)
         Assert.True(shown)
 
         Security.RegisteredToDate = Today.AddDays(30)
