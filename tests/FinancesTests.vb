@@ -45,7 +45,13 @@ Public Class FinancesTests
     <Fact>
     Public Sub Amounts_AreConvertedAndTotalled_AndALineIsDeletedOnlyAfterOK()
         Dim main As frmMain = Program.LoggedInMainWindow()
+        ' Opening the budget logs nothing: its grid works out no summaries before its table is bound.
+        Dim log As New IO.FileInfo(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "IPL", "EventLog.txt"))
+        Dim logged As Long = If(log.Exists, log.Length, 0)
         Dim screen As Finances = Open(main, PanelDisplayName.Income_and_Expenditure_Budget)
+        System.Windows.Forms.Application.DoEvents()
+        log.Refresh()
+        Assert.Equal(logged, If(log.Exists, log.Length, 0))
         Click(screen, "New Income")
         Click(screen, "New Income")
         Click(screen, "New Expense")

@@ -18,6 +18,23 @@ Public Class MainWindowTests
         Assert.Equal(LoginState.ReturningLogin, main.LoggedIn)
         Assert.Empty(main.Controls.OfType(Of LoginScreen))
         Assert.True(main.SplitContainerControl1.Visible)
+        Assert.True(main.MainMenuStrip.Visible)
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub ANodeClicked_OpensItsOwnScreen()
+        Dim main As frmMain = Program.LoggedInMainWindow()
+        ' Mono raises a control's Click on mouse-up: the tree's own mouse-down must have focused the node.
+        Dim press As Reflection.MethodInfo = GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim click As Reflection.MethodInfo = GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each item As PanelDisplayName In {PanelDisplayName.My_Addresses, PanelDisplayName.My_Contacts, PanelDisplayName.My_Education}
+            Dim node As Rectangle = main.tlQuickDates.FindNodeByKeyID(item).Bounds
+            press.Invoke(main.tlQuickDates, {New MouseEventArgs(MouseButtons.Left, 1, node.X + 2, node.Y + 2, 0)})
+            click.Invoke(main.tlQuickDates, {EventArgs.Empty})
+            System.Windows.Forms.Application.DoEvents()
+            Assert.Equal(item, main.CurrentPanel)
+        Next
         main.Dispose()
     End Sub
 

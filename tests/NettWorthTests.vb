@@ -113,7 +113,13 @@ Public Class NettWorthScreenTests
         Type(screen, 1, "Description", "Car")
         Type(screen, 1, CStr(Y), "5000")
         Answering(Sub() Click(screen, "Reminder"), "Sell the car", Today.AddDays(7).ToShortDateString)
-        Assert.Equal({"Print Preview"}, Program.WithDialogs(Sub() screen.PrintPreview()))
+        ' The preview prints the columns at the width of their text: the year columns go on further pages.
+        Dim pages As Integer = 0
+        Program.WithDialogs(Sub() screen.PrintPreview(), Sub(f)
+                                                             pages = All(f).OfType(Of PictureBox).Count
+                                                             f.Close()
+                                                         End Sub)
+        Assert.InRange(pages, 2, 10)
         ' Cancelling the confirmation keeps the row.
         Program.WithDialogs(Sub() Click(screen, "Delete Selected Row"))
         Assert.Equal(1, screen.FinanceView.RowCount)

@@ -134,6 +134,7 @@ Namespace DevExpress.XtraBars
             If _strip Is Nothing Then
                 _strip = If(isMainMenu, New MenuStrip(), New ToolStrip() With {.GripStyle = ToolStripGripStyle.Hidden})
                 _strip.Text = Text
+                _strip.Tag = Me
                 _strip.Dock = System.Windows.Forms.DockStyle.Top
                 Appearance.ApplyTo(_strip)
                 Dim target As BarDockControl = DockControl()
@@ -260,10 +261,13 @@ Namespace DevExpress.XtraBars
 
         Protected Overridable Sub FitToBars()
             Dim total As Integer = 0
+            ' A bar's own Visible counts: its strip reads as hidden while this control is.
             For Each c As Control In Controls
-                If c.Visible Then total += c.Height
+                If CType(c.Tag, Bar).Visible Then total += c.Height
             Next
-            If Dock = DockStyle.Top OrElse Dock = DockStyle.Bottom Then Height = total
+            ' Hidden, not sized to 0, when no bar shows: Mono does not show a control grown back from 0 again.
+            If (Dock = DockStyle.Top OrElse Dock = DockStyle.Bottom) AndAlso total > 0 Then Height = total
+            If Dock = DockStyle.Top OrElse Dock = DockStyle.Bottom Then Visible = total > 0
             ' The parent lays its docked controls out again: else bars that show once a hidden parent shows
             ' stay over the controls docked under them.
             If Parent IsNot Nothing Then Parent.PerformLayout()

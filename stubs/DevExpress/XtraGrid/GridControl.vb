@@ -177,37 +177,55 @@ Namespace DevExpress.XtraGrid
             _detailView.SetDataSource(If(row Is Nothing, Nothing, row.CreateChildView(_relation)))
         End Sub
 
-        ''' <summary>Shows the main view's rows, as a table, in a print preview.</summary>
+        ''' <summary>
+        ''' Shows the main view's rows, as a table, in a print preview. Each column is as wide as its
+        ''' widest text (at most a page); the columns that don't fit go onto further pages.
+        ''' </summary>
         Public Sub ShowPrintPreview()
             Dim view As ColumnView = TryCast(_mainView, ColumnView)
             If view Is Nothing Then Return
             Dim lines As List(Of String()) = view.PrintLines()
-            Dim firstLines As New List(Of Integer) From {1}
+            Dim bands As New List(Of List(Of Integer))
+            Dim widths As Single() = Nothing
             XtraPrinting.PagePreview.Show(FindForm(), "Print Preview",
                 Function(g, area, page, index)
-                    Dim width As Single = CSng(area.Width / Math.Max(1, lines(0).Length))
                     Dim lineHeight As Single = Font.GetHeight(g) + 4
-                    Dim y As Single = area.Top
                     Using bold As New Font(Font, FontStyle.Bold)
-                        For i As Integer = 0 To lines(0).Length - 1
-                            g.DrawString(lines(0)(i), bold, Brushes.Black, New RectangleF(area.Left + i * width, y, width, lineHeight))
+                        If index = 0 Then
+                            Dim rows As List(Of String()) = lines.Where(Function(l) l.Length = lines(0).Length).ToList()
+                            widths = Enumerable.Range(0, lines(0).Length).Select(Function(i) Math.Min(area.Width, rows.Max(Function(l) g.MeasureString(l(i), bold).Width) + 6)).ToArray()
+                            bands.Clear()
+                            bands.Add(New List(Of Integer))
+                            Dim used As Single = 0
+                            For i As Integer = 0 To widths.Length - 1
+                                If used > 0 AndAlso used + widths(i) > area.Width Then bands.Add(New List(Of Integer)) : used = 0
+                                bands(bands.Count - 1).Add(i)
+                                used += widths(i)
+                            Next
+                        End If
+                        Dim perPage As Integer = Math.Max(1, CInt(Math.Floor((area.Height - lineHeight) / lineHeight)))
+                        Dim rowPages As Integer = Math.Max(1, CInt(Math.Ceiling((lines.Count - 1) / perPage)))
+                        Dim band As List(Of Integer) = bands(index \ rowPages)
+                        ' The band's spare width is shared out among its columns.
+                        Dim spare As Single = (area.Width - band.Sum(Function(i) widths(i))) / band.Count
+                        Dim drawLine = Sub(line As String(), f As Font, y As Single)
+                                           If line.Length = 1 AndAlso lines(0).Length > 1 Then
+                                               g.DrawString(line(0), bold, Brushes.Black, New RectangleF(area.Left, y, area.Width, lineHeight))
+                                               Return
+                                           End If
+                                           Dim x As Single = area.Left
+                                           For Each i As Integer In band
+                                               g.DrawString(line(i), f, Brushes.Black, New RectangleF(x, y, widths(i) + spare, lineHeight))
+                                               x += widths(i) + spare
+                                           Next
+                                       End Sub
+                        drawLine(lines(0), bold, area.Top)
+                        g.DrawLine(Pens.Black, area.Left, area.Top + lineHeight, area.Right, area.Top + lineHeight)
+                        Dim first As Integer = 1 + (index Mod rowPages) * perPage
+                        For line As Integer = first To Math.Min(lines.Count - 1, first + perPage - 1)
+                            drawLine(lines(line), Font, area.Top + (line - first + 1) * lineHeight)
                         Next
-                        y += lineHeight
-                        g.DrawLine(Pens.Black, area.Left, y, area.Right, y)
-                        Dim line As Integer = firstLines(index)
-                        While line < lines.Count AndAlso y + lineHeight <= area.Bottom
-                            If lines(line).Length = 1 AndAlso lines(0).Length > 1 Then
-                                g.DrawString(lines(line)(0), bold, Brushes.Black, New RectangleF(area.Left, y, area.Width, lineHeight))
-                            Else
-                                For i As Integer = 0 To lines(line).Length - 1
-                                    g.DrawString(lines(line)(i), Font, Brushes.Black, New RectangleF(area.Left + i * width, y, width, lineHeight))
-                                Next
-                            End If
-                            y += lineHeight
-                            line += 1
-                        End While
-                        If index + 1 < firstLines.Count Then firstLines(index + 1) = line Else firstLines.Add(line)
-                        Return line < lines.Count
+                        Return index + 1 < bands.Count * rowPages
                     End Using
                 End Function)
         End Sub

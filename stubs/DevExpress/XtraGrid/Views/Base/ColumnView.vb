@@ -210,6 +210,13 @@ Namespace DevExpress.XtraGrid.Views.Base
             Next
         End Sub
 
+        ''' <summary>Whether a data source is bound.</summary>
+        Protected ReadOnly Property IsBound As Boolean
+            Get
+                Return _list IsNot Nothing
+            End Get
+        End Property
+
         ''' <summary>The number of data rows.</summary>
         Public ReadOnly Property RowCount As Integer
             Get

@@ -442,8 +442,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
             _footer.Invalidate()
         End Sub
 
-        ''' <summary>A summary's value over some rows; a Custom one comes from CustomSummaryCalculate.</summary>
+        ''' <summary>A summary's value over some rows of bound data; a Custom one comes from CustomSummaryCalculate.</summary>
         Private Function Summary(item As GridSummaryItem, rows As List(Of Integer), groupHandle As Integer) As Object
+            If Not IsBound Then Return Nothing
             If item.SummaryType = SummaryItemType.Sum Then
                 Dim total As Decimal = 0
                 For Each h As Integer In rows
