@@ -123,6 +123,8 @@ Public Class NettWorthScreenTests
         ' Cancelling the confirmation keeps the row.
         Program.WithDialogs(Sub() Click(screen, "Delete Selected Row"))
         Assert.Equal(1, screen.FinanceView.RowCount)
+        ' A row added later leaves the unsaved edits as they are.
+        Click(screen, "Add New Liability")
 
         ' Closing the window saves the store; the next login shows the row again.
         main = Program.Restart(main)
@@ -133,8 +135,8 @@ Public Class NettWorthScreenTests
 
         Grid(screen).CurrentCell = Grid(screen)(0, 1)
         Answering(Sub() Click(screen, "Delete Selected Row"))
-        Assert.Equal(0, screen.FinanceView.RowCount)
-        Assert.Equal(0, main.XMLData.NettWorth.Rows.Count + main.XMLData.NettWorthValues.Rows.Count)
+        Assert.Equal(1, screen.FinanceView.RowCount)
+        Assert.Equal(1, main.XMLData.NettWorth.Rows.Count + main.XMLData.NettWorthValues.Rows.Count)
         main.Dispose()
     End Sub
 

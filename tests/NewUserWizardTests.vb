@@ -49,6 +49,16 @@ Public Class NewUserWizardTests
         Assert.Equal(LoginState.FirstLogin, main.LoggedIn)
         Assert.True(main.tlQuickDates.Visible)
         Assert.NotNull(main.tlQuickDates.FindNodeByKeyID(CInt(InfoItemDef.My_Information)))
+
+        ' In that first session a member added in Manage family shows at once; the same name again is refused.
+        Dim family As New Wizards.frmManageFamily(main.XMLData, "Ann Smith")
+        family.Show()
+        family.txtName.Text = "Tom Smith"
+        family.butAdd.PerformClick()
+        family.butAdd.PerformClick()
+        Assert.Equal({"Ann Smith", "Tom Smith"}, family.lstMembers.Items.Cast(Of String).ToArray)
+        Assert.Equal(2, main.XMLData.MyFamilyMember.Count)
+        family.Close()
         main.Dispose()
     End Sub
 
@@ -58,12 +68,20 @@ Public Class NewUserWizardTests
         Dim main As frmMain = Program.ShowMainWindow()
         Dim wizard As NewUserWizard = Program.Panel(Of NewUserWizard)(main)
 
-        ' A blank e-mail address asks for a confirmation; without it the step stays.
-        Assert.Equal(1, Program.WithDialogs(Sub() wizard.butAboutYouNext.PerformClick()).Count)
+        ' A blank e-mail address asks for a confirmation (its text wrapped in the label's width); without it the step stays.
+        Dim label As DevExpress.XtraEditors.LabelControl = Nothing
+        Assert.Equal(1, Program.WithDialogs(Sub() wizard.butAboutYouNext.PerformClick(),
+                                            Sub(f)
+                                                label = CType(f, frmPopupEmailConfirm).LabelControl1
+                                                f.Close()
+                                            End Sub).Count)
+        Assert.Equal(360, label.Width)
+        Assert.InRange(label.Height, 2 * label.Font.Height, 60)
         Assert.True(wizard.wizardError.HasErrors)
         Assert.NotEqual(268, wizard.grpAboutAccount.Height)
 
         wizard.txtPassword.EditValue = "Secret#2026"
+        Assert.Equal("Strong", wizard.lblPasswordStrength.Text)
         wizard.txtPasswordTwo.EditValue = "Other#2026"
         wizard.chkAgree.Checked = True
         Assert.Equal({UserInterface.My.Resources.Password_Mismatch_Heading}, Program.WithDialogs(Sub() wizard.butAccountFinish.PerformClick()))

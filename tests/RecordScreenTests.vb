@@ -84,6 +84,30 @@ Public Class RecordScreenTests
     End Sub
 
     <Fact>
+    Public Sub Reminder_OffersTheFocusedRecordsDescriptionAndDate()
+        Dim main As frmMain = Program.LoggedInMainWindow()
+        Dim vehicles As tmpDataTable = CType(Open(main, InfoItemDef.My_Vehicles), tmpDataTable)
+        Dim screen As GridViewScreen = Program.Panel(Of GridViewScreen)(main)
+        Dim offered As New List(Of String)
+        Dim accept As Action(Of Form) = Sub(f)
+                                            offered.Add(f.Controls.OfType(Of TextBox).Single.Text)
+                                            f.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
+                                        End Sub
+        ' An empty screen asks with a blank description.
+        Program.WithDialogs(Sub() ClickBar(screen, "Reminder"), accept)
+        Assert.Equal({""}, offered)
+
+        ClickBar(screen, "New record")
+        vehicles.Rows(0)(vehicles.ReminderDescriptionColumn.ColumnName) = "Car service"
+        vehicles.Rows(0)(vehicles.ReminderDateColumn.ColumnName) = New Date(2027, 3, 1)
+        System.Windows.Forms.Application.DoEvents()
+        Program.WithDialogs(Sub() ClickBar(screen, "Reminder"), accept)
+        Assert.Equal({"", "Car service", New Date(2027, 3, 1).ToShortDateString}, offered)
+        Assert.Equal(New Date(2027, 3, 1), main.XMLData.MyReminder.Single.RemindDate)
+        main.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub RestrictedItem_OpensOnlyWithThePassword()
         Dim main As frmMain = Program.LoggedInMainWindow()
         main.XMLData.SideBarRestricted.Select("SideBarID = " & CInt(InfoItemDef.My_Contacts))(0)("HasRestrictedAccess") = True
@@ -99,6 +123,9 @@ Public Class RecordScreenTests
             Assert.Equal(password <> "wrong", main.SplitContainerControl1.Panel2.Controls.OfType(Of CardViewScreen).Any)
             Open(main, InfoItemDef.My_Addresses)
         Next
+        ' A node with no item definition (My Diary) is found by its side-bar ID.
+        main.XMLData.SideBarRestricted.Select("SideBarID = " & CInt(PanelDisplayName.My_Diary))(0)("HasRestrictedAccess") = True
+        Assert.Equal(1, Program.WithDialogs(Sub() Open(main, InfoItemDef.My_Diary)).Count)
         main.Dispose()
     End Sub
 

@@ -129,11 +129,14 @@ Public Class ServicesTests
         Dim page As UpdateContactInfo = Shown(Of UpdateContactInfo)(main)
         Assert.Equal("Ann", page.txtFirstName.Text)
         page.txtLastName.Text = "Jones"
+        ' Text that would parse as a date is sent as it is.
+        page.txtPostalAddress.Text = "3/10"
         page.butSave.PerformClick()
 
         Dim stored As DataRow = WebserviceWrapper.Instance.GetData("Username = '" & email & "'").Tables(0).Rows(0)
         Assert.Equal("Jones", stored("Last_Name"))
         Assert.Equal("Ann", stored("First_Name"))
+        Assert.Equal("3/10", stored("Postal_Address"))
         Assert.NotNull(Shown(Of PIMServices)(main))
         main.Close()
     End Sub

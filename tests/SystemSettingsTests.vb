@@ -104,6 +104,8 @@ Public Class SystemSettingsTests
         items(0).CheckState = If(restricted, CheckState.Unchecked, CheckState.Checked)
         Finish()
         Assert.Equal(Not restricted, CBool(table.Select("SideBarID = " & CInt(first.Panel))(0)("HasRestrictedAccess")))
+        ' The Services popup lists the restricted items at once.
+        Assert.Equal(Not restricted, _main.ListBox.Items.Cast(Of ServiceMenuItem).Any(Function(i) i.Panel = first.Panel))
     End Sub
 
     <Fact>
@@ -117,8 +119,13 @@ Public Class SystemSettingsTests
         Assert.Equal(UserUtil.DefaultUserStoreFolder, _wizard.beLiveDataFilePath.Text)
         Press(_wizard.beLiveDataFilePath, "apply")
         Assert.True(File.Exists(Path.Combine(UserUtil.DefaultUserStoreFolder, "Ipl", "moved.txt")))
+        _wizard.txtPasswordOne.Text = "Moved#2026"
+        _wizard.txtPasswordTwo.Text = "Moved#2026"
         Finish()
         Assert.Equal(UserUtil.DefaultUserStoreFolder, settings.LiveDataPath)
+        ' A security change made in the same Finish is saved in the new folder.
+        Program.Start()
+        Assert.Equal("Moved#2026", Program.Security.Password)
         Directory.Delete(oldFolder, True)
     End Sub
 

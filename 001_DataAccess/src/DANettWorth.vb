@@ -26,11 +26,11 @@ Public Class DANettWorth
                 dr.Item(_NetWorthType) = Net_WorthType.ToString
                 dt.Rows.Add(dr)
 
-                ' Accepting both tables makes the new grid row Unchanged, so later edits show as
+                ' Accepting just the new rows makes the new grid row Unchanged, so later edits show as
                 ' Modified, which is the state Save passes on to Update. On an error -1 is
                 ' returned, and rows added before the failure stay in place.
-                dsXML.AcceptChanges()
-                dt.AcceptChanges()
+                r.AcceptChanges()
+                dr.AcceptChanges()
                 returnvalue = id
 
             Catch ex As Exception

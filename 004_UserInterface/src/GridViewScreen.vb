@@ -75,8 +75,16 @@ Public Class GridViewScreen
         End If
     End Sub
 
+    ''' <summary>Asks for a reminder, offering the focused record's reminder columns (where the table has them).</summary>
     Private Sub ReminderItem_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles ReminderItem.ItemClick
-        MyReminders.AddNewReminder(mXMLDS, mDS)
+        Dim records As DataAccess.tmpDataTable = TryCast(mdtRecords, DataAccess.tmpDataTable)
+        Dim record As DataRow = RecordsView.GetDataRow(RecordsView.FocusedRowHandle)
+        Dim description As Object = Nothing, remindDate As Object = Nothing
+        If records IsNot Nothing AndAlso record IsNot Nothing Then
+            If records.ReminderDescriptionColumn IsNot Nothing Then description = record(records.ReminderDescriptionColumn.ColumnName)
+            If records.ReminderDateColumn IsNot Nothing Then remindDate = record(records.ReminderDateColumn.ColumnName)
+        End If
+        MyReminders.AddNewReminder(mXMLDS, mDS, description, remindDate)
     End Sub
 
 #Region "implements interface IView"

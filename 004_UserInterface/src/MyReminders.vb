@@ -32,11 +32,14 @@ Public Class MyReminders
         Return ReminderState.Upcoming
     End Function
 
-    ''' <summary>Asks for a reminder and adds it for the panel the user is on.</summary>
-    Public Shared Sub AddNewReminder(ByVal data As XMLData, ByVal views As PIMDataSet)
-        Dim description As String = InputBox("What should you be reminded of?", "New Reminder")
+    ''' <summary>
+    ''' Asks for a reminder, offering a description and date (today without one), and adds it for
+    ''' the panel the user is on.
+    ''' </summary>
+    Public Shared Sub AddNewReminder(ByVal data As XMLData, ByVal views As PIMDataSet, Optional ByVal defaultDescription As Object = Nothing, Optional ByVal defaultDate As Object = Nothing)
+        Dim description As String = InputBox("What should you be reminded of?", "New Reminder", Convert.ToString(defaultDescription))
         If description.Trim = String.Empty Then Return
-        Dim answer As String = InputBox("Remind you on (date):", "New Reminder", Today.ToShortDateString)
+        Dim answer As String = InputBox("Remind you on (date):", "New Reminder", If(TypeOf defaultDate Is Date, CDate(defaultDate), Today).ToShortDateString)
         Dim remindDate As Date
         If Not Date.TryParse(answer, remindDate) Then Return
         Dim row As XMLData.MyReminderRow = data.MyReminder.NewMyReminderRow

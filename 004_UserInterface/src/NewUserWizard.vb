@@ -382,7 +382,7 @@ Partial Public Class NewUserWizard
     End Sub
 
     Private Sub txtPassword_EditValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPassword.EditValueChanged
-        Dim strength As New System.Text.StringBuilder("Weak")
+        Dim strength As New System.Text.StringBuilder()
 
         Select Case Framework.ELNEDORServices.checkPasswordStrength(txtPassword.Text)
             Case Framework.ELNEDORServices.PasswordStrength.VeryWeak

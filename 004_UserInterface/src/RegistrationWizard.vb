@@ -229,6 +229,8 @@ Partial Public Class RegistrationWizard
       If _isValidated Then
         CommitPendingChanges()
       End If
+      ' The security row is saved where the data now lives.
+      My.Application.GetUserData().LiveDataPath = beLiveDataFilePath.Text
 
       With _securitySettingsRow
         .BeginEdit()
@@ -274,6 +276,7 @@ Partial Public Class RegistrationWizard
       SetStartupShortcut(StartupAutomaticallyCheckEdit.Checked)
 
       _sideBarRestrictedHandler.SaveRestrictions(clbRestrictedAccess.Items)
+      My.Application.GetMainForm().ReloadServicesMenu()
     Catch ex As Exception
       Framework.ELNEDORServices.WriteEvent(ex, "")
     End Try

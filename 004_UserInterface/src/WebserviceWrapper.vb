@@ -61,10 +61,10 @@ Public Class WebserviceWrapper
         If row.ItemArray.Length = getColumns.Count Then
             Dim col As Object
             For Each col In row.ItemArray
-                ' IsDate is also true for text that parses as a date, so such strings are
-                ' reformatted as well. For example, 7 July 2011 at 13:55 is sent as "13:55
+                ' Only date values are formatted as dates (text that parses as a date stays as
+                ' it is). For example, 7 July 2011 at 13:55 is sent as "13:55
                 ' 7-Jul-2011", with the month name in the current culture.
-                If IsDate(col) Then
+                If TypeOf col Is Date Then
                     retVal.Add(CDate(col).ToString("HH:mm d-MMM-yyyy"))
                 Else
                     ' A DBNull value becomes an empty string.

@@ -141,6 +141,8 @@ Partial Public Class frmMain
                 ' reminders. ReturningLogin only updates the login state.
                 If _loginState = LoginState.FirstLogin Then
                     LoadPimData()
+                    ' The new-user wizard pointed the family data at its own copy of the store.
+                    _familyData.SetData(Me.XMLData)
                     LoadSideBars()
                     BuildServicesMenu()
                     RearrangeMainPanels(Nothing, Nothing)

@@ -256,7 +256,7 @@ Partial Public Class frmMain
         ' An empty DefaultViewType falls back to the tab view.
         If String.IsNullOrEmpty(mType) Then mType = cTABVIEW
         Dim blnRestricted As Boolean
-        blnRestricted = validationAccess.GetRestrictedAccess(XMLData.SideBarRestricted, CType(_currentInfoItem, Integer))
+        blnRestricted = validationAccess.GetRestrictedAccess(XMLData.SideBarRestricted, row.SideBarID)
         If blnRestricted Then
             LoadPanel(mPanel, _currentInfoItem, mType, True)
         Else

@@ -45,6 +45,7 @@ Partial Class frmPopupEmailConfirm
         '
         Me.LabelControl1.Appearance.Font = CType(resources.GetObject("LabelControl1.Appearance.Font"), System.Drawing.Font)
         Me.LabelControl1.Appearance.TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
+        Me.LabelControl1.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.Vertical
         resources.ApplyResources(Me.LabelControl1, "LabelControl1")
         Me.LabelControl1.Name = "LabelControl1"
         '
