@@ -266,8 +266,10 @@ Namespace DevExpress.XtraBars
                 If CType(c.Tag, Bar).Visible Then total += c.Height
             Next
             ' Hidden, not sized to 0, when no bar shows: Mono does not show a control grown back from 0 again.
-            If (Dock = DockStyle.Top OrElse Dock = DockStyle.Bottom) AndAlso total > 0 Then Height = total
-            If Dock = DockStyle.Top OrElse Dock = DockStyle.Bottom Then Visible = total > 0
+            If Dock = DockStyle.Top OrElse Dock = DockStyle.Bottom Then
+                If total > 0 Then Height = total
+                Visible = total > 0
+            End If
             ' The parent lays its docked controls out again: else bars that show once a hidden parent shows
             ' stay over the controls docked under them.
             If Parent IsNot Nothing Then Parent.PerformLayout()
