@@ -15,12 +15,15 @@ cp "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/n
 results=tests/bin/results.xml
 rm -f "$results"
 # The tests keep their user data in a folder of their own, and start the online registration
-# stand-in with a data folder of their own.
+# stand-in and the registration database's SQL Server stand-in with data folders and ports of their own.
 export HOME="$(mktemp -d)"
-export CLIENTS_WEBSERVICE_DIR="$HOME/ClientsWebService"
+export CLIENTS_WEBSERVICE_DIR="$HOME/ClientsWebService" SQLSERVER_DIR="$HOME/SqlServer"
 bash stubs/ClientsWebService/start.sh 8732 || echo "The online registration stand-in did not start." >&2
+bash stubs/SqlServer/start.sh 14330 || echo "The SQL Server stand-in did not start." >&2
 xvfb-run -a mono "$out/xunit.console.exe" "$out/Tests.dll" -noshadow -xml "$results" ${XUNIT_ARGS:-}
-[ -f "$CLIENTS_WEBSERVICE_DIR/pid" ] && kill "$(cat "$CLIENTS_WEBSERVICE_DIR/pid")" 2>/dev/null
+for pid in "$CLIENTS_WEBSERVICE_DIR/pid" "$SQLSERVER_DIR/pid"; do
+    [ -f "$pid" ] && kill "$(cat "$pid")" 2>/dev/null
+done
 python3 - "$results" <<'PY'
 import sys, xml.etree.ElementTree as ET
 try:

@@ -256,6 +256,7 @@ namespace DordeLix
             //Compute a hash for our new stream thus far, this will 
             //be used to compare against at decryption
             MD5CryptoServiceProvider md5Hash = new MD5CryptoServiceProvider();
+            tMemStream.Position = 0;
             streamHash = md5Hash.ComputeHash(tMemStream);
 
             //Write the hash to the end of the output stream

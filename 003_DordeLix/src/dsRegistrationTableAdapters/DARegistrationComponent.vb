@@ -24,7 +24,15 @@ Namespace DordeLix.dsRegistrationTableAdapters
             Me._adapter.SelectCommand.CommandType = CommandType.StoredProcedure
             Me._adapter.SelectCommand.Parameters.Add("@UserRegistrationID", SqlDbType.Int, 4)
             Me._adapter.SelectCommand.Parameters.Add("@ProductID", SqlDbType.Int, 4)
-            Me._adapter.TableMappings.Add("Table", "tblRegistrationComponent").ColumnMappings.Add("TimeStamp", "ts")
+            'The dataset names these columns from its string table: each database column goes to its typed column.
+            Dim columns As New dsRegistration.tblRegistrationComponentDataTable
+            With Me._adapter.TableMappings.Add("Table", "tblRegistrationComponent").ColumnMappings
+                .Add("ID", columns.IDColumn.ColumnName)
+                .Add("ComponentID", columns.ComponentIDColumn.ColumnName)
+                .Add("UserRegistrationID", columns.UserRegistrationIDColumn.ColumnName)
+                .Add("DateRegistered", columns.DateRegisteredColumn.ColumnName)
+                .Add("TimeStamp", columns.tsColumn.ColumnName)
+            End With
             Me._adapter.InsertCommand = Me.RowCommand("[sproc_tblRegistrationComponentInsert]", connection, ParameterDirection.InputOutput)
             Me._adapter.UpdateCommand = Me.RowCommand("[sproc_tblRegistrationComponentUpdate]", connection, ParameterDirection.Input)
             Me._adapter.DeleteCommand = New SqlClient.SqlCommand("[sproc_tblRegistrationComponentDelete]", connection) With {.CommandType = CommandType.StoredProcedure}
