@@ -91,4 +91,36 @@ Public Class MainWindowTests
         Assert.Equal(MenuImageHandler.DataImage, node("ImageIndex"))
     End Sub
 
+    <Fact>
+    Public Sub LinksAndFolders_GoToTheDesktopsOpener_AndAMissingOpenerIsLogged()
+        ' A stand-in for xdg-open, first on the PATH, writes what it is given to a file.
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+        Dim opened As String = IO.Path.Combine(folder, "opened.txt")
+        IO.Directory.CreateDirectory(folder)
+        IO.File.WriteAllText(IO.Path.Combine(folder, "xdg-open"), "#!/bin/sh" & vbLf & "printf '%s\n' ""$1"" >> '" & opened & "'" & vbLf)
+        Process.Start("chmod", "+x " & IO.Path.Combine(folder, "xdg-open")).WaitForExit()
+        Dim path As String = Environment.GetEnvironmentVariable("PATH")
+        Dim log As New IO.FileInfo(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "IPL", "EventLog.txt"))
+        Try
+            Environment.SetEnvironmentVariable("PATH", folder & ":" & path)
+            Dim videos As New TutorialVideos
+            videos.butRecords.PerformClick()
+            UserInterface.My.MyProject.Application.OpenDataFolder("/tmp/My data\")
+            Dim waited As Integer = 0
+            While (Not IO.File.Exists(opened) OrElse IO.File.ReadAllLines(opened).Length < 2) AndAlso waited < 50
+                Threading.Thread.Sleep(100)
+                waited += 1
+            End While
+            Assert.Equal({UserInterface.My.MySettings.Default.VideoURL_Records, "/tmp/My data/"}, IO.File.ReadAllLines(opened))
+
+            Environment.SetEnvironmentVariable("PATH", IO.Path.GetTempPath())
+            Dim logged As Long = If(log.Exists, log.Length, 0)
+            videos.butRecords.PerformClick()
+            log.Refresh()
+            Assert.True(log.Length > logged)
+        Finally
+            Environment.SetEnvironmentVariable("PATH", path)
+        End Try
+    End Sub
+
 End Class

@@ -21,7 +21,9 @@ Public Class DataUpgradeWizard
 
     Private Sub butPurchase_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butPurchase.Click
         Try
-            Process.Start(My.Settings.WebURL_Purchase)
+            Dim link As New DevExpress.XtraEditors.HyperLinkEdit
+            link.EditValue = My.Settings.WebURL_Purchase
+            link.ShowBrowser()
         Catch ex As Exception
             ELNEDORServices.WriteEvent(ex, "")
         End Try

@@ -15,7 +15,9 @@ Public Class TutorialVideos
             url = My.Settings.VideoURL_Intro
         End If
         Try
-            Process.Start(url)
+            Dim link As New DevExpress.XtraEditors.HyperLinkEdit
+            link.EditValue = url
+            link.ShowBrowser()
         Catch ex As Exception
             Framework.ELNEDORServices.WriteEvent(ex, url)
         End Try

@@ -16,7 +16,9 @@ Public Class frmLicenseActivation
 
     Private Sub lnkPurchase_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles lnkPurchase.LinkClicked
         Try
-            Process.Start(My.Settings.WebURL_Purchase)
+            Dim link As New DevExpress.XtraEditors.HyperLinkEdit
+            link.EditValue = My.Settings.WebURL_Purchase
+            link.ShowBrowser()
         Catch ex As Exception
             Framework.ELNEDORServices.WriteEvent(ex, "")
         End Try

@@ -710,8 +710,9 @@ Partial Public Class frmMain
 #Region " Display Web Site"
     Private Sub OpenExternalUrl()
         Try
-            ' Process.Start hands the address to the system's default handler.
-            Process.Start(My.Settings.WebUrl_myINFOSAFE)
+            Dim link As New DevExpress.XtraEditors.HyperLinkEdit
+            link.EditValue = My.Settings.WebUrl_myINFOSAFE
+            link.ShowBrowser()
         Catch ex As Exception
             ELNEDORServices.WriteEvent(ex, "")
         End Try

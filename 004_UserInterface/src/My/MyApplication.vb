@@ -93,7 +93,9 @@ Partial Friend Class MyApplication
 
     ''' <summary>Opens a folder in the system's file manager.</summary>
     Public Sub OpenDataFolder(ByVal folder As String)
-        Process.Start(folder)
+        Dim link As New DevExpress.XtraEditors.HyperLinkEdit
+        link.EditValue = folder
+        link.ShowBrowser()
     End Sub
 
     ''' <summary>Gives a form the user's font.</summary>

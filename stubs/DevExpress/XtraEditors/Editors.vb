@@ -431,7 +431,7 @@ Namespace DevExpress.XtraEditors
 
     ''' <summary>
     ''' A link: EditValue (or Text) is the address, shown as Properties.Caption when one is set;
-    ''' clicking it or ShowBrowser opens the address with the system's default handler.
+    ''' clicking it or ShowBrowser opens the address with the system's default handler (xdg-open off Windows).
     ''' </summary>
     Public Class HyperLinkEdit
         Inherits BaseEdit
@@ -490,7 +490,13 @@ Namespace DevExpress.XtraEditors
             RaiseEvent OpenLink(Me, e)
             Dim target As String = Convert.ToString(e.EditValue)
             If e.Handled OrElse String.IsNullOrEmpty(target) Then Return
-            Process.Start(New ProcessStartInfo(target) With {.UseShellExecute = True})
+            If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+                Process.Start(New ProcessStartInfo(target) With {.UseShellExecute = True})
+            Else
+                ' Mono's shell execute finds the desktop's opener for an address or folder but does not run it;
+                ' a folder's Windows separators (which MONO_IOMAP maps for the program) go as the desktop's.
+                Process.Start(New ProcessStartInfo("xdg-open", """" & target.Replace("\"c, "/"c) & """") With {.UseShellExecute = False})
+            End If
         End Sub
     End Class
 
