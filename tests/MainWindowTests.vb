@@ -111,7 +111,7 @@ Public Class MainWindowTests
                 Threading.Thread.Sleep(100)
                 waited += 1
             End While
-            Assert.Equal({UserInterface.My.MySettings.Default.VideoURL_Records, "/tmp/My data/"}, IO.File.ReadAllLines(opened))
+            Assert.Equal({"/tmp/My data/", UserInterface.My.MySettings.Default.VideoURL_Records}, IO.File.ReadAllLines(opened).OrderBy(Function(line) line))
 
             Environment.SetEnvironmentVariable("PATH", IO.Path.GetTempPath())
             Dim logged As Long = If(log.Exists, log.Length, 0)

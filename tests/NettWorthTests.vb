@@ -96,6 +96,18 @@ Public Class NettWorthScreenTests
         ' Interest only: the balance stays until it is repaid after the term; 2 x 1000 interest + 20000.
         Assert.Equal({20000D, 20000D, 22000D}, Amounts(screen, 2, Y, Y + 1, "Total Payment"))
         Assert.True(IsDBNull(Cell(screen, 2, CStr(Y + 2))))
+        ' Only the type changed, the popup closed by the cell's combo button: the row is worked out again.
+        table.CurrentCell = table(0, 1)
+        table.CurrentCell = table(table.Columns("LoanAmount").Index, 4)
+        table.BeginEdit(True)
+        Dim loanCell As PopupBaseEdit = table.Controls.OfType(Of PopupBaseEdit).Single
+        Dim comboButton As Button = loanCell.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.OfType(Of Button)).Single
+        comboButton.PerformClick()
+        screen.LoanTypeEdit.SelectedIndex = screen.LoanTypeEdit.Properties.Items.IndexOf("Interest Reducing")
+        comboButton.PerformClick()
+        Assert.Null(screen.LoanSetupPopup.OwnerEdit)
+        System.Windows.Forms.Application.DoEvents()
+        Assert.Equal({20000D, 10000D}, Amounts(screen, 2, Y, Y + 1))
 
         Dim lines As List(Of String()) = Shown(screen)
         Dim at As Integer = Array.IndexOf(lines(0), CStr(Y))

@@ -294,14 +294,15 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         ''' <summary>
         ''' Writes a value (text is converted, empty text is no value) into a row and reports it with
-        ''' CellValueChanged; returns False when the row's field takes no such value.
+        ''' CellValueChanged, an unchanged value only when always is set (a value set by the view's own
+        ''' methods); returns False when the row's field takes no such value.
         ''' </summary>
-        Protected Function WriteValue(rowHandle As Integer, column As GridColumn, value As Object) As Boolean
+        Protected Function WriteValue(rowHandle As Integer, column As GridColumn, value As Object, Optional always As Boolean = False) As Boolean
             Dim p As PropertyDescriptor = [Property](column.FieldName)
             If Not IsDataRow(rowHandle) OrElse p Is Nothing OrElse p.IsReadOnly Then Return False
             If value Is Nothing OrElse (TypeOf value Is String AndAlso CStr(value).Length = 0 AndAlso p.PropertyType IsNot GetType(String)) Then value = DBNull.Value
             Try
-                If Object.Equals(p.GetValue(_list(rowHandle)), value) Then Return True
+                If Not always AndAlso Object.Equals(p.GetValue(_list(rowHandle)), value) Then Return True
                 p.SetValue(_list(rowHandle), value)
             Catch ex As Exception When TypeOf ex Is ArgumentException OrElse TypeOf ex Is FormatException OrElse TypeOf ex Is InvalidCastException
                 Return False
@@ -332,7 +333,7 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         ''' <summary>Writes a value into the focused cell (into its editor while one is open).</summary>
         Public Overridable Sub SetFocusedValue(value As Object)
-            If FocusedColumn IsNot Nothing Then WriteValue(_focused, FocusedColumn, value)
+            If FocusedColumn IsNot Nothing Then WriteValue(_focused, FocusedColumn, value, True)
         End Sub
 
         ''' <summary>Ends the cell editor, keeping its value.</summary>

@@ -176,6 +176,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Private _inplace As PopupBaseEdit
         Private _inplaceColumn As GridColumn
         Private _inplaceRow As Integer
+        ' Whether SetFocusedValue gave the popup editor its value (reported even when unchanged).
+        Private _inplaceSet As Boolean
 
         Public Sub New()
             _host.Controls.Add(_table)
@@ -598,6 +600,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 edit.EditValue = GetRowCellValue(_lines(e.RowIndex).Handle, ColumnOf(e.ColumnIndex).FieldName)
                 edit.Bounds = _table.GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, False)
                 _inplace = edit
+                _inplaceSet = False
                 _inplaceColumn = ColumnOf(e.ColumnIndex)
                 _inplaceRow = _lines(e.RowIndex).Handle
                 _table.Controls.Add(edit)
@@ -612,7 +615,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             _inplace = Nothing
             _inplaceColumn.ColumnEdit.OwnerEdit = Nothing
             _table.Controls.Remove(edit)
-            WriteValue(_inplaceRow, _inplaceColumn, edit.EditValue)
+            WriteValue(_inplaceRow, _inplaceColumn, edit.EditValue, _inplaceSet)
             If _table.IsHandleCreated Then _table.BeginInvoke(New MethodInvoker(AddressOf edit.Dispose)) Else edit.Dispose()
         End Sub
 
@@ -635,6 +638,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Overrides Sub SetFocusedValue(value As Object)
             If _inplace IsNot Nothing Then
                 _inplace.EditValue = value
+                _inplaceSet = True
             ElseIf _table.IsCurrentCellInEditMode AndAlso _editor IsNot Nothing Then
                 _editor.Text = If(value Is Nothing OrElse IsDBNull(value), "", Convert.ToString(value))
             Else
