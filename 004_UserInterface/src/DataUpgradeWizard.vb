@@ -21,9 +21,7 @@ Public Class DataUpgradeWizard
 
     Private Sub butPurchase_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butPurchase.Click
         Try
-            Dim link As New DevExpress.XtraEditors.HyperLinkEdit
-            link.EditValue = My.Settings.WebURL_Purchase
-            link.ShowBrowser()
+            Call New DevExpress.XtraEditors.HyperLinkEdit().ShowBrowser(My.Settings.WebURL_Purchase)
         Catch ex As Exception
             ELNEDORServices.WriteEvent(ex, "")
         End Try

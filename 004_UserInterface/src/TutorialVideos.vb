@@ -15,9 +15,7 @@ Public Class TutorialVideos
             url = My.Settings.VideoURL_Intro
         End If
         Try
-            Dim link As New DevExpress.XtraEditors.HyperLinkEdit
-            link.EditValue = url
-            link.ShowBrowser()
+            Call New DevExpress.XtraEditors.HyperLinkEdit().ShowBrowser(url)
         Catch ex As Exception
             Framework.ELNEDORServices.WriteEvent(ex, url)
         End Try

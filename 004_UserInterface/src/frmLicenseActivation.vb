@@ -16,9 +16,7 @@ Public Class frmLicenseActivation
 
     Private Sub lnkPurchase_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles lnkPurchase.LinkClicked
         Try
-            Dim link As New DevExpress.XtraEditors.HyperLinkEdit
-            link.EditValue = My.Settings.WebURL_Purchase
-            link.ShowBrowser()
+            Call New DevExpress.XtraEditors.HyperLinkEdit().ShowBrowser(My.Settings.WebURL_Purchase)
         Catch ex As Exception
             Framework.ELNEDORServices.WriteEvent(ex, "")
         End Try

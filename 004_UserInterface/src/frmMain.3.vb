@@ -710,9 +710,7 @@ Partial Public Class frmMain
 #Region " Display Web Site"
     Private Sub OpenExternalUrl()
         Try
-            Dim link As New DevExpress.XtraEditors.HyperLinkEdit
-            link.EditValue = My.Settings.WebUrl_myINFOSAFE
-            link.ShowBrowser()
+            Call New DevExpress.XtraEditors.HyperLinkEdit().ShowBrowser(My.Settings.WebUrl_myINFOSAFE)
         Catch ex As Exception
             ELNEDORServices.WriteEvent(ex, "")
         End Try

@@ -37,6 +37,12 @@ Public Class TdsType
         End Get
     End Property
 
+    Public ReadOnly Property IsMax() As Boolean
+        Get
+            Return HasUShortLength AndAlso Length = &HFFFF
+        End Get
+    End Property
+
     Public Function Decode(ByVal bytes As Byte()) As Object
         Select Case Code
             Case &H26 : Return BitConverter.ToInt32(bytes, 0)
@@ -107,7 +113,7 @@ Public Class TdsReader
     End Function
 
     Public Function ReadValue(ByVal type As TdsType) As Object
-        If type.HasUShortLength AndAlso type.Length = &HFFFF Then
+        If type.IsMax Then
             If ReadUInt64() = ULong.MaxValue Then Return DBNull.Value
             Dim data As New MemoryStream
             Dim chunk As Integer = ReadInt32()
@@ -182,7 +188,7 @@ Public Class TdsWriter
 
     Public Sub Value(ByVal type As TdsType, ByVal data As Object)
         Dim bytes As Byte() = If(data Is Nothing OrElse IsDBNull(data), Nothing, type.Encode(data))
-        If type.HasUShortLength AndAlso type.Length = &HFFFF Then
+        If type.IsMax Then
             If bytes Is Nothing Then
                 Write(ULong.MaxValue)
             Else

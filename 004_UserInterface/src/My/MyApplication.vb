@@ -93,9 +93,7 @@ Partial Friend Class MyApplication
 
     ''' <summary>Opens a folder in the system's file manager.</summary>
     Public Sub OpenDataFolder(ByVal folder As String)
-        Dim link As New DevExpress.XtraEditors.HyperLinkEdit
-        link.EditValue = folder
-        link.ShowBrowser()
+        Call New DevExpress.XtraEditors.HyperLinkEdit().ShowBrowser(folder)
     End Sub
 
     ''' <summary>Gives a form the user's font.</summary>
