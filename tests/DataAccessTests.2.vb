@@ -106,6 +106,12 @@ Public Class AttributeTableTests
         Assert.Equal("Goal", combo.ColumnName)
         Assert.Equal("Save;Travel", combo.ListValues)
         Assert.Equal(0, da.GetComboBoxDetails(ds, 10).Rows.Count)
+
+        Dim column As New DataColumn("Goal")
+        column.ExtendedProperties("IsHidden") = True
+        Assert.False(da.GetColumnVisibility(column))
+        column.ExtendedProperties("IsHidden") = False
+        Assert.True(da.GetColumnVisibility(column))
     End Sub
 
 End Class

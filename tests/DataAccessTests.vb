@@ -28,6 +28,11 @@ Public Class MortgageTests
         Assert.Equal(0.0, CDbl(m.AnnualResults(2025)), 6)
         Assert.False(m.AnnualResults.ContainsKey(2026))
         Assert.Equal(payment * 60, CDbl(m.AnnualResults("Total Payment")), 4)
+
+        ' Without interest the principal is repaid in equal parts.
+        Dim free As New Mortgage(12000, 1, 0, 2020, Mortgage.LoanType.Table)
+        Assert.Equal(0.0, CDbl(free.AnnualResults(2021)), 6)
+        Assert.Equal(12000.0, CDbl(free.AnnualResults("Total Payment")), 6)
     End Sub
 
     <Fact>
@@ -78,8 +83,8 @@ Public Class IncomeAndExpenditureTests
     Public Sub AddCalculateTotalAndDeleteLines()
         Dim da As New DAIncomeAndExpenditures
         Dim dt As DataTable = BudgetTable()
-        da.AddNewRow(dt, DAIncomeAndExpenditures.FinanceType.Income)
-        da.AddNewRow(dt, DAIncomeAndExpenditures.FinanceType.Expenditure)
+        Assert.Equal(1, da.AddNewRow(dt, DAIncomeAndExpenditures.FinanceType.Income))
+        Assert.Equal(2, da.AddNewRow(dt, DAIncomeAndExpenditures.FinanceType.Expenditure))
         Assert.Equal(New Object() {1, 2}, dt.AsEnumerable.Select(Function(r) r("ID")).ToArray)
         Assert.Equal("Income", dt.Rows(0)("FinanceType"))
         Assert.Equal("Expenditure", dt.Rows(1)("FinanceType"))

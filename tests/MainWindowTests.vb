@@ -23,6 +23,20 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub Closing_SaysWhenTheStoreCantBeWritten()
+        Dim main As frmMain = Program.LoggedInMainWindow()
+        Dim store As String = Program.Application.GetUserData().UserDataFile(UserInterface.UserStorage.Storage.StorageName.PIMData)
+        IO.File.Delete(store)
+        IO.Directory.CreateDirectory(store)
+        Try
+            Dim caption As String = main.Text
+            Assert.Contains(caption, Program.WithDialogs(Sub() main.Close()))
+        Finally
+            IO.Directory.Delete(store)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ANodeClicked_OpensItsOwnScreen()
         Dim main As frmMain = Program.LoggedInMainWindow()
         ' Mono raises a control's Click on mouse-up: the tree's own mouse-down must have focused the node.

@@ -21,7 +21,7 @@ Public Class NewUserWizardTests
         Dim messages As List(Of String) = Program.WithDialogs(Sub() wizard.butAccountFinish.PerformClick())
         Assert.Equal({UserInterface.My.Resources.Licensing_RegSuc}, messages)
 
-        ' The account: the security row (saved), the account holder in the PIM store, member 1.
+        ' The account: the security row (saved), the account holder (name and password) in the PIM store, member 1.
         Program.Start()
         Assert.Equal("Secret#2026", Program.Security.Password)
         Assert.Equal("Ann|Smith", Program.Security.UserName)
@@ -32,7 +32,7 @@ Public Class NewUserWizardTests
         Framework.ELNEDORServices.XMLEncryptDecrypt(doc, Framework.ELNEDORServices.CryptoAction.Decrypt)
         store.ReadXml(New Xml.XmlTextReader(New IO.StringReader(doc.OuterXml)))
         Dim holder As DataRow = store.InformationItem.Select("InformationItemDefinitionID = 1").Single
-        Assert.Equal({"Smith", "Ann"}, store.ItemAttribute.Select("InformationItemID = " & holder("ID").ToString, "ItemAttributeDefinitionID").Select(Function(r) r("AttributeValue")).ToArray)
+        Assert.Equal({"Smith", "Secret#2026"}, store.ItemAttribute.Select("InformationItemID = " & holder("ID").ToString, "ItemAttributeDefinitionID").Select(Function(r) r("AttributeValue")).ToArray)
         Assert.Equal("Ann Smith", store.MyFamilyMember.FindByFamilyMemberID(1).DisplayName)
 
         ' The registration service holds the new client.
@@ -68,12 +68,12 @@ Public Class NewUserWizardTests
         Dim main As frmMain = Program.ShowMainWindow()
         Dim wizard As NewUserWizard = Program.Panel(Of NewUserWizard)(main)
 
-        ' A blank e-mail address asks for a confirmation (its text wrapped in the label's width); without it the step stays.
+        ' A blank e-mail address asks for a confirmation (its text wrapped in the label's width); Escape keeps the step.
         Dim label As DevExpress.XtraEditors.LabelControl = Nothing
         Assert.Equal(1, Program.WithDialogs(Sub() wizard.butAboutYouNext.PerformClick(),
                                             Sub(f)
                                                 label = CType(f, frmPopupEmailConfirm).LabelControl1
-                                                f.Close()
+                                                f.CancelButton.PerformClick()
                                             End Sub).Count)
         Assert.Equal(360, label.Width)
         Assert.InRange(label.Height, 2 * label.Font.Height, 60)

@@ -72,6 +72,19 @@ Public Class ServicesTests
         typed = "n3w-Secret"
         OnDialog(Of frmConfirmPassword)(Sub(f) f.txtPassword.Text = typed, Sub() main.SelectMenuNodeItem(InfoItemDef.My_Addresses))
         Assert.NotNull(Shown(Of GridViewScreen)(main))
+
+        ' The page made without the store (no restricted list) saves the password and returns too.
+        page = New SecuritySettings
+        main.SplitContainerControl1.Panel2.Controls.Clear()
+        main.SplitContainerControl1.Panel2.Controls.Add(page)
+        page.Visible = True
+        page.txtCurrentPassword.Text = "n3w-Secret"
+        page.btnLoginOK.PerformClick()
+        page.txtPassword.Text = "n3w-Secret2"
+        page.txtVerifyPassword.Text = "n3w-Secret2"
+        page.btnSave.PerformClick()
+        Assert.Equal("n3w-Secret2", Security.Password)
+        Assert.NotNull(Shown(Of PIMServices)(main))
         main.Close()
         Program.Start(True)
     End Sub

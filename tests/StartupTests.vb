@@ -160,6 +160,7 @@ Public Class StartupTests
         settings.FontSize = 11.5F
         settings.SkinName = "Caramel"
         settings.LogOutDelay = 7
+        settings.ReminderCompleteColour = Color.Blue
         Using layout As New MemoryStream(New Byte() {1, 2, 3})
             settings.SaveLayout(FORMLAYOUT, layout)
         End Using
@@ -169,7 +170,18 @@ Public Class StartupTests
         Assert.Equal(11.5F, restored.FontSize)
         Assert.Equal("Caramel", restored.SkinName)
         Assert.Equal(7, restored.LogOutDelay)
+        Assert.Equal(Color.Blue.ToArgb, restored.ReminderCompleteColour.ToArgb)
         Assert.Equal(New Byte() {1, 2, 3}, restored.GetLayout(FORMLAYOUT).ToArray)
+
+        ' A grid layout that was deleted is not restored.
+        Dim view As New DevExpress.XtraGrid.Views.Grid.GridView
+        Dim column As New DevExpress.XtraGrid.Columns.GridColumn With {.FieldName = "Amount", .Width = 120}
+        view.Columns.Add(column)
+        restored.SaveGridLayout(InfoItemDef.Income_and_Expenditure_Budget, PanelDisplayName.Income_and_Expenditure_Budget, view)
+        restored.DeleteGridLayout(InfoItemDef.Income_and_Expenditure_Budget, PanelDisplayName.Income_and_Expenditure_Budget)
+        column.Width = 80
+        restored.GetGridLayout(InfoItemDef.Income_and_Expenditure_Budget, PanelDisplayName.Income_and_Expenditure_Budget, view)
+        Assert.Equal(80, column.Width)
     End Sub
 
     <Fact>

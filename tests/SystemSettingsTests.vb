@@ -47,6 +47,25 @@ Public Class SystemSettingsTests
         GetType(ButtonEdit).GetMethod("OnButtonClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(edit, New Object() {New ButtonPressedEventArgs(button)})
     End Sub
 
+    ''' <summary>Clicks the editor's browse button and picks the folder in its dialog, or cancels the dialog (Nothing).</summary>
+    Private Sub Browse(ByVal edit As ButtonEdit, ByVal folder As String)
+        If folder IsNot Nothing Then _wizard.dlgFolderLocation.SelectedPath = folder
+        Dim answer As EventHandler = Sub()
+                                         For Each f As Form In System.Windows.Forms.Application.OpenForms
+                                             If f.AcceptButton IsNot Nothing AndAlso f IsNot _host Then
+                                                 If folder Is Nothing Then f.CancelButton.PerformClick() Else f.AcceptButton.PerformClick()
+                                                 Exit For
+                                             End If
+                                         Next
+                                     End Sub
+        AddHandler System.Windows.Forms.Application.Idle, answer
+        Try
+            Press(edit, "browse")
+        Finally
+            RemoveHandler System.Windows.Forms.Application.Idle, answer
+        End Try
+    End Sub
+
     ''' <summary>Clicks Finish; returns whether the wizard refused it.</summary>
     Private Function Finish() As Boolean
         Dim e As New CancelEventArgs
@@ -76,7 +95,12 @@ Public Class SystemSettingsTests
         Assert.True(Finish())
         Assert.Equal(password, Program.Security.Password)
 
+        ' So does a picture that can't be saved (one without its stored item).
         _wizard.txtPasswordTwo.Text = "secret"
+        _wizard.imgLogonPicture.Image = New Bitmap(1, 1)
+        Assert.True(Finish())
+        _wizard.imgLogonPicture.Image = Nothing
+
         Assert.False(Finish())
         Dim saved As New UserData
         Assert.Equal("Caramel", saved.SkinName)
@@ -115,6 +139,20 @@ Public Class SystemSettingsTests
         Directory.CreateDirectory(Path.Combine(oldFolder, "Ipl"))
         File.WriteAllText(Path.Combine(oldFolder, "Ipl", "moved.txt"), "data")
         settings.LiveDataPath = oldFolder
+
+        ' A chosen folder gets a "UserStore" folder; the data is copied there from the live folder, also
+        ' when a second folder was chosen and a third browse cancelled.
+        Dim chosen As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Path.Combine(chosen, "first"))
+        Directory.CreateDirectory(Path.Combine(chosen, "second"))
+        Browse(_wizard.beLiveDataFilePath, Path.Combine(chosen, "first"))
+        Browse(_wizard.beLiveDataFilePath, Path.Combine(chosen, "second"))
+        Browse(_wizard.beLiveDataFilePath, Nothing)
+        Assert.Equal(Path.Combine(chosen, "second", "UserStore"), _wizard.beLiveDataFilePath.Text)
+        Press(_wizard.beLiveDataFilePath, "apply")
+        Assert.True(File.Exists(Path.Combine(chosen, "second", "UserStore", "Ipl", "moved.txt")))
+        Directory.Delete(chosen, True)
+
         Press(_wizard.beLiveDataFilePath, "def")
         Assert.Equal(UserUtil.DefaultUserStoreFolder, _wizard.beLiveDataFilePath.Text)
         Press(_wizard.beLiveDataFilePath, "apply")
@@ -137,18 +175,7 @@ Public Class SystemSettingsTests
 
         ' A chosen folder gets a "UserStore Backup" folder of its own.
         Dim chosen As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
-        _wizard.dlgFolderLocation.SelectedPath = chosen
-        Dim accept As EventHandler = Sub()
-                                         For Each f As Form In System.Windows.Forms.Application.OpenForms
-                                             If f.AcceptButton IsNot Nothing AndAlso f IsNot _host Then f.AcceptButton.PerformClick() : Exit For
-                                         Next
-                                     End Sub
-        AddHandler System.Windows.Forms.Application.Idle, accept
-        Try
-            Press(_wizard.beBackupDataFilePath, "browse")
-        Finally
-            RemoveHandler System.Windows.Forms.Application.Idle, accept
-        End Try
+        Browse(_wizard.beBackupDataFilePath, chosen)
         Assert.Equal(Path.Combine(chosen, "UserStore Backup"), _wizard.beBackupDataFilePath.Text)
         Finish()
         Assert.Equal(Path.Combine(chosen, "UserStore Backup"), Program.Application.GetUserData().BackupDataPath)

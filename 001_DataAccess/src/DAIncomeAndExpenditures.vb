@@ -24,6 +24,7 @@ Public Class DAIncomeAndExpenditures
             dr(ZeroIncomeExpenditure.IncomeExpenditureType) = FType.ToString
             dr(ZeroIncomeExpenditure.ID) = BaseFunctions.GetNextValue(dt, ZeroIncomeExpenditure.ID)
             dt.Rows.Add(dr)
+            ID = CInt(dr(ZeroIncomeExpenditure.ID))
         Catch ex As Exception
             ELNEDORServices.WriteEvent(ex, "")
         Finally

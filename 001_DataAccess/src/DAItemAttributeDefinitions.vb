@@ -25,11 +25,11 @@ Public Class DAItemAttributeDefinitions
     End Function
 
     ''' <summary>
-    ''' Returns the stored IsHidden flag. A column without that property gives True.
+    ''' Returns False for a column whose IsHidden flag is set. A column without that property gives True.
     ''' </summary>
     Public Function GetColumnVisibility(ByVal Column As DataColumn) As Boolean
         If Column.ExtendedProperties.Contains("IsHidden") Then
-            Return CBool(Column.ExtendedProperties.Item("IsHidden"))
+            Return Not CBool(Column.ExtendedProperties.Item("IsHidden"))
         Else
             Return True
         End If
@@ -94,7 +94,7 @@ Public Class DAItemAttributeDefinitions
         GetComboBoxDetails = New vwComboBoxDetailsDataTable
         Dim comboRow As vwComboBoxDetailsRow
         Dim dvAttributeDefinitions As New DataView(dsXML.ItemAttributeDefinition)
-        dvAttributeDefinitions.RowFilter = "InformationItemDefinitionID = " & CStr(infoItemDefID) & "AND ControlType = 'CBO' AND AllowListAssignment = 1"
+        dvAttributeDefinitions.RowFilter = "InformationItemDefinitionID = " & CStr(infoItemDefID) & " AND ControlType = 'CBO' AND AllowListAssignment = 1"
         If dvAttributeDefinitions.Count > 0 Then
             For Each rv As DataRowView In dvAttributeDefinitions
                 comboRow = GetComboBoxDetails.NewvwComboBoxDetailsRow

@@ -335,6 +335,7 @@ Public Class DANettWorth
                 End If
             Next
             dsXML.NettWorth.AcceptChanges()
+            Update = True
 
         Catch ex As Exception
             WriteEvent(ex, "")
@@ -371,6 +372,7 @@ Public Class DANettWorth
 
             Next
             dsXML.ItemAttribute.AcceptChanges()
+            Insert = True
         Catch ex As Exception
             WriteEvent(ex, "")
             Insert = False

@@ -216,8 +216,9 @@ Public Class Mortgage
 	''' <summary>Calculates the fixed monthly payment</summary>
 	Private Function calc_Payment() As Double
 
-		' This needs a nonzero rate and term, and only the DataRow constructor checks for
-		' that.
+		' This needs a nonzero term, and only the DataRow constructor checks for that. A zero
+		' rate repays the principal in equal parts.
+		If _MonthlyInterest = 0 Then Return _Principle / _TotalMonths
 		calc_Payment = _Principle * (_MonthlyInterest / (1 - (1 + _MonthlyInterest) ^ (-_TotalMonths)))
 
 	End Function

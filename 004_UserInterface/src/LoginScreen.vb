@@ -139,36 +139,41 @@ Public Class LoginScreen
         Try
             If Not ValidatePassword() Then Return
 
-            Dim ofd As New OpenFileDialog
+            Using ofd As New OpenFileDialog
 
-            With ofd
-                .Multiselect = False
-                .ShowReadOnly = False
-                .Title = "Change Personal Image (jpg/bmp/gif)"
-                .Filter = "Bitmap (*.bmp),Gif (*.gif),Jpeg (*.jpg)|*.bmp;*.gif;*.jpg"
-                If .ShowDialog(Me) = DialogResult.OK Then
+                With ofd
+                    .Multiselect = False
+                    .ShowReadOnly = False
+                    .Title = "Change Personal Image (jpg/bmp/gif)"
+                    .Filter = "Bitmap (*.bmp),Gif (*.gif),Jpeg (*.jpg)|*.bmp;*.gif;*.jpg"
+                    If .ShowDialog(Me) = DialogResult.OK Then
 
-                    Dim encryptionKey As String = ""
-                    Dim file As String = ofd.FileName
+                        Dim encryptionKey As String = ""
+                        Dim file As String = ofd.FileName
 
-                    picImage.Image = Image.FromFile(file)
+                        Dim previous As Image = picImage.Image
+                        Using picked As Image = Image.FromFile(file)
+                            picImage.Image = New Bitmap(picked)
+                        End Using
+                        If previous IsNot Nothing Then previous.Dispose()
 
-                    If Not picImage.Tag Is Nothing Then encryptionKey = CType(picImage.Tag, String)
-                    encryptedItem = UserStorage.Storage.SaveFileSystemEncryptedImage(picImage.Image, encryptionKey)
+                        If Not picImage.Tag Is Nothing Then encryptionKey = CType(picImage.Tag, String)
+                        encryptedItem = UserStorage.Storage.SaveFileSystemEncryptedImage(picImage.Image, encryptionKey)
 
-                    picImage.Tag = encryptedItem.File
+                        picImage.Tag = encryptedItem.File
 
-                    With _SecuritySettingsRow
-                        .BeginEdit()
-                        .ImageFile = encryptedItem.File
-                        .EndEdit()
-                    End With
+                        With _SecuritySettingsRow
+                            .BeginEdit()
+                            .ImageFile = encryptedItem.File
+                            .EndEdit()
+                        End With
 
-                    SaveData()
-                End If
+                        SaveData()
+                    End If
 
-                .Dispose()
-            End With
+                    .Dispose()
+                End With
+            End Using
         Catch ex As Exception
             ELNEDORServices.WriteEvent(ex, "")
         Finally

@@ -122,10 +122,8 @@ Public Class NettWorth
                 ' Year columns are named by their year, so the field name is the year number.
                 nettWorthYear = CType(e.Column.FieldName, Integer)
 
-                ' The cell value is rounded to an Integer only for the zero test, so 0.4 counts as
-                ' zero and its stored value is deleted, while 0.6 is stored as 0.6. An empty or
-                ' zero cell removes the stored value rather than keeping a zero.
-                If (IsDBNull(e.Value)) OrElse CType(e.Value, Integer) = 0 Then
+                ' An empty or zero cell removes the stored value rather than keeping a zero.
+                If (IsDBNull(e.Value)) OrElse CType(e.Value, Decimal) = 0 Then
                     NettWorthValues.DeleteRow(_dsXMLData, nettWorthID, nettWorthYear)
                     ' The cleared year and those after it are projected again from the year
                     ' before it (from the cleared year itself in the first year).

@@ -370,7 +370,7 @@ Partial Class NewUserWizard
         '
         Me.chkAutoStart.Location = New System.Drawing.Point(75, 206)
         Me.chkAutoStart.Name = "chkAutoStart"
-        Me.chkAutoStart.Properties.Caption = "I accept the Terms and Conditions"
+        Me.chkAutoStart.Properties.Caption = "Start automatically"
         Me.chkAutoStart.Properties.LookAndFeel.UseDefaultLookAndFeel = False
         Me.chkAutoStart.Size = New System.Drawing.Size(375, 19)
         Me.chkAutoStart.TabIndex = 15

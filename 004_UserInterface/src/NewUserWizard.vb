@@ -51,7 +51,7 @@ Partial Public Class NewUserWizard
             p_ApplicationDoc = UserStorage.Storage.GetXMLDocument(UserStorage.Storage.StorageName.PIMData)
             p_XmlDocument = Framework.ELNEDORServices.XMLEncryptDecrypt(p_ApplicationDoc, Framework.ELNEDORServices.CryptoAction.Decrypt)
 
-            Dim xtr As New System.Xml.XmlTextReader(p_ApplicationDoc.OuterXml, System.Xml.XmlNodeType.Document, Nothing)
+            Dim xtr As New System.Xml.XmlTextReader(p_XmlDocument.OuterXml, System.Xml.XmlNodeType.Document, Nothing)
             ' With DTD processing prohibited, stored data that contains a DOCTYPE throws here, and
             ' the country list stays empty.
             xtr.DtdProcessing = System.Xml.DtdProcessing.Prohibit
@@ -122,12 +122,12 @@ Partial Public Class NewUserWizard
             xmlData.ItemAttribute.AddItemAttributeRow(iteminfoAttributeAccountName)
         End If
 
-        If txtFirstName.EditValue IsNot Nothing Then
+        If txtPassword.EditValue IsNot Nothing Then
             Dim iteminfoAttributeAccountPassword As DataDictionary.XMLData.ItemAttributeRow
             iteminfoAttributeAccountPassword = xmlData.ItemAttribute.NewItemAttributeRow
             iteminfoAttributeAccountPassword.InformationItemRow = iteminfoAccountHolder
             iteminfoAttributeAccountPassword.ItemAttributeDefinitionRow = CType(iteminfoAttributeUserPassword(0), DataDictionary.XMLData.ItemAttributeDefinitionRow)
-            iteminfoAttributeAccountPassword.AttributeValue = txtFirstName.EditValue.ToString
+            iteminfoAttributeAccountPassword.AttributeValue = txtPassword.EditValue.ToString
             xmlData.ItemAttribute.AddItemAttributeRow(iteminfoAttributeAccountPassword)
         End If
         '===========================================================================================

@@ -104,11 +104,13 @@ Partial Public Class RegistrationWizard
                                 ' The list shows the picture read back from the stored
                                 ' encrypted item, not the picked file, and Tag keeps that item
                                 ' next to it.
-                                Dim Val2 As SecureData.SecureItem.EncryptedItem = UserInterface.UserStorage.Storage.SaveFileSystemEncryptedImage(Image.FromFile(e1), "")
+                                Using picked As Image = Image.FromFile(e1)
+                                    Dim Val2 As SecureData.SecureItem.EncryptedItem = UserInterface.UserStorage.Storage.SaveFileSystemEncryptedImage(picked, "")
 
-                                imgLogonPicture.Image = CType(Val2.GetImage, Image)
+                                    imgLogonPicture.Image = CType(Val2.GetImage, Image)
 
-                                imgLogonPicture.Tag = Val2
+                                    imgLogonPicture.Tag = Val2
+                                End Using
 
                             End If
                         End If
@@ -220,31 +222,30 @@ Partial Public Class RegistrationWizard
 
                 Case Else
 
-                    _isValidated = False
-
                     Dim shw As FolderBrowserDialog = dlgFolderLocation
                     shw.Description = "UserStore Management - Set New Store Path"
                     shw.ShowNewFolderButton = True
                     shw.RootFolder = Environment.SpecialFolder.MyComputer
 
+                    ' A cancelled dialog keeps the path already chosen.
                     If shw.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
 
+                        _isValidated = False
                         _backupPath = shw.SelectedPath
 
                         ' The chosen folder gets a "UserStore" subfolder, so picking D:\Data
                         ' gives D:\Data\UserStore.
                         _backupPath = My.Computer.FileSystem.CombinePath(_backupPath, "UserStore")
 
-                        ' Here the old path comes from the text box. The "def" branch uses the
-                        ' live data path instead.
-                        OriginalStorePath = beLiveDataFilePath.Text
+                        ' As in the "def" branch, the old path is the live data path.
+                        OriginalStorePath = My.Application.GetUserData().LiveDataPath
+                        beLiveDataFilePath.Text = _backupPath
 
-                        ' Picking the folder already shown leaves _isValidated False, so Apply
+                        ' Picking the live data folder leaves _isValidated False, so Apply
                         ' copies nothing.
                         If _backupPath <> OriginalStorePath Then
 
                             _isValidated = True
-                            beLiveDataFilePath.Text = _backupPath
 
                         Else
 

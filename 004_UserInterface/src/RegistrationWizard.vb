@@ -107,8 +107,8 @@ Partial Public Class RegistrationWizard
             _isLoading = True
             Framework.ELNEDORServices.MessageBox("User Added Successfully.  Please check EMAIL for MAIN USERNAME & PASSWORD.", "User Added Successfully", MessageBoxButtons.OK, MessageBoxIcon.Information)
           Else
-            ' The outer Catch only logs this, so the password and save steps below are skipped and
-            ' e.Cancel stays unset.
+            ' The outer Catch logs and shows this and cancels the finish, so the password and save
+            ' steps below are skipped.
             Throw New Exception("Failed to add new user")
           End If
           ''reset cursor 
@@ -147,6 +147,9 @@ Partial Public Class RegistrationWizard
       End If
     Catch ex As Exception
       Framework.ELNEDORServices.WriteEvent(ex, "")
+      Me.Cursor = Me.DefaultCursor
+      Framework.ELNEDORServices.MessageBox(ex.Message, "Problems/Errors Exists", MessageBoxButtons.OK, MessageBoxIcon.Error)
+      e.Cancel = True
     End Try
   End Sub
 
@@ -245,7 +248,7 @@ Partial Public Class RegistrationWizard
         .EndEdit()
 
         ' The security row is saved before the user data. An exception in either step skips
-        ' everything after it and is only logged.
+        ' everything after it, is logged and cancels the finish.
         PimCommon.SecurityInfo.Instance().Save()
       End With
 
@@ -279,6 +282,7 @@ Partial Public Class RegistrationWizard
       My.Application.GetMainForm().ReloadServicesMenu()
     Catch ex As Exception
       Framework.ELNEDORServices.WriteEvent(ex, "")
+      Throw
     End Try
   End Sub
 

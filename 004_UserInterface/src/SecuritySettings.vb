@@ -111,7 +111,9 @@ Public Class SecuritySettings
                 .EndEdit()
             End With
             PimCommon.SecurityInfo.Instance.Save()
-            _sidebarRestricted.SaveRestrictions(clbRestrictedAccess.Items)
+            If _sidebarRestricted IsNot Nothing Then
+                _sidebarRestricted.SaveRestrictions(clbRestrictedAccess.Items)
+            End If
             My.Application.GetMainForm().ReloadServicesMenu()
         Catch ex As Exception
             ELNEDORServices.WriteEvent(ex, "")

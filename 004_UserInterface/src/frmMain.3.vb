@@ -94,7 +94,7 @@ Partial Public Class frmMain
             Dim PIMDataDecryptedXML As XmlDocument = ELNEDORServices.XMLEncryptDecrypt(PIMDataXML, ELNEDORServices.CryptoAction.Decrypt)
             Dim reader As XmlTextReader
 
-            reader = New XmlTextReader(PIMDataXML.OuterXml, XmlNodeType.Document, Nothing)
+            reader = New XmlTextReader(PIMDataDecryptedXML.OuterXml, XmlNodeType.Document, Nothing)
             ' Without a resolver, the reader does not fetch external DTDs or entities referred to
             ' by the document.
             reader.XmlResolver = Nothing
@@ -170,6 +170,7 @@ Partial Public Class frmMain
             ' Adding the ListBox to the new container takes it out of the previous one, because a
             ' control has only one parent.
             ctrContainer.Controls.Add(ListBox)
+            If FifthButtonItem.DropDownControl IsNot Nothing Then FifthButtonItem.DropDownControl.Dispose()
             FifthButtonItem.DropDownControl = ctrContainer
             FifthButtonItem.DropDownEnabled = True
         Catch ex As Exception
@@ -584,6 +585,7 @@ Partial Public Class frmMain
 
         Catch ex As Exception
             ELNEDORServices.WriteEvent(ex, "")
+            ELNEDORServices.MessageBox(My.Resources.FileWriteError & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
 
         End Try

@@ -358,6 +358,7 @@ Partial Public Class frmMain
             Dim MemberID As Int32 = _familyData.FindFamilyIDByName(SelectedName)
             Dim dlgFamilyMember As New Wizards.frmManageFamily(XMLData, SelectedName)
             dlgFamilyMember.ShowDialog(Me)
+            dlgFamilyMember.Dispose()
 
             Try
                 SelectedName = _familyData.Table.FindByFamilyMemberID(MemberID).DisplayName

@@ -51,10 +51,10 @@ Partial Class frmPopupEmailConfirm
         '
         'frmPopupEmailConfirm
         '
-        Me.AcceptButton = Me.butReject
+        Me.AcceptButton = Me.butAccept
         resources.ApplyResources(Me, "$this")
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.CancelButton = Me.butAccept
+        Me.CancelButton = Me.butReject
         Me.ControlBox = False
         Me.Controls.Add(Me.LabelControl1)
         Me.Controls.Add(Me.butReject)

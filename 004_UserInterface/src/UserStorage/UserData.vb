@@ -249,12 +249,12 @@ Namespace UserStorage
             Dim KeyName As String = ""
 
             Try
-                KeyName = String.Format("{0}-TableLayout-{1}", InfoItem, ActivePanel)
+                KeyName = String.Format("{0}-TableLayout{1}", CInt(InfoItem), ActivePanel)
                 If _data.ContainsKey(KeyName) Then
                     _data.Remove(KeyName)
                 End If
 
-                KeyName = String.Format("{0}-CardLayout-{1}", InfoItem, ActivePanel)
+                KeyName = String.Format("{0}-CardLayout{1}", CInt(InfoItem), ActivePanel)
                 If _data.ContainsKey(KeyName) Then
                     _data.Remove(KeyName)
                 End If
@@ -379,6 +379,7 @@ Namespace UserStorage
                     'Existing user, so read data
                     Using UserMemoryStream As New MemoryStream(drSettings.LocalSettings)
                         Dim BF As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+                        BF.Binder = New UserDataBinder
                         CurrentUser = CType(BF.Deserialize(UserMemoryStream), UserData)
                         UserMemoryStream.Close()
                     End Using
@@ -405,6 +406,7 @@ Namespace UserStorage
                     _firstTimeRun = CurrentUser._firstTimeRun
                     _reminderDueColour = CurrentUser._reminderDueColour
                     _reminderOverdueColour = CurrentUser._reminderOverdueColour
+                    _reminderCompletedColour = CurrentUser._reminderCompletedColour
                     'Upgrade -- older settings may have no reminder colours
                     If (_reminderOverdueColour = Drawing.Color.Empty) Or _reminderDueColour = Drawing.Color.Empty Then
                         _reminderDueColour = My.Settings.DefaultReminderOnDateColour
@@ -417,6 +419,20 @@ Namespace UserStorage
                 Throw New Exception(String.Format("UserController:ReadUserDataFile failed to read user storage file {0}", ex.Message))
             End Try
         End Sub
+
+        ''' <summary>
+        ''' Reads only the types that a UserData is written with (its layouts' Hashtable and its
+        ''' colours); a settings file that names any other type is refused.
+        ''' </summary>
+        Private Class UserDataBinder
+            Inherits Runtime.Serialization.SerializationBinder
+
+            Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+                Dim found As Type = Type.GetType(typeName & ", " & assemblyName)
+                If found Is GetType(UserData) OrElse found Is GetType(Hashtable) OrElse found Is GetType(Color) Then Return found
+                Throw New Runtime.Serialization.SerializationException(String.Format("UserData: {0} is not read from user settings", typeName))
+            End Function
+        End Class
 
     End Class
 
