@@ -26,6 +26,7 @@ Public Class MainWindowTests
     Public Sub Closing_SaysWhenTheStoreCantBeWritten()
         Dim main As frmMain = Program.LoggedInMainWindow()
         Dim store As String = Program.Application.GetUserData().UserDataFile(UserInterface.UserStorage.Storage.StorageName.PIMData)
+        Dim stored As Byte() = IO.File.ReadAllBytes(store)
         IO.File.Delete(store)
         IO.Directory.CreateDirectory(store)
         Try
@@ -33,6 +34,7 @@ Public Class MainWindowTests
             Assert.Contains(caption, Program.WithDialogs(Sub() main.Close()))
         Finally
             IO.Directory.Delete(store)
+            IO.File.WriteAllBytes(store, stored)
         End Try
     End Sub
 

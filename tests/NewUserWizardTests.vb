@@ -32,7 +32,7 @@ Public Class NewUserWizardTests
         Framework.ELNEDORServices.XMLEncryptDecrypt(doc, Framework.ELNEDORServices.CryptoAction.Decrypt)
         store.ReadXml(New Xml.XmlTextReader(New IO.StringReader(doc.OuterXml)))
         Dim holder As DataRow = store.InformationItem.Select("InformationItemDefinitionID = 1").Single
-        Assert.Equal({"Smith", "Secret#2026"}, store.ItemAttribute.Select("InformationItemID = " & holder("ID").ToString, "ItemAttributeDefinitionID").Select(Function(r) r("AttributeValue")).ToArray)
+        Assert.Equal({"101 Smith", "102 Secret#2026"}, store.ItemAttribute.Select("InformationItemID = " & holder("ID").ToString, "ItemAttributeDefinitionID").Select(Function(r) r("ItemAttributeDefinitionID").ToString & " " & r("AttributeValue").ToString).ToArray)
         Assert.Equal("Ann Smith", store.MyFamilyMember.FindByFamilyMemberID(1).DisplayName)
 
         ' The registration service holds the new client.
@@ -93,6 +93,19 @@ Public Class NewUserWizardTests
         wizard.butAccountFinish.PerformClick()
         Assert.True(wizard.wizardError.HasErrors)
         Assert.Equal("pass", Program.Security.Password)
+
+        ' A store that can't be written is reported.
+        Dim store As String = Program.Application.GetUserData().UserDataFile(UserInterface.UserStorage.Storage.StorageName.PIMData)
+        Dim stored As Byte() = IO.File.ReadAllBytes(store)
+        IO.File.Delete(store)
+        IO.Directory.CreateDirectory(store)
+        Try
+            wizard.chkAgree.Checked = True
+            Assert.Contains(main.Text, Program.WithDialogs(Sub() wizard.butAccountFinish.PerformClick()))
+        Finally
+            IO.Directory.Delete(store)
+            IO.File.WriteAllBytes(store, stored)
+        End Try
         main.Dispose()
     End Sub
 

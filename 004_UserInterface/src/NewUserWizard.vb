@@ -89,7 +89,7 @@ Partial Public Class NewUserWizard
         Dim iteminfoAttributeUserName As DataRow() = xmlData.ItemAttributeDefinition.Select("SourceColumnName = " & Chr(39) & My.Resources.User_Name & Chr(39))
         ' The lookups below take element 0 of each result, so each definition must exist at least
         ' once, or indexing throws.
-        Dim iteminfoAttributeUserPassword As DataRow() = xmlData.ItemAttributeDefinition.Select("SourceColumnName = " & Chr(39) & My.Resources.password & Chr(39))
+        Dim iteminfoAttributeUserPassword As DataRow() = xmlData.ItemAttributeDefinition.Select("SourceColumnName = " & Chr(39) & My.Resources.password & Chr(39) & " AND " & My.Resources.InformationItem & " = " & Chr(39) & CStr(iteminfoAttributeUserName(0)(My.Resources.InformationItem)) & Chr(39))
         Dim iteminfoDefinitionAccountHolder As DataRow() = xmlData.InformationItemDefinition.Select("Name = " & Chr(39) & CStr(iteminfoAttributeUserName(0)(My.Resources.InformationItem)) & Chr(39))
 
         '--- Set default names if no values are set
@@ -149,6 +149,7 @@ Partial Public Class NewUserWizard
             UserStorage.Storage.SaveXMLDocument(UserStorage.Storage.StorageName.PIMData, myXml)
         Catch ex As Exception
             Framework.ELNEDORServices.WriteEvent(My.Resources.FileWriteError & ex.Message, EventLogEntryType.Error)
+            Framework.ELNEDORServices.MessageBox(My.Resources.FileWriteError & ex.Message, My.Application.GetMainForm().Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         Dim UserLocalSettings As UserStorage.UserData
         With securitySettings
