@@ -17,6 +17,8 @@ rm -f "$results"
 # The tests keep their user data in a folder of their own, and start the online registration
 # stand-in and the registration database's SQL Server stand-in with data folders and ports of their own.
 export HOME="$(mktemp -d)"
+# The machine-wide settings file outlives a run; the tests start without it, as on a new machine.
+rm -f /usr/share/UserInterface/UserInterface/1.0.0/Ipl/Settings.xml
 export CLIENTS_WEBSERVICE_DIR="$HOME/ClientsWebService" SQLSERVER_DIR="$HOME/SqlServer"
 bash stubs/ClientsWebService/start.sh 8732 || echo "The online registration stand-in did not start." >&2
 bash stubs/SqlServer/start.sh 14330 || echo "The SQL Server stand-in did not start." >&2
