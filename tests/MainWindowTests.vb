@@ -25,17 +25,8 @@ Public Class MainWindowTests
     <Fact>
     Public Sub Closing_SaysWhenTheStoreCantBeWritten()
         Dim main As frmMain = Program.LoggedInMainWindow()
-        Dim store As String = Program.Application.GetUserData().UserDataFile(UserInterface.UserStorage.Storage.StorageName.PIMData)
-        Dim stored As Byte() = IO.File.ReadAllBytes(store)
-        IO.File.Delete(store)
-        IO.Directory.CreateDirectory(store)
-        Try
-            Dim caption As String = main.Text
-            Assert.Contains(caption, Program.WithDialogs(Sub() main.Close()))
-        Finally
-            IO.Directory.Delete(store)
-            IO.File.WriteAllBytes(store, stored)
-        End Try
+        Dim caption As String = main.Text
+        Assert.Contains(caption, Program.WithUnwritableStore(Sub() main.Close()))
     End Sub
 
     <Fact>

@@ -95,17 +95,8 @@ Public Class NewUserWizardTests
         Assert.Equal("pass", Program.Security.Password)
 
         ' A store that can't be written is reported.
-        Dim store As String = Program.Application.GetUserData().UserDataFile(UserInterface.UserStorage.Storage.StorageName.PIMData)
-        Dim stored As Byte() = IO.File.ReadAllBytes(store)
-        IO.File.Delete(store)
-        IO.Directory.CreateDirectory(store)
-        Try
-            wizard.chkAgree.Checked = True
-            Assert.Contains(main.Text, Program.WithDialogs(Sub() wizard.butAccountFinish.PerformClick()))
-        Finally
-            IO.Directory.Delete(store)
-            IO.File.WriteAllBytes(store, stored)
-        End Try
+        wizard.chkAgree.Checked = True
+        Assert.Contains(main.Text, Program.WithUnwritableStore(Sub() wizard.butAccountFinish.PerformClick()))
         main.Dispose()
     End Sub
 

@@ -73,6 +73,23 @@ Friend Module Program
     End Function
 
     ''' <summary>
+    ''' Does something while the PIM store can't be written (a folder stands at its path), then puts
+    ''' the store back; returns the titles of the dialogs it opened.
+    ''' </summary>
+    Friend Function WithUnwritableStore(ByVal action As Action) As List(Of String)
+        Dim store As String = Application.GetUserData().UserDataFile(Storage.StorageName.PIMData)
+        Dim stored As Byte() = File.ReadAllBytes(store)
+        File.Delete(store)
+        Directory.CreateDirectory(store)
+        Try
+            Return WithDialogs(action)
+        Finally
+            Directory.Delete(store)
+            File.WriteAllBytes(store, stored)
+        End Try
+    End Function
+
+    ''' <summary>
     ''' Starts the program with an account whose password is "Secret#2026" and whose first run is
     ''' over, opens the main window and logs in.
     ''' </summary>
