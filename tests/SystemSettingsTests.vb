@@ -17,9 +17,11 @@ Public Class SystemSettingsTests
     Private ReadOnly _host As New Form
     Private ReadOnly _wizard As RegistrationWizard
 
-    ' Opens the screen as the services page does; its page shows in a window of its own.
+    ' Opens the screen as the services page does, on an installation whose first run is over; its
+    ' page shows in a window of its own.
     Public Sub New()
-        Program.Start()
+        Program.Start(True)
+        Program.Application.GetUserData().FirstTimeRun = False
         _main = New frmMain
         Program.Application.SetMainForm(_main)
         _main.LoggedIn = LoginState.FirstLogin
