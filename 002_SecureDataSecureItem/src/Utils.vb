@@ -1,5 +1,4 @@
 Imports System
-Imports System.Data.OleDb
 Imports System.IO
 Imports System.Windows.Forms
 Imports DevExpress.XtraEditors
@@ -26,17 +25,17 @@ Module Utils
     '          and returns it. Creates directory if non exists..
     Public Function LocalTempPath() As String
 
-        Dim m_TempPath As String
+        Dim tempPath As String
 
         With My.Computer.FileSystem
-            m_TempPath = .CombinePath(UserAppDataPath, "mytemp")
+            tempPath = .CombinePath(UserAppDataPath, "mytemp")
             ' The folder is created if missing, so callers can write into the returned path at
             ' once.
-            If Not .DirectoryExists(m_TempPath) Then
-                .CreateDirectory(m_TempPath)
+            If Not .DirectoryExists(tempPath) Then
+                .CreateDirectory(tempPath)
             End If
         End With
-        Return m_TempPath
+        Return tempPath
 
     End Function
 
