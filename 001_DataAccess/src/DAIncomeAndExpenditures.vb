@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Imports Framework
 Imports DataDictionary
 ''' <summary>
@@ -18,7 +17,7 @@ Public Class DAIncomeAndExpenditures
         Try
 
             Dim dr As DataRow = dt.NewRow
-            dr(ZeroIncomeExpenditure.IncomeExpenditureID) = BaseFunctions.GetNextValue(dt, ZeroIncomeExpenditure.IncomeExpenditureID)
+            dr(ZeroIncomeExpenditure.DisplayOrder) = BaseFunctions.GetNextValue(dt, ZeroIncomeExpenditure.DisplayOrder)
             ' Stores the enum name, "Income" or "Expenditure", which the total filters match as
             ' text.
             dr(ZeroIncomeExpenditure.IncomeExpenditureType) = FType.ToString
@@ -87,42 +86,40 @@ Public Class DAIncomeAndExpenditures
         Try
 
             Dim drArr() As DataRow
-            Dim dr As DataRow
 
             Try
                 drArr = dt.Select(ZeroIncomeExpenditure.ID & "=" & ID)
-                For Each row As DataRow In drArr
-                    dr = dt.Rows(dt.Rows.IndexOf(row))
+                For Each dr As DataRow In drArr
                     ' Zero clears all four columns, including the one just edited.
                     If value = 0 Then
-                        dr(ZeroIncomeExpenditure.PerDay) = DBNull.Value
-                        dr(ZeroIncomeExpenditure.PerFortnight) = DBNull.Value
-                        dr(ZeroIncomeExpenditure.PerMonth) = DBNull.Value
-                        dr(ZeroIncomeExpenditure.PerWeek) = DBNull.Value
+                        dr(ZeroIncomeExpenditure.WeeklyValue) = DBNull.Value
+                        dr(ZeroIncomeExpenditure.FortnightlyValue) = DBNull.Value
+                        dr(ZeroIncomeExpenditure.MonthlyValue) = DBNull.Value
+                        dr(ZeroIncomeExpenditure.AnnualValue) = DBNull.Value
                     Else
                         ' The edited column itself is not written here; an unknown column name
                         ' changes nothing and still returns True.
                         Select Case column
-                            ' For example, 10 gives PerFortnight 20, PerMonth 43.33 and PerWeek
+                            ' For example, 10 gives FortnightlyValue 20, MonthlyValue 43.33 and AnnualValue
                             ' 520.
-                            Case ZeroIncomeExpenditure.PerDay
-                                dr(ZeroIncomeExpenditure.PerFortnight) = value * 2
-                                dr(ZeroIncomeExpenditure.PerMonth) = value * 52 / 12
-                                dr(ZeroIncomeExpenditure.PerWeek) = value * 52
-                            Case ZeroIncomeExpenditure.PerFortnight
-                                dr(ZeroIncomeExpenditure.PerDay) = value / 2
-                                dr(ZeroIncomeExpenditure.PerMonth) = value * 26 / 12
-                                dr(ZeroIncomeExpenditure.PerWeek) = value * 26
-                            ' For example, 1200 gives PerDay 276.92, PerFortnight 553.85 and
-                            ' PerWeek 14400.
-                            Case ZeroIncomeExpenditure.PerMonth
-                                dr(ZeroIncomeExpenditure.PerDay) = value * 12 / 52
-                                dr(ZeroIncomeExpenditure.PerFortnight) = value * 12 / 26
-                                dr(ZeroIncomeExpenditure.PerWeek) = value * 12
-                            Case ZeroIncomeExpenditure.PerWeek
-                                dr(ZeroIncomeExpenditure.PerDay) = value / 52
-                                dr(ZeroIncomeExpenditure.PerFortnight) = value / 26
-                                dr(ZeroIncomeExpenditure.PerMonth) = value / 12
+                            Case ZeroIncomeExpenditure.WeeklyValue
+                                dr(ZeroIncomeExpenditure.FortnightlyValue) = value * 2
+                                dr(ZeroIncomeExpenditure.MonthlyValue) = value * 52 / 12
+                                dr(ZeroIncomeExpenditure.AnnualValue) = value * 52
+                            Case ZeroIncomeExpenditure.FortnightlyValue
+                                dr(ZeroIncomeExpenditure.WeeklyValue) = value / 2
+                                dr(ZeroIncomeExpenditure.MonthlyValue) = value * 26 / 12
+                                dr(ZeroIncomeExpenditure.AnnualValue) = value * 26
+                            ' For example, 1200 gives WeeklyValue 276.92, FortnightlyValue 553.85 and
+                            ' AnnualValue 14400.
+                            Case ZeroIncomeExpenditure.MonthlyValue
+                                dr(ZeroIncomeExpenditure.WeeklyValue) = value * 12 / 52
+                                dr(ZeroIncomeExpenditure.FortnightlyValue) = value * 12 / 26
+                                dr(ZeroIncomeExpenditure.AnnualValue) = value * 12
+                            Case ZeroIncomeExpenditure.AnnualValue
+                                dr(ZeroIncomeExpenditure.WeeklyValue) = value / 52
+                                dr(ZeroIncomeExpenditure.FortnightlyValue) = value / 26
+                                dr(ZeroIncomeExpenditure.MonthlyValue) = value / 12
                         End Select
                     End If
                 Next

@@ -9,11 +9,11 @@ Public NotInheritable Class ZeroIncomeExpenditure
     End Sub
 
     Public Const ID As String = "ID"
-    Public Const IncomeExpenditureID As String = "DisplayOrder"
+    Public Const DisplayOrder As String = "DisplayOrder"
     Public Const IncomeExpenditureType As String = "FinanceType"
-    Public Const PerDay As String = "WeeklyValue"
-    Public Const PerFortnight As String = "FortnightlyValue"
-    Public Const PerMonth As String = "MonthlyValue"
-    Public Const PerWeek As String = "AnnualValue"
+    Public Const WeeklyValue As String = "WeeklyValue"
+    Public Const FortnightlyValue As String = "FortnightlyValue"
+    Public Const MonthlyValue As String = "MonthlyValue"
+    Public Const AnnualValue As String = "AnnualValue"
 
 End Class
