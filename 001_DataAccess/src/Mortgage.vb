@@ -50,11 +50,11 @@ Public Class Mortgage
 		' true.
 		Select Case LoanType
 			Case Mortgage.LoanType.Table
-				build_InterestOnly_Table()
+				build_Table_Schedule()
 			Case Mortgage.LoanType.Interest_Reducing
-				build_PayBackTable()
+				build_InterestReducing_Schedule()
 			Case Mortgage.LoanType.Interest_Only
-				build_ReducingInterest_Table()
+				build_InterestOnly_Schedule()
 		End Select
 
 	End Sub
@@ -75,11 +75,11 @@ Public Class Mortgage
 
 			Select Case _LoanType
 				Case Mortgage.LoanType.Table
-					build_InterestOnly_Table()
+					build_Table_Schedule()
 				Case Mortgage.LoanType.Interest_Reducing
-					build_PayBackTable()
+					build_InterestReducing_Schedule()
 				Case Mortgage.LoanType.Interest_Only
-					build_ReducingInterest_Table()
+					build_InterestOnly_Schedule()
 				Case Else
 					Throw New Exception("No loan type is specified.")
 			End Select
@@ -120,15 +120,15 @@ Public Class Mortgage
 
 		With row
 
-			If IsDBNull(.Item("LoanAmount")) OrElse CDec(CType(.Item("LoanAmount"), Decimal)) = 0 Then
+			If IsDBNull(.Item("LoanAmount")) OrElse CDec(.Item("LoanAmount")) = 0 Then
 				ValidateMortgage = False
 			End If
 
-			If IsDBNull(.Item("LoanInterestRatePA")) OrElse CDec(CType(.Item("LoanInterestRatePA"), Decimal)) = 0 Then
+			If IsDBNull(.Item("LoanInterestRatePA")) OrElse CDec(.Item("LoanInterestRatePA")) = 0 Then
 				ValidateMortgage = False
 			End If
 
-			If IsDBNull(.Item("LoanTermYears")) OrElse CInt(CType(.Item("LoanTermYears"), Integer)) = 0 Then
+			If IsDBNull(.Item("LoanTermYears")) OrElse CInt(.Item("LoanTermYears")) = 0 Then
 				ValidateMortgage = False
 			End If
 
@@ -136,7 +136,7 @@ Public Class Mortgage
 				ValidateMortgage = False
 			End If
 
-			If IsDBNull(.Item("LoanBeginsYear")) OrElse CInt(CType(.Item("LoanBeginsYear"), Integer)) = 0 Then
+			If IsDBNull(.Item("LoanBeginsYear")) OrElse CInt(.Item("LoanBeginsYear")) = 0 Then
 				ValidateMortgage = False
 			End If
 		End With
@@ -160,7 +160,7 @@ Public Class Mortgage
 #Region "Private Methods"
 
 	''' <summary>Calculates the payments that will cover the interest on the loan and reduce its principle</summary>
-	Private Sub build_InterestOnly_Table()
+	Private Sub build_Table_Schedule()
 
 		_AnnualResults.Clear()
 
@@ -169,7 +169,7 @@ Public Class Mortgage
 
 		Dim Payment As Double, Interest As Double
 		Dim Balance As Double = _Principle 'Balance starts as the loan principle
-		Dim TotalPayment As Double = 0, MonthlyTotal As Double = 0
+		Dim TotalPayment As Double = 0
 		Dim Month As Integer = 0, Year As Integer = _StartingYear
 		Dim Principle As Double = 0
 
@@ -191,14 +191,12 @@ Public Class Mortgage
 				Balance -= Principle 'Decrement Balance monthly by principle
 			End If
 
-			MonthlyTotal += Payment 'Add payment to monthly payment
 			TotalPayment += Payment
 			Month += 1 'Increment Months
 
 			' A year's closing balance is stored under the next year's key, so the first key
 			' holds the principal.
 			If Month = 12 Then
-				MonthlyTotal = 0
 				Year += 1
 				Month = 0
 				_AnnualResults.Add(Year, Balance)
@@ -224,7 +222,7 @@ Public Class Mortgage
 	End Function
 
 	''' <summary>Calculates a payment table specifically based on a paid amount to cover interest and reduce loan balance</summary>
-	Private Sub build_ReducingInterest_Table()
+	Private Sub build_InterestOnly_Schedule()
 
 		_AnnualResults.Clear()
 
@@ -250,7 +248,7 @@ Public Class Mortgage
 	End Sub
 
 	''' <summary>Calculates a payment table spread out equally with interest on the total loan and its minimum value</summary>
-	Private Sub build_PayBackTable()
+	Private Sub build_InterestReducing_Schedule()
 
 		_AnnualResults.Clear()
 
@@ -262,7 +260,6 @@ Public Class Mortgage
 		' does. For example, 120000 over 10 years repays 1000 a month.
 		Dim Principle As Double = _Principle / _TotalMonths 'Calculate the payment amount in equal increments
 		Dim MonthlyInterest As Double
-		Dim MonthlyTotal As Double = 0
 		Dim Balance As Double = _Principle
 		Dim Year As Integer = _StartingYear
 		Dim TotalPayment As Double = 0
@@ -270,13 +267,11 @@ Public Class Mortgage
 		_AnnualResults.Add(Year, Balance)
 		For i = 1 To _TotalMonths
 			MonthlyInterest = Balance * _MonthlyInterest
-			MonthlyTotal = MonthlyTotal + Principle + MonthlyInterest
 			TotalPayment = TotalPayment + Principle + MonthlyInterest
 			Balance -= Principle
 			' Every 12th month the balance goes under the next year's key. After the last
 			' month it is about 0, subject to rounding.
 			If i Mod 12 = 0 Then
-				MonthlyTotal = 0
 				Year += 1
 				_AnnualResults.Add(Year, Balance)
 			End If
