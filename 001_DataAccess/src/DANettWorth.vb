@@ -6,7 +6,7 @@ Imports Framework.ELNEDORServices
 ''' with WriteEvent and turned into a return value instead of being thrown.
 ''' </summary>
 Public Class DANettWorth
-    Public Function AddNewRow(ByRef dsXML As XMLData, ByRef dt As DataTable, ByVal Net_WorthType As NettWorthType) As Integer
+    Public Function AddNewRow(ByRef dsXML As XMLData, ByRef dt As DataTable, ByVal worthType As NettWorthType) As Integer
         Dim id As Integer
         Dim returnvalue As Integer = -1
         Try
@@ -18,12 +18,12 @@ Public Class DANettWorth
                 ' on _ID.
                 id = BaseFunctions.GetNextValue(dsXML.NettWorth, _ID)
                 r.ID = id
-                r.Type = Net_WorthType.ToString
+                r.Type = worthType.ToString
                 dsXML.NettWorth.AddNettWorthRow(r)
 
                 dr = dt.NewRow
                 dr.Item(_ID) = id
-                dr.Item(_NetWorthType) = Net_WorthType.ToString
+                dr.Item(_NetWorthType) = worthType.ToString
                 dt.Rows.Add(dr)
 
                 ' Accepting just the new rows makes the new grid row Unchanged, so later edits show as
@@ -83,55 +83,55 @@ Public Class DANettWorth
     ''' Returns Nothing on any error.
     ''' </summary>
     Public Function GenerateGrid(ByVal dsXML As XMLData) As DataTable
-        Dim drow As XMLData.NettWorthDataTable
+        Dim grid As XMLData.NettWorthDataTable
         Try
-            drow = dsXML.NettWorth.Copy
-            drow.TableName = Grid_NetWorth
-            Dim minyear1 As Integer = BaseFunctions.GetMinValue(dsXML.NettWorthValues, _ValueYear)
+            grid = dsXML.NettWorth.Copy
+            grid.TableName = Grid_NetWorth
+            Dim minYear As Integer = BaseFunctions.GetMinValue(dsXML.NettWorthValues, _ValueYear)
             ' The grid always reaches at least 25 years past this year. If the latest stored year
             ' is this year + 5, it ends at this year + 30.
             Dim maxyear As Integer = Math.Max(BaseFunctions.GetMaxValue(dsXML.NettWorthValues, _ValueYear) + 25, Date.Today.Year + 25)
             ' A zero or recent minimum is replaced, so the grid never starts later than last year.
-            If minyear1 = 0 Or minyear1 > Date.Today.Year - 1 Then
-                minyear1 = Date.Today.Year - 1
+            If minYear = 0 Or minYear > Date.Today.Year - 1 Then
+                minYear = Date.Today.Year - 1
             End If
             Dim i As Integer
-            For i = minyear1 To maxyear
-                drow.Columns.Add(CStr(i), GetType(Decimal))
+            For i = minYear To maxyear
+                grid.Columns.Add(CStr(i), GetType(Decimal))
             Next
-            drow.Columns.Add(_TotalLiability, GetType(Decimal))
+            grid.Columns.Add(_TotalLiability, GetType(Decimal))
             Dim rw As XMLData.NettWorthValuesRow
             Dim r As XMLData.NettWorthRow
-            Dim mg As Mortgage
-            Dim keymg As String
-            Dim minews As System.Collections.DictionaryEntry
+            Dim loan As Mortgage
+            Dim resultKey As String
+            Dim result As System.Collections.DictionaryEntry
             For Each rw In dsXML.NettWorthValues
                 ' Every value must belong to an entry in the copy, or the lookup gives Nothing,
                 ' the next line throws and the whole grid is Nothing.
-                r = drow.FindByID(rw.NettWorthID)
+                r = grid.FindByID(rw.NettWorthID)
                 r.Item(CStr(rw.ValueYear)) = rw.NettValue
                 If r.Type = NettWorthType.Asset.ToString Then
                     ' Each call reprojects every year after this stored one, up to the next stored
                     ' year. The final grid therefore does not depend on the order the values are
                     ' visited in.
-                    CalculateRow(dsXML, drow, rw.NettWorthID, rw.ValueYear, maxyear)
+                    CalculateRow(dsXML, grid, rw.NettWorthID, rw.ValueYear, maxyear)
                 End If
             Next
 
 
-            For Each r In drow.Rows
+            For Each r In grid.Rows
                 With r
                     If .Type = NettWorthType.Liability.ToString Then
                         'loop trough calculated values and set it in the datatable
-                        mg = New Mortgage(r)
+                        loan = New Mortgage(r)
                         ' Rows that fail Mortgage validation keep only their stored values.
-                        If mg.Validated Then
-                            For Each minews In mg.AnnualResults
-                                keymg = CStr(minews.Key)
-                                If r.Table.Columns.Contains(keymg) Then
+                        If loan.Validated Then
+                            For Each result In loan.AnnualResults
+                                resultKey = CStr(result.Key)
+                                If r.Table.Columns.Contains(resultKey) Then
                                     ' Stored values win over calculated mortgage balances.
-                                    If .Item(keymg) Is DBNull.Value Then
-                                        .Item(keymg) = minews.Value
+                                    If .Item(resultKey) Is DBNull.Value Then
+                                        .Item(resultKey) = result.Value
                                     End If
                                 End If
                             Next
@@ -139,12 +139,12 @@ Public Class DANettWorth
                     End If
                 End With
             Next
-            drow.AcceptChanges()
+            grid.AcceptChanges()
         Catch ex As Exception
             WriteEvent(ex, "")
-            drow = Nothing
+            grid = Nothing
         End Try
-        Return drow
+        Return grid
     End Function
 
     ''' <summary>
@@ -195,8 +195,8 @@ Public Class DANettWorth
         Return vreturn
     End Function
 
-    Private Function TypeFilter(ByVal Net_WorthType As NettWorthType) As String
-        Return TypeColumnName & SQL_EQUALS & "'" & Net_WorthType.ToString & "'"
+    Private Function TypeFilter(ByVal worthType As NettWorthType) As String
+        Return TypeColumnName & SQL_EQUALS & "'" & worthType.ToString & "'"
     End Function
 
     Function GetTotalAssets(ByVal dt As DataTable, ByVal year As String) As Decimal
@@ -235,11 +235,11 @@ Public Class DANettWorth
             r = dt.Rows.Find(ID)
             If CStr(r.Item(TypeColumnName)) = NettWorthType.Asset.ToString Then
                 ' YearlyIncrease is a percentage: 5 becomes 0.05.
-                Dim per As Decimal = IIf(IsDBNull(r.Item(_YearlyIncrease)), 0, r.Item(_YearlyIncrease))
-                If per <> 0 Then
-                    per = per * 0.01
+                Dim growthRate As Decimal = IIf(IsDBNull(r.Item(_YearlyIncrease)), 0, r.Item(_YearlyIncrease))
+                If growthRate <> 0 Then
+                    growthRate = growthRate * 0.01
                 End If
-                Dim waarde As Decimal = IIf(IsDBNull(r.Item(startyear.ToString)), 0, r.Item(startyear.ToString))
+                Dim assetValue As Decimal = IIf(IsDBNull(r.Item(startyear.ToString)), 0, r.Item(startyear.ToString))
                 For i = startyear + 1 To endyear
                     If dt.Columns.Contains(i.ToString) Then
                         rws = dsXML.NettWorthValues.Select(SQL_NETWORTHID & CStr(ID) & SQL_AND & _ValueYear & SQL_EQUALS & CStr(i))
@@ -247,15 +247,15 @@ Public Class DANettWorth
                         ' restarts growth from its own value. For example, 1000 at 5% gives 1050,
                         ' then 1102.50.
                         If rws.Length = 0 Then
-                            waarde = waarde + (waarde * per)
-                            r.Item(i.ToString) = waarde
+                            assetValue = assetValue + (assetValue * growthRate)
+                            r.Item(i.ToString) = assetValue
                         Else
-                            waarde = IIf(IsDBNull(r.Item(i.ToString)), 0, r.Item(i.ToString))
+                            assetValue = IIf(IsDBNull(r.Item(i.ToString)), 0, r.Item(i.ToString))
                         End If
                     End If
                 Next
             Else
-                Dim ml As New Mortgage(r)
+                Dim loan As New Mortgage(r)
                 Dim value As Object
                 For Each c In dt.Columns
                     cn = c.ColumnName
@@ -265,8 +265,8 @@ Public Class DANettWorth
                             ' Cleared first, so a year missing from AnnualResults ends up empty
                             ' instead of keeping an old figure.
                             r.Item(cn) = DBNull.Value 'Remove the first the value first 
-                            If ml.AnnualResults.ContainsKey(CInt(cn)) Then
-                                value = ml.AnnualResults(CInt(cn))
+                            If loan.AnnualResults.ContainsKey(CInt(cn)) Then
+                                value = loan.AnnualResults(CInt(cn))
                                 If value Is Nothing Then
                                     value = DBNull.Value
                                 End If
@@ -275,7 +275,7 @@ Public Class DANettWorth
                         End If
                     ElseIf cn = _TotalLiability Then
                         ' The total is read from AnnualResults under the column name, not a year.
-                        value = ml.AnnualResults(cn)
+                        value = loan.AnnualResults(cn)
                         If value Is Nothing Then
                             value = DBNull.Value
                         End If
@@ -298,7 +298,6 @@ Public Class DANettWorth
     Public Function Save(ByVal dsXML As XMLData, ByVal dt As DataTable) As Boolean
         Dim dtt As DataTable = dt.GetChanges
         Dim row As DataRow
-        Dim ok As Boolean
         Try
             If Not dtt Is Nothing Then
                 For Each row In dtt.Rows
@@ -307,7 +306,7 @@ Public Class DANettWorth
                             Case DataRowState.Added
                             Case DataRowState.Deleted
                             Case DataRowState.Modified
-                                ok = Update(row, dsXML)
+                                Update(row, dsXML)
                         End Select
                     End With
                 Next
@@ -325,13 +324,13 @@ Public Class DANettWorth
     ''' grid are not copied.
     ''' </summary>
     Public Function Update(ByVal dr As DataRow, ByRef dsXML As XMLData) As Boolean
-        Dim informationItemRow As XMLData.NettWorthRow
+        Dim nettWorthRow As XMLData.NettWorthRow
         Dim c As DataColumn
         Try
-            informationItemRow = dsXML.NettWorth.FindByID(CInt(dr.Item(_ID)))
+            nettWorthRow = dsXML.NettWorth.FindByID(CInt(dr.Item(_ID)))
             For Each c In dsXML.NettWorth.Columns
                 If Not c.ColumnName = _ID Then
-                    informationItemRow.Item(c.ColumnName) = dr.Item(c.ColumnName)
+                    nettWorthRow.Item(c.ColumnName) = dr.Item(c.ColumnName)
                 End If
             Next
             dsXML.NettWorth.AcceptChanges()
