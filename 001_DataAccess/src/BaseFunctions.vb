@@ -15,18 +15,18 @@ Public Class BaseFunctions
     ''' This method is used to return the next number in the sequence according to the existing values in the database.
     ''' </summary>
     ''' <param name="dt">the DataTable object containing the data in the database that represents the column to check.</param>
-    ''' <param name="ColumNname">The column name for which this function will compute a new value.</param>
+    ''' <param name="columnName">The column name for which this function will compute a new value.</param>
     ''' <returns>the next sequence value.</returns>
-    Public Shared Function GetNextValue(ByRef dt As DataTable, ByVal ColumNname As String) As Integer
+    Public Shared Function GetNextValue(ByRef dt As DataTable, ByVal columnName As String) As Integer
 
         Try
 
             ' The iduser column counts downward. Its next value is one below the smallest
             ' existing value and is never above -1. For example, a smallest value of -4 gives
             ' -5, and an empty table gives 0 - 1 = -1.
-            If ColumNname.ToLower = "iduser" Then
+            If columnName.ToLower = "iduser" Then
 
-                GetNextValue = GetMinValue(dt, ColumNname) - 1
+                GetNextValue = GetMinValue(dt, columnName) - 1
 
                 If GetNextValue > -1 Then
 
@@ -38,7 +38,7 @@ Public Class BaseFunctions
 
                 ' All other columns count upward from the largest value, so an empty table
                 ' gives 0 + 1 = 1.
-                GetNextValue = GetMaxValue(dt, ColumNname) + 1
+                GetNextValue = GetMaxValue(dt, columnName) + 1
 
 
             End If

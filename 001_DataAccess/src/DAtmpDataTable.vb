@@ -53,8 +53,8 @@ Public Class DAtmpDataTable
                 ' Get the reminder attribute IDs
                 Dim isReminder As Boolean = False
                 Try
-                    Dim drr As DataDictionary.XMLData.MyReminderDefinitionDataTable = dsXML.MyReminderDefinition
-                    Dim dr() As DataRow = drr.Select(String.Format("InformationItemDefinitionID={0}", itemdefID))
+                    Dim reminderDefinitions As DataDictionary.XMLData.MyReminderDefinitionDataTable = dsXML.MyReminderDefinition
+                    Dim dr() As DataRow = reminderDefinitions.Select(String.Format("InformationItemDefinitionID={0}", itemdefID))
                     ' Only exactly one reminder definition for the item definition counts. With
                     ' none or several, the columns are chosen by type in the loop below instead.
                     If dr IsNot Nothing AndAlso dr.Length = 1 Then
@@ -152,8 +152,8 @@ Public Class DAtmpDataTable
         Dim dv As DataView
         Dim i, i1 As Integer
         Dim result As Boolean = False
-        Dim iis As New InformationItems
-        Dim ias As New DAItemAttributeDefinitions
+        Dim informationItems As New InformationItems
+        Dim attributeDefinitions As New DAItemAttributeDefinitions
 
         dv = New DataView(dsXML.ItemAttribute)
         Try
@@ -164,7 +164,7 @@ Public Class DAtmpDataTable
                     Throw New InvalidOperationException("table is wrong type for this operation")
                 End If
                 Dim dt As tmpDataTable = CType(dsData.Tables(_tempTableName), tmpDataTable)
-                Dim sIIDs As String = iis.GetInformationItems(dsXML, itemdefID, dt.FamilyMemberID)
+                Dim sIIDs As String = informationItems.GetInformationItems(dsXML, itemdefID, dt.FamilyMemberID)
                 If Not String.IsNullOrEmpty(sIIDs) Then
                     ' A list like "12,15" yields two rows, one per information item.
                     itemids = Split(sIIDs, ",")
@@ -178,7 +178,7 @@ Public Class DAtmpDataTable
                                 ' The value is stored under the column whose name this returns. A
                                 ' name that matches no column from Create throws, and Load returns
                                 ' False.
-                                attributename = ias.GetColumnName(dsXML, CType(iv.Item("ItemAttributeDefinitionID"), Integer))
+                                attributename = attributeDefinitions.GetColumnName(dsXML, CType(iv.Item("ItemAttributeDefinitionID"), Integer))
                                 dr.Item(attributename) = iv.Item("AttributeValue")
                             Next
                             dt.Rows.Add(dr)
@@ -247,7 +247,6 @@ Public Class DAtmpDataTable
         Dim attributeRow As DataDictionary.XMLData.ItemAttributeRow
 
         vals = dr.ItemArray
-        i = vals.Length
         ' ItemArray follows column order, so vals(i) belongs to Columns(i) and its
         ' ItemAttributeDefinitionID.
         For i = 0 To vals.Length - 1
@@ -322,7 +321,6 @@ Public Class DAtmpDataTable
         dr("InformationItemID") = itemid
 
         vals = dr.ItemArray
-        i = vals.Length
         For i = 0 To vals.Length - 1
             'skip attributes with a null value
             If Not IsDBNull(vals(i)) Then
@@ -344,11 +342,11 @@ Public Class DAtmpDataTable
 
     Public Function Delete(ByVal itemID As Integer, ByVal infoItemDefID As Integer, ByRef dsXML As XMLData) As Boolean
         'first delete the information item from the xml dataset
-        Dim crow As DataDictionary.XMLData.InformationItemRow
+        Dim itemRow As DataDictionary.XMLData.InformationItemRow
         ' An ID that is not found is ignored. Only the InformationItem row is removed here.
-        crow = dsXML.InformationItem.FindByID(itemID)
-        If Not crow Is Nothing Then
-            dsXML.InformationItem.Rows.Remove(crow)
+        itemRow = dsXML.InformationItem.FindByID(itemID)
+        If Not itemRow Is Nothing Then
+            dsXML.InformationItem.Rows.Remove(itemRow)
         End If
         dsXML.InformationItem.AcceptChanges()
         dsXML.ItemAttribute.AcceptChanges()
