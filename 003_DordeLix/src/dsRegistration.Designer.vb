@@ -449,23 +449,15 @@ Partial Public Class dsRegistration
         
         Private _idColumn As Global.System.Data.DataColumn
         
-        Private _nameColumn As Global.System.Data.DataColumn
+        Private _productColumn As Global.System.Data.DataColumn
         
         Private _descriptionColumn As Global.System.Data.DataColumn
         
-        Private _priceColumn As Global.System.Data.DataColumn
+        Private _versionColumn As Global.System.Data.DataColumn
         
         Private _releaseDateColumn As Global.System.Data.DataColumn
         
-        Private _codeColumn As Global.System.Data.DataColumn
-        
-        Private _changingHandler As tblProductRowChangeEventHandler
-        
-        Private _changedHandler As tblProductRowChangeEventHandler
-        
-        Private _deletingHandler As tblProductRowChangeEventHandler
-        
-        Private _deletedHandler As tblProductRowChangeEventHandler
+        Private _timestampColumn As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _

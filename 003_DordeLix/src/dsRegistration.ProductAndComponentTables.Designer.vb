@@ -45,7 +45,7 @@ Partial Public Class dsRegistration
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public ReadOnly Property ProductColumn() As Global.System.Data.DataColumn
             Get
-                Return Me._nameColumn
+                Return Me._productColumn
             End Get
         End Property
         
@@ -61,7 +61,7 @@ Partial Public Class dsRegistration
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public ReadOnly Property VersionColumn() As Global.System.Data.DataColumn
             Get
-                Return Me._priceColumn
+                Return Me._versionColumn
             End Get
         End Property
         
@@ -77,7 +77,7 @@ Partial Public Class dsRegistration
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public ReadOnly Property tsColumn() As Global.System.Data.DataColumn
             Get
-                Return Me._codeColumn
+                Return Me._timestampColumn
             End Get
         End Property
         
@@ -150,11 +150,11 @@ Partial Public Class dsRegistration
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub InitVars()
             Me._idColumn = MyBase.Columns("ID")
-            Me._nameColumn = MyBase.Columns("Product")
+            Me._productColumn = MyBase.Columns("Product")
             Me._descriptionColumn = MyBase.Columns("Description")
-            Me._priceColumn = MyBase.Columns("Version")
+            Me._versionColumn = MyBase.Columns("Version")
             Me._releaseDateColumn = MyBase.Columns("ReleaseDate")
-            Me._codeColumn = MyBase.Columns("ts")
+            Me._timestampColumn = MyBase.Columns("ts")
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -162,25 +162,25 @@ Partial Public Class dsRegistration
         Private Sub InitClass()
             Me._idColumn = New Global.System.Data.DataColumn("ID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._idColumn)
-            Me._nameColumn = New Global.System.Data.DataColumn("Product", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._nameColumn)
+            Me._productColumn = New Global.System.Data.DataColumn("Product", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._productColumn)
             Me._descriptionColumn = New Global.System.Data.DataColumn("Description", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._descriptionColumn)
-            Me._priceColumn = New Global.System.Data.DataColumn("Version", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._priceColumn)
+            Me._versionColumn = New Global.System.Data.DataColumn("Version", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._versionColumn)
             Me._releaseDateColumn = New Global.System.Data.DataColumn("ReleaseDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._releaseDateColumn)
-            Me._codeColumn = New Global.System.Data.DataColumn("ts", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._codeColumn)
+            Me._timestampColumn = New Global.System.Data.DataColumn("ts", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._timestampColumn)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me._idColumn}, true))
             Me._idColumn.AutoIncrement = true
             Me._idColumn.AllowDBNull = false
             Me._idColumn.ReadOnly = true
             Me._idColumn.Unique = true
-            Me._nameColumn.AllowDBNull = false
-            Me._nameColumn.MaxLength = 50
+            Me._productColumn.AllowDBNull = false
+            Me._productColumn.MaxLength = 50
             Me._descriptionColumn.MaxLength = 255
-            Me._codeColumn.ReadOnly = true
+            Me._timestampColumn.ReadOnly = true
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
