@@ -12,9 +12,7 @@ Partial Public Class dsRegistration
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public ReadOnly Property tsColumn() As Global.System.Data.DataColumn
             Get
-                ' The property is named ts but returns _spareColumnOne, which BindColumns and
-                ' CreateColumns tie to the "ts" column.
-                Return Me._spareColumnOne
+                Return Me._timestampColumn
             End Get
         End Property
         
@@ -22,7 +20,7 @@ Partial Public Class dsRegistration
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public ReadOnly Property IsDefaultColumn() As Global.System.Data.DataColumn
             Get
-                Return Me._isDefaultFlagColumnField
+                Return Me._isDefaultColumn
             End Get
         End Property
         
@@ -121,9 +119,9 @@ Partial Public Class dsRegistration
             Me._productIdColumn = MyBase.Columns("ProductID")
             Me._appBitFlagsColumn = MyBase.Columns("AppBitFlags")
             Me._releaseDateColumn = MyBase.Columns("ReleaseDate")
-            ' The "ts" column is held in _spareColumnOne and exposed through tsColumn.
-            Me._spareColumnOne = MyBase.Columns("ts")
-            Me._isDefaultFlagColumnField = MyBase.Columns("IsDefault")
+            ' The "ts" column is held in _timestampColumn and exposed through tsColumn.
+            Me._timestampColumn = MyBase.Columns("ts")
+            Me._isDefaultColumn = MyBase.Columns("IsDefault")
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -143,10 +141,10 @@ Partial Public Class dsRegistration
             MyBase.Columns.Add(Me._appBitFlagsColumn)
             Me._releaseDateColumn = New Global.System.Data.DataColumn("ReleaseDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._releaseDateColumn)
-            Me._spareColumnOne = New Global.System.Data.DataColumn("ts", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._spareColumnOne)
-            Me._isDefaultFlagColumnField = New Global.System.Data.DataColumn("IsDefault", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._isDefaultFlagColumnField)
+            Me._timestampColumn = New Global.System.Data.DataColumn("ts", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._timestampColumn)
+            Me._isDefaultColumn = New Global.System.Data.DataColumn("IsDefault", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._isDefaultColumn)
             ' The final True makes Constraint1 the primary key, which FindByID depends on.
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me._idColumn}, true))
             ' ID is generated, required, unique and read-only, so callers never assign it.
@@ -161,10 +159,10 @@ Partial Public Class dsRegistration
             Me._descriptionColumn.MaxLength = 255
             Me._productIdColumn.AllowDBNull = false
             ' ts is read-only for callers of this table.
-            Me._spareColumnOne.ReadOnly = true
+            Me._timestampColumn.ReadOnly = true
             ' A new row gets IsDefault = True unless a value is supplied. AddtblComponentRow
             ' always supplies one.
-            Me._isDefaultFlagColumnField.DefaultValue = CType(true,Boolean)
+            Me._isDefaultColumn.DefaultValue = CType(true,Boolean)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

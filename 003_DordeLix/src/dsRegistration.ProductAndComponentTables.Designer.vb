@@ -324,9 +324,9 @@ Partial Public Class dsRegistration
         
         Private _releaseDateColumn As Global.System.Data.DataColumn
         
-        Private _spareColumnOne As Global.System.Data.DataColumn
+        Private _timestampColumn As Global.System.Data.DataColumn
         
-        Private _isDefaultFlagColumnField As Global.System.Data.DataColumn
+        Private _isDefaultColumn As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
