@@ -376,8 +376,7 @@ Partial Public Class dsRegistration
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public ReadOnly Property ComponentIDColumn() As Global.System.Data.DataColumn
             Get
-                ' This returns the column held in _componentColumn.
-                Return Me._componentColumn
+                Return Me._componentIDColumn
             End Get
         End Property
         
@@ -385,8 +384,7 @@ Partial Public Class dsRegistration
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public ReadOnly Property UserRegistrationIDColumn() As Global.System.Data.DataColumn
             Get
-                ' This returns the column held in _registrationColumn.
-                Return Me._registrationColumn
+                Return Me._userRegistrationIDColumn
             End Get
         End Property
         

@@ -11,9 +11,9 @@ Partial Public Class dsRegistration
 
         Private _idColumn As DataColumn
 
-        Private _componentColumn As DataColumn
+        Private _componentIDColumn As DataColumn
 
-        Private _registrationColumn As DataColumn
+        Private _userRegistrationIDColumn As DataColumn
 
         Private _dateRegisteredColumn As DataColumn
 
@@ -68,8 +68,8 @@ Partial Public Class dsRegistration
         <DebuggerNonUserCodeAttribute(), GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
         Friend Sub InitializeColumns()
             Me._idColumn = Me.Columns(Resources.Strings.GetString(3090))
-            Me._componentColumn = Me.Columns(Resources.Strings.GetString(3098))
-            Me._registrationColumn = Me.Columns(Resources.Strings.GetString(3124))
+            Me._componentIDColumn = Me.Columns(Resources.Strings.GetString(3098))
+            Me._userRegistrationIDColumn = Me.Columns(Resources.Strings.GetString(3124))
             Me._dateRegisteredColumn = Me.Columns(Resources.Strings.GetString(3164))
             Me._timestampColumn = Me.Columns(Resources.Strings.GetString(3196))
         End Sub
@@ -78,10 +78,10 @@ Partial Public Class dsRegistration
         Private Sub InitializeSchema()
             Me._idColumn = New DataColumn(Resources.Strings.GetString(3204), GetType(Integer), Nothing, System.Data.MappingType.Element)
             Me.Columns.Add(Me._idColumn)
-            Me._componentColumn = New DataColumn(Resources.Strings.GetString(3212), GetType(Integer), Nothing, System.Data.MappingType.Element)
-            Me.Columns.Add(Me._componentColumn)
-            Me._registrationColumn = New DataColumn(Resources.Strings.GetString(3238), GetType(Integer), Nothing, System.Data.MappingType.Element)
-            Me.Columns.Add(Me._registrationColumn)
+            Me._componentIDColumn = New DataColumn(Resources.Strings.GetString(3212), GetType(Integer), Nothing, System.Data.MappingType.Element)
+            Me.Columns.Add(Me._componentIDColumn)
+            Me._userRegistrationIDColumn = New DataColumn(Resources.Strings.GetString(3238), GetType(Integer), Nothing, System.Data.MappingType.Element)
+            Me.Columns.Add(Me._userRegistrationIDColumn)
             Me._dateRegisteredColumn = New DataColumn(Resources.Strings.GetString(3278), GetType(Date), Nothing, System.Data.MappingType.Element)
             Me.Columns.Add(Me._dateRegisteredColumn)
             Me._timestampColumn = New DataColumn(Resources.Strings.GetString(3310), GetType(Byte()), Nothing, System.Data.MappingType.Element)
@@ -93,7 +93,7 @@ Partial Public Class dsRegistration
             Me._idColumn.AllowDBNull = False
             Me._idColumn.ReadOnly = True
             Me._idColumn.Unique = True
-            Me._registrationColumn.AllowDBNull = False
+            Me._userRegistrationIDColumn.AllowDBNull = False
             Me._timestampColumn.ReadOnly = True
         End Sub
 
