@@ -376,7 +376,7 @@ Partial Public Class dsRegistration
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public ReadOnly Property NumberCalsColumn() As Global.System.Data.DataColumn
             Get
-                Return Me._numberCallsColumn
+                Return Me._numberCalsColumn
             End Get
         End Property
         

@@ -22,7 +22,7 @@ Partial Public Class dsRegistration
         
         Private _registrationTypeIDColumn As Global.System.Data.DataColumn
         
-        Private _numberCallsColumn As Global.System.Data.DataColumn
+        Private _numberCalsColumn As Global.System.Data.DataColumn
         
         Private _encryptedDataColumn As Global.System.Data.DataColumn
         
@@ -73,7 +73,7 @@ Partial Public Class dsRegistration
             Me._registeredFromDateColumn = MyBase.Columns("RegisteredFromDate")
             Me._registeredToDateColumn = MyBase.Columns("RegisteredToDate")
             Me._registrationTypeIDColumn = MyBase.Columns("RegistrationTypeID")
-            Me._numberCallsColumn = MyBase.Columns("NumberCals")
+            Me._numberCalsColumn = MyBase.Columns("NumberCals")
             Me._encryptedDataColumn = MyBase.Columns("EncryptedData")
             Me._timestampColumn = MyBase.Columns("ts")
             Me._numberSubsColumn = MyBase.Columns("NumberSubs")
@@ -96,8 +96,8 @@ Partial Public Class dsRegistration
             MyBase.Columns.Add(Me._registeredToDateColumn)
             Me._registrationTypeIDColumn = New Global.System.Data.DataColumn("RegistrationTypeID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._registrationTypeIDColumn)
-            Me._numberCallsColumn = New Global.System.Data.DataColumn("NumberCals", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._numberCallsColumn)
+            Me._numberCalsColumn = New Global.System.Data.DataColumn("NumberCals", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._numberCalsColumn)
             Me._encryptedDataColumn = New Global.System.Data.DataColumn("EncryptedData", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._encryptedDataColumn)
             Me._timestampColumn = New Global.System.Data.DataColumn("ts", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
@@ -117,7 +117,7 @@ Partial Public Class dsRegistration
             Me._registeredFromDateColumn.AllowDBNull = false
             Me._registeredToDateColumn.AllowDBNull = false
             Me._registrationTypeIDColumn.AllowDBNull = false
-            Me._numberCallsColumn.AllowDBNull = false
+            Me._numberCalsColumn.AllowDBNull = false
             Me._encryptedDataColumn.MaxLength = 2147483647
             Me._timestampColumn.ReadOnly = true
             Me._numberSubsColumn.AllowDBNull = false
