@@ -64,7 +64,7 @@ Partial Public Class dsRegistration
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overloads Function AddtblComponentRow(ByVal Component As String, ByVal Description As String, ByVal Version As Decimal, ByVal parenttblProductRowBytblProduct_tblComponent As tblProductRow, ByVal AppBitFlags As Integer, ByVal ReleaseDate As Date, ByVal ts() As Byte, ByVal IsDefault As Boolean) As tblComponentRow
             Dim rowtblComponentRow As tblComponentRow = CType(Me.NewRow,tblComponentRow)
-            ' The array order must match the column order in CreateColumns: ID, Component,
+            ' The array order must match the column order in InitClass: ID, Component,
             ' Description, Version, ProductID, AppBitFlags, ReleaseDate, ts, IsDefault. Nothing at
             ' index 0 leaves ID to the auto-increment.
             Dim columnValuesArray() As Object = New Object() {Nothing, Component, Description, Version, Nothing, AppBitFlags, ReleaseDate, ts, IsDefault}
@@ -84,7 +84,7 @@ Partial Public Class dsRegistration
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function FindByID(ByVal ID As Integer) As tblComponentRow
-            ' Find needs a primary key; Constraint1 in CreateColumns provides it. Nothing is
+            ' Find needs a primary key; Constraint1 in InitClass provides it. Nothing is
             ' returned when no row has this ID.
             Return CType(Me.Rows.Find(New Object() {ID}),tblComponentRow)
         End Function
@@ -97,7 +97,7 @@ Partial Public Class dsRegistration
             Dim cln As tblComponentDataTable = CType(MyBase.Clone,tblComponentDataTable)
             ' Rebind the field references to the clone's own columns. Without this, the typed
             ' column properties on the clone would return Nothing.
-            cln.BindColumns()
+            cln.InitVars()
             Return cln
         End Function
         
@@ -109,9 +109,9 @@ Partial Public Class dsRegistration
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Friend Sub BindColumns()
+        Friend Sub InitVars()
             ' Lookup is by column name, so these names must stay identical to the ones in
-            ' CreateColumns. A name that does not match leaves its field Nothing.
+            ' InitClass. A name that does not match leaves its field Nothing.
             Me._idColumn = MyBase.Columns("ID")
             Me._componentColumn = MyBase.Columns("Component")
             Me._descriptionColumn = MyBase.Columns("Description")
@@ -126,7 +126,7 @@ Partial Public Class dsRegistration
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Private Sub CreateColumns()
+        Private Sub InitClass()
             Me._idColumn = New Global.System.Data.DataColumn("ID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._idColumn)
             Me._componentColumn = New Global.System.Data.DataColumn("Component", GetType(String), Nothing, Global.System.Data.MappingType.Element)
@@ -328,7 +328,7 @@ Partial Public Class dsRegistration
             ' Schema setup is wrapped in BeginInit and EndInit so that column and constraint setup
             ' completes as one initialization.
             Me.BeginInit
-            Me.InitializeSchema
+            Me.InitClass
             Me.EndInit
         End Sub
         
@@ -359,9 +359,9 @@ Partial Public Class dsRegistration
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
-            ' The base constructor restores the columns from serialized data. InitializeColumns
+            ' The base constructor restores the columns from serialized data. InitVars
             ' then points the typed fields at them.
-            Me.InitializeColumns
+            Me.InitVars
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -270,19 +270,19 @@ Partial Public Class dsRegistration
         Me._componentTable = CType(MyBase.Tables("tblComponent"),tblComponentDataTable)
         If (initTable = true) Then
             If (Not (Me._componentTable) Is Nothing) Then
-                Me._componentTable.BindColumns
+                Me._componentTable.InitVars
             End If
         End If
         Me._registrationComponentTable = CType(MyBase.Tables("tblRegistrationComponent"),tblRegistrationComponentDataTable)
         If (initTable = true) Then
             If (Not (Me._registrationComponentTable) Is Nothing) Then
-                Me._registrationComponentTable.InitializeColumns
+                Me._registrationComponentTable.InitVars
             End If
         End If
         Me._registeredUsersTable = CType(MyBase.Tables("tblRegisteredUsers"),tblRegisteredUsersDataTable)
         If (initTable = true) Then
             If (Not (Me._registeredUsersTable) Is Nothing) Then
-                Me._registeredUsersTable.InitializeColumns
+                Me._registeredUsersTable.InitVars
             End If
         End If
         Me._userRegistrationTable = CType(MyBase.Tables("tblUserRegistration"),tblUserRegistrationDataTable)

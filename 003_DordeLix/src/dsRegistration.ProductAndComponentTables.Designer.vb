@@ -334,7 +334,7 @@ Partial Public Class dsRegistration
             MyBase.New
             Me.TableName = "tblComponent"
             Me.BeginInit
-            Me.CreateColumns
+            Me.InitClass
             Me.EndInit
         End Sub
         
@@ -360,7 +360,7 @@ Partial Public Class dsRegistration
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
-            Me.BindColumns
+            Me.InitVars
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

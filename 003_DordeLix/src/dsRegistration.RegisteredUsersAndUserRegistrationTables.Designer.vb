@@ -20,7 +20,7 @@ Partial Public Class dsRegistration
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overloads Function AddtblRegisteredUsersRow(ByVal RegisteredUser As String, ByVal UserPin As String, ByVal Address As String, ByVal Email As String, ByVal OtherUserInfo As String, ByVal DateCreated As Date, ByVal ts() As Byte) As tblRegisteredUsersRow
             Dim rowtblRegisteredUsersRow As tblRegisteredUsersRow = CType(Me.NewRow,tblRegisteredUsersRow)
-            ' Values must follow the column order from BuildColumns. Nothing in the ID slot lets
+            ' Values must follow the column order from InitClass. Nothing in the ID slot lets
             ' the auto-increment assign the key.
             Dim columnValuesArray() As Object = New Object() {Nothing, RegisteredUser, UserPin, Address, Email, OtherUserInfo, DateCreated, ts}
             rowtblRegisteredUsersRow.ItemArray = columnValuesArray
@@ -41,7 +41,7 @@ Partial Public Class dsRegistration
             Dim cln As tblRegisteredUsersDataTable = CType(MyBase.Clone,tblRegisteredUsersDataTable)
             ' The column fields are pointed at the columns the base Clone copied into cln, so
             ' typed access on the clone reads its own columns.
-            cln.InitializeColumns
+            cln.InitVars
             Return cln
         End Function
         
@@ -53,8 +53,8 @@ Partial Public Class dsRegistration
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Friend Sub InitializeColumns()
-            ' These names must match those given in BuildColumns. A name that is not found leaves
+        Friend Sub InitVars()
+            ' These names must match those given in InitClass. A name that is not found leaves
             ' its field Nothing.
             Me._idColumn = MyBase.Columns("ID")
             Me._registeredUserColumn = MyBase.Columns("RegisteredUser")
@@ -68,7 +68,7 @@ Partial Public Class dsRegistration
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Private Sub BuildColumns()
+        Private Sub InitClass()
             ' The order in which columns are added fixes the ItemArray order that
             ' AddtblRegisteredUsersRow fills.
             Me._idColumn = New Global.System.Data.DataColumn("ID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)

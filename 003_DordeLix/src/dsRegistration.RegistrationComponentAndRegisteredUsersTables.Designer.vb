@@ -56,7 +56,7 @@ Partial Public Class dsRegistration
         <DebuggerNonUserCodeAttribute(), GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
         Public Overrides Function Clone() As DataTable
             Dim cln As tblRegistrationComponentDataTable = CType(MyBase.Clone, tblRegistrationComponentDataTable)
-            cln.InitializeColumns()
+            cln.InitVars()
             Return cln
         End Function
 
@@ -66,7 +66,7 @@ Partial Public Class dsRegistration
         End Function
 
         <DebuggerNonUserCodeAttribute(), GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
-        Friend Sub InitializeColumns()
+        Friend Sub InitVars()
             Me._idColumn = Me.Columns(Resources.Strings.GetString(3090))
             Me._componentIDColumn = Me.Columns(Resources.Strings.GetString(3098))
             Me._userRegistrationIDColumn = Me.Columns(Resources.Strings.GetString(3124))
@@ -75,7 +75,7 @@ Partial Public Class dsRegistration
         End Sub
 
         <DebuggerNonUserCodeAttribute(), GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
-        Private Sub InitializeSchema()
+        Private Sub InitClass()
             Me._idColumn = New DataColumn(Resources.Strings.GetString(3204), GetType(Integer), Nothing, System.Data.MappingType.Element)
             Me.Columns.Add(Me._idColumn)
             Me._componentIDColumn = New DataColumn(Resources.Strings.GetString(3212), GetType(Integer), Nothing, System.Data.MappingType.Element)
@@ -242,7 +242,7 @@ Partial Public Class dsRegistration
             MyBase.New
             Me.TableName = "tblRegisteredUsers"
             Me.BeginInit
-            Me.BuildColumns
+            Me.InitClass
             Me.EndInit
         End Sub
         
@@ -268,7 +268,7 @@ Partial Public Class dsRegistration
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
-            Me.InitializeColumns
+            Me.InitVars
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
