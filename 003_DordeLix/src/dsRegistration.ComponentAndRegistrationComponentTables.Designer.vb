@@ -62,7 +62,7 @@ Partial Public Class dsRegistration
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Function AddtblComponentRow(ByVal Component As String, ByVal Description As String, ByVal Version As Decimal, ByVal parenttblProductRowBytblProduct_tblComponent As tblProductRow, ByVal AppBitFlags As Integer, ByVal ReleaseDate As Date, ByVal ts() As Byte, ByVal IsDefault As Boolean) As tblComponentRow
+        Public Overloads Function AddtblComponentRow(ByVal Component As String, ByVal Description As String, ByVal Version As Decimal, ByVal parenttblProductRowByFK_tblProduct_tblComponent As tblProductRow, ByVal AppBitFlags As Integer, ByVal ReleaseDate As Date, ByVal ts() As Byte, ByVal IsDefault As Boolean) As tblComponentRow
             Dim rowtblComponentRow As tblComponentRow = CType(Me.NewRow,tblComponentRow)
             ' The array order must match the column order in InitClass: ID, Component,
             ' Description, Version, ProductID, AppBitFlags, ReleaseDate, ts, IsDefault. Nothing at
@@ -70,9 +70,9 @@ Partial Public Class dsRegistration
             Dim columnValuesArray() As Object = New Object() {Nothing, Component, Description, Version, Nothing, AppBitFlags, ReleaseDate, ts, IsDefault}
             ' With no parent row, ProductID stays Nothing. ProductID does not allow DBNull, so the
             ' Rows.Add below can then fail.
-            If (Not (parenttblProductRowBytblProduct_tblComponent) Is Nothing) Then
+            If (Not (parenttblProductRowByFK_tblProduct_tblComponent) Is Nothing) Then
                 ' ProductID is taken from the parent row's first column.
-                columnValuesArray(4) = parenttblProductRowBytblProduct_tblComponent(0)
+                columnValuesArray(4) = parenttblProductRowByFK_tblProduct_tblComponent(0)
             End If
             ' The values are set on the detached row first, so constraints such as the unique ID
             ' and MaxLength are checked when it is added.

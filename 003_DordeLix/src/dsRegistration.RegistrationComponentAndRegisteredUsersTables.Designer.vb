@@ -34,11 +34,11 @@ Partial Public Class dsRegistration
         End Sub
 
         <DebuggerNonUserCodeAttribute(), GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
-        Public Overloads Function AddtblRegistrationComponentRow(ByVal parenttblComponentRowBytblComponent_tblRegistrationComponent As tblComponentRow, ByVal parenttblUserRegistrationRowByFK_tblUserRegistration_tblRegistrationComponent As tblUserRegistrationRow, ByVal DateRegistered As Date, ByVal ts() As Byte) As tblRegistrationComponentRow
+        Public Overloads Function AddtblRegistrationComponentRow(ByVal parenttblComponentRowByFK_tblComponent_tblRegistrationComponent As tblComponentRow, ByVal parenttblUserRegistrationRowByFK_tblUserRegistration_tblRegistrationComponent As tblUserRegistrationRow, ByVal DateRegistered As Date, ByVal ts() As Byte) As tblRegistrationComponentRow
             Dim rowtblRegistrationComponentRow As tblRegistrationComponentRow = CType(Me.NewRow, tblRegistrationComponentRow)
             Dim columnValuesArray() As Object = New Object() {Nothing, Nothing, Nothing, DateRegistered, ts}
-            If (Not (parenttblComponentRowBytblComponent_tblRegistrationComponent) Is Nothing) Then
-                columnValuesArray(1) = parenttblComponentRowBytblComponent_tblRegistrationComponent(0)
+            If (Not (parenttblComponentRowByFK_tblComponent_tblRegistrationComponent) Is Nothing) Then
+                columnValuesArray(1) = parenttblComponentRowByFK_tblComponent_tblRegistrationComponent(0)
             End If
             If (Not (parenttblUserRegistrationRowByFK_tblUserRegistration_tblRegistrationComponent) Is Nothing) Then
                 columnValuesArray(2) = parenttblUserRegistrationRowByFK_tblUserRegistration_tblRegistrationComponent(0)

@@ -32,11 +32,11 @@ Partial Public Class dsRegistration
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Function AddtblUserRegistrationRow(ByVal parenttblRegisteredUsersRowByFK_tblRegisteredUsers_tblUserRegistration As tblRegisteredUsersRow, ByVal ProductID As Integer, ByVal RegistrationKey As System.Guid, ByVal RegisteredFromDate As Date, ByVal RegisteredToDate As Date, ByVal RegistrationTypeID As Integer, ByVal NumberCals As Integer, ByVal EncryptedData As String, ByVal ts() As Byte, ByVal NumberSubs As Integer) As tblUserRegistrationRow
+        Public Overloads Function AddtblUserRegistrationRow(ByVal parenttblRegisteredUsersRowByFK_tblUserRegistration_tblRegisteredUsers As tblRegisteredUsersRow, ByVal ProductID As Integer, ByVal RegistrationKey As System.Guid, ByVal RegisteredFromDate As Date, ByVal RegisteredToDate As Date, ByVal RegistrationTypeID As Integer, ByVal NumberCals As Integer, ByVal EncryptedData As String, ByVal ts() As Byte, ByVal NumberSubs As Integer) As tblUserRegistrationRow
             Dim rowtblUserRegistrationRow As tblUserRegistrationRow = CType(Me.NewRow,tblUserRegistrationRow)
             Dim columnValuesArray() As Object = New Object() {Nothing, Nothing, ProductID, RegistrationKey, RegisteredFromDate, RegisteredToDate, RegistrationTypeID, NumberCals, EncryptedData, ts, NumberSubs}
-            If (Not (parenttblRegisteredUsersRowByFK_tblRegisteredUsers_tblUserRegistration) Is Nothing) Then
-                columnValuesArray(1) = parenttblRegisteredUsersRowByFK_tblRegisteredUsers_tblUserRegistration(0)
+            If (Not (parenttblRegisteredUsersRowByFK_tblUserRegistration_tblRegisteredUsers) Is Nothing) Then
+                columnValuesArray(1) = parenttblRegisteredUsersRowByFK_tblUserRegistration_tblRegisteredUsers(0)
             End If
             rowtblUserRegistrationRow.ItemArray = columnValuesArray
             Me.Rows.Add(rowtblUserRegistrationRow)
