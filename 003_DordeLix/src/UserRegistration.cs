@@ -216,10 +216,10 @@ namespace DordeLix
                     _daRegisteredUsers.Update(_userRow);
 
 
-                    daUserRegistration _daRegistrationse = new daUserRegistration();
-                    _daRegistrationse.Update(_registrationRow);
-                    DARegistrationComponent _daRegistrationComponet = new DARegistrationComponent();
-                    _daRegistrationComponet.Update(_dsRegistration.tblRegistrationComponent);
+                    daUserRegistration _daUserRegistration = new daUserRegistration();
+                    _daUserRegistration.Update(_registrationRow);
+                    DARegistrationComponent _daRegistrationComponent = new DARegistrationComponent();
+                    _daRegistrationComponent.Update(_dsRegistration.tblRegistrationComponent);
                 }
                 else
                 {
@@ -242,9 +242,9 @@ namespace DordeLix
         {
             int tmp = 0;
 
-            foreach (dsRegistration.tblRegistrationComponentRow _compornentrow in _dsRegistration.tblRegistrationComponent.Rows)
+            foreach (dsRegistration.tblRegistrationComponentRow _registrationComponentRow in _dsRegistration.tblRegistrationComponent.Rows)
             {
-                tmp = tmp | _compornentrow.tblComponentRow.AppBitFlags;
+                tmp = tmp | _registrationComponentRow.tblComponentRow.AppBitFlags;
             }
             return tmp;
         }
