@@ -270,19 +270,19 @@ Partial Public Class dsRegistration
         Me._componentTable = CType(MyBase.Tables("tblComponent"),tblComponentDataTable)
         If (initTable = true) Then
             If (Not (Me._componentTable) Is Nothing) Then
-                Me._componentTable.BindColumns
+                Me._componentTable.InitVars
             End If
         End If
         Me._registrationComponentTable = CType(MyBase.Tables("tblRegistrationComponent"),tblRegistrationComponentDataTable)
         If (initTable = true) Then
             If (Not (Me._registrationComponentTable) Is Nothing) Then
-                Me._registrationComponentTable.InitializeColumns
+                Me._registrationComponentTable.InitVars
             End If
         End If
         Me._registeredUsersTable = CType(MyBase.Tables("tblRegisteredUsers"),tblRegisteredUsersDataTable)
         If (initTable = true) Then
             If (Not (Me._registeredUsersTable) Is Nothing) Then
-                Me._registeredUsersTable.InitializeColumns
+                Me._registeredUsersTable.InitVars
             End If
         End If
         Me._userRegistrationTable = CType(MyBase.Tables("tblUserRegistration"),tblUserRegistrationDataTable)
@@ -449,23 +449,15 @@ Partial Public Class dsRegistration
         
         Private _idColumn As Global.System.Data.DataColumn
         
-        Private _nameColumn As Global.System.Data.DataColumn
+        Private _productColumn As Global.System.Data.DataColumn
         
         Private _descriptionColumn As Global.System.Data.DataColumn
         
-        Private _priceColumn As Global.System.Data.DataColumn
+        Private _versionColumn As Global.System.Data.DataColumn
         
         Private _releaseDateColumn As Global.System.Data.DataColumn
         
-        Private _codeColumn As Global.System.Data.DataColumn
-        
-        Private _changingHandler As tblProductRowChangeEventHandler
-        
-        Private _changedHandler As tblProductRowChangeEventHandler
-        
-        Private _deletingHandler As tblProductRowChangeEventHandler
-        
-        Private _deletedHandler As tblProductRowChangeEventHandler
+        Private _timestampColumn As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _

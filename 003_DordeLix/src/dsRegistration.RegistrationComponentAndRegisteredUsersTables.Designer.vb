@@ -11,9 +11,9 @@ Partial Public Class dsRegistration
 
         Private _idColumn As DataColumn
 
-        Private _componentColumn As DataColumn
+        Private _componentIDColumn As DataColumn
 
-        Private _registrationColumn As DataColumn
+        Private _userRegistrationIDColumn As DataColumn
 
         Private _dateRegisteredColumn As DataColumn
 
@@ -34,11 +34,11 @@ Partial Public Class dsRegistration
         End Sub
 
         <DebuggerNonUserCodeAttribute(), GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
-        Public Overloads Function AddtblRegistrationComponentRow(ByVal parenttblComponentRowBytblComponent_tblRegistrationComponent As tblComponentRow, ByVal parenttblUserRegistrationRowByFK_tblUserRegistration_tblRegistrationComponent As tblUserRegistrationRow, ByVal DateRegistered As Date, ByVal ts() As Byte) As tblRegistrationComponentRow
+        Public Overloads Function AddtblRegistrationComponentRow(ByVal parenttblComponentRowByFK_tblComponent_tblRegistrationComponent As tblComponentRow, ByVal parenttblUserRegistrationRowByFK_tblUserRegistration_tblRegistrationComponent As tblUserRegistrationRow, ByVal DateRegistered As Date, ByVal ts() As Byte) As tblRegistrationComponentRow
             Dim rowtblRegistrationComponentRow As tblRegistrationComponentRow = CType(Me.NewRow, tblRegistrationComponentRow)
             Dim columnValuesArray() As Object = New Object() {Nothing, Nothing, Nothing, DateRegistered, ts}
-            If (Not (parenttblComponentRowBytblComponent_tblRegistrationComponent) Is Nothing) Then
-                columnValuesArray(1) = parenttblComponentRowBytblComponent_tblRegistrationComponent(0)
+            If (Not (parenttblComponentRowByFK_tblComponent_tblRegistrationComponent) Is Nothing) Then
+                columnValuesArray(1) = parenttblComponentRowByFK_tblComponent_tblRegistrationComponent(0)
             End If
             If (Not (parenttblUserRegistrationRowByFK_tblUserRegistration_tblRegistrationComponent) Is Nothing) Then
                 columnValuesArray(2) = parenttblUserRegistrationRowByFK_tblUserRegistration_tblRegistrationComponent(0)
@@ -56,7 +56,7 @@ Partial Public Class dsRegistration
         <DebuggerNonUserCodeAttribute(), GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
         Public Overrides Function Clone() As DataTable
             Dim cln As tblRegistrationComponentDataTable = CType(MyBase.Clone, tblRegistrationComponentDataTable)
-            cln.InitializeColumns()
+            cln.InitVars()
             Return cln
         End Function
 
@@ -66,22 +66,22 @@ Partial Public Class dsRegistration
         End Function
 
         <DebuggerNonUserCodeAttribute(), GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
-        Friend Sub InitializeColumns()
+        Friend Sub InitVars()
             Me._idColumn = Me.Columns(Resources.Strings.GetString(3090))
-            Me._componentColumn = Me.Columns(Resources.Strings.GetString(3098))
-            Me._registrationColumn = Me.Columns(Resources.Strings.GetString(3124))
+            Me._componentIDColumn = Me.Columns(Resources.Strings.GetString(3098))
+            Me._userRegistrationIDColumn = Me.Columns(Resources.Strings.GetString(3124))
             Me._dateRegisteredColumn = Me.Columns(Resources.Strings.GetString(3164))
             Me._timestampColumn = Me.Columns(Resources.Strings.GetString(3196))
         End Sub
 
         <DebuggerNonUserCodeAttribute(), GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
-        Private Sub InitializeSchema()
+        Private Sub InitClass()
             Me._idColumn = New DataColumn(Resources.Strings.GetString(3204), GetType(Integer), Nothing, System.Data.MappingType.Element)
             Me.Columns.Add(Me._idColumn)
-            Me._componentColumn = New DataColumn(Resources.Strings.GetString(3212), GetType(Integer), Nothing, System.Data.MappingType.Element)
-            Me.Columns.Add(Me._componentColumn)
-            Me._registrationColumn = New DataColumn(Resources.Strings.GetString(3238), GetType(Integer), Nothing, System.Data.MappingType.Element)
-            Me.Columns.Add(Me._registrationColumn)
+            Me._componentIDColumn = New DataColumn(Resources.Strings.GetString(3212), GetType(Integer), Nothing, System.Data.MappingType.Element)
+            Me.Columns.Add(Me._componentIDColumn)
+            Me._userRegistrationIDColumn = New DataColumn(Resources.Strings.GetString(3238), GetType(Integer), Nothing, System.Data.MappingType.Element)
+            Me.Columns.Add(Me._userRegistrationIDColumn)
             Me._dateRegisteredColumn = New DataColumn(Resources.Strings.GetString(3278), GetType(Date), Nothing, System.Data.MappingType.Element)
             Me.Columns.Add(Me._dateRegisteredColumn)
             Me._timestampColumn = New DataColumn(Resources.Strings.GetString(3310), GetType(Byte()), Nothing, System.Data.MappingType.Element)
@@ -93,7 +93,7 @@ Partial Public Class dsRegistration
             Me._idColumn.AllowDBNull = False
             Me._idColumn.ReadOnly = True
             Me._idColumn.Unique = True
-            Me._registrationColumn.AllowDBNull = False
+            Me._userRegistrationIDColumn.AllowDBNull = False
             Me._timestampColumn.ReadOnly = True
         End Sub
 
@@ -242,7 +242,7 @@ Partial Public Class dsRegistration
             MyBase.New
             Me.TableName = "tblRegisteredUsers"
             Me.BeginInit
-            Me.BuildColumns
+            Me.InitClass
             Me.EndInit
         End Sub
         
@@ -268,7 +268,7 @@ Partial Public Class dsRegistration
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
-            Me.InitializeColumns
+            Me.InitVars
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -22,7 +22,7 @@ Partial Public Class dsRegistration
         
         Private _registrationTypeIDColumn As Global.System.Data.DataColumn
         
-        Private _numberCallsColumn As Global.System.Data.DataColumn
+        Private _numberCalsColumn As Global.System.Data.DataColumn
         
         Private _encryptedDataColumn As Global.System.Data.DataColumn
         
@@ -32,11 +32,11 @@ Partial Public Class dsRegistration
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Function AddtblUserRegistrationRow(ByVal parenttblRegisteredUsersRowByFK_tblRegisteredUsers_tblUserRegistration As tblRegisteredUsersRow, ByVal ProductID As Integer, ByVal RegistrationKey As System.Guid, ByVal RegisteredFromDate As Date, ByVal RegisteredToDate As Date, ByVal RegistrationTypeID As Integer, ByVal NumberCals As Integer, ByVal EncryptedData As String, ByVal ts() As Byte, ByVal NumberSubs As Integer) As tblUserRegistrationRow
+        Public Overloads Function AddtblUserRegistrationRow(ByVal parenttblRegisteredUsersRowByFK_tblUserRegistration_tblRegisteredUsers As tblRegisteredUsersRow, ByVal ProductID As Integer, ByVal RegistrationKey As System.Guid, ByVal RegisteredFromDate As Date, ByVal RegisteredToDate As Date, ByVal RegistrationTypeID As Integer, ByVal NumberCals As Integer, ByVal EncryptedData As String, ByVal ts() As Byte, ByVal NumberSubs As Integer) As tblUserRegistrationRow
             Dim rowtblUserRegistrationRow As tblUserRegistrationRow = CType(Me.NewRow,tblUserRegistrationRow)
             Dim columnValuesArray() As Object = New Object() {Nothing, Nothing, ProductID, RegistrationKey, RegisteredFromDate, RegisteredToDate, RegistrationTypeID, NumberCals, EncryptedData, ts, NumberSubs}
-            If (Not (parenttblRegisteredUsersRowByFK_tblRegisteredUsers_tblUserRegistration) Is Nothing) Then
-                columnValuesArray(1) = parenttblRegisteredUsersRowByFK_tblRegisteredUsers_tblUserRegistration(0)
+            If (Not (parenttblRegisteredUsersRowByFK_tblUserRegistration_tblRegisteredUsers) Is Nothing) Then
+                columnValuesArray(1) = parenttblRegisteredUsersRowByFK_tblUserRegistration_tblRegisteredUsers(0)
             End If
             rowtblUserRegistrationRow.ItemArray = columnValuesArray
             Me.Rows.Add(rowtblUserRegistrationRow)
@@ -73,7 +73,7 @@ Partial Public Class dsRegistration
             Me._registeredFromDateColumn = MyBase.Columns("RegisteredFromDate")
             Me._registeredToDateColumn = MyBase.Columns("RegisteredToDate")
             Me._registrationTypeIDColumn = MyBase.Columns("RegistrationTypeID")
-            Me._numberCallsColumn = MyBase.Columns("NumberCals")
+            Me._numberCalsColumn = MyBase.Columns("NumberCals")
             Me._encryptedDataColumn = MyBase.Columns("EncryptedData")
             Me._timestampColumn = MyBase.Columns("ts")
             Me._numberSubsColumn = MyBase.Columns("NumberSubs")
@@ -96,8 +96,8 @@ Partial Public Class dsRegistration
             MyBase.Columns.Add(Me._registeredToDateColumn)
             Me._registrationTypeIDColumn = New Global.System.Data.DataColumn("RegistrationTypeID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._registrationTypeIDColumn)
-            Me._numberCallsColumn = New Global.System.Data.DataColumn("NumberCals", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._numberCallsColumn)
+            Me._numberCalsColumn = New Global.System.Data.DataColumn("NumberCals", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._numberCalsColumn)
             Me._encryptedDataColumn = New Global.System.Data.DataColumn("EncryptedData", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._encryptedDataColumn)
             Me._timestampColumn = New Global.System.Data.DataColumn("ts", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
@@ -117,7 +117,7 @@ Partial Public Class dsRegistration
             Me._registeredFromDateColumn.AllowDBNull = false
             Me._registeredToDateColumn.AllowDBNull = false
             Me._registrationTypeIDColumn.AllowDBNull = false
-            Me._numberCallsColumn.AllowDBNull = false
+            Me._numberCalsColumn.AllowDBNull = false
             Me._encryptedDataColumn.MaxLength = 2147483647
             Me._timestampColumn.ReadOnly = true
             Me._numberSubsColumn.AllowDBNull = false

@@ -1,83 +1,26 @@
-Option Strict Off
-Option Explicit On
-
 Namespace DordeLix
 Partial Public Class dsRegistration
     Inherits Global.System.Data.DataSet
     
-    Partial Public Class tblProductDataTable
-        Inherits Global.System.Data.TypedTableBase(Of tblProductRow)
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Friend Sub New(ByVal table As Global.System.Data.DataTable)
-            MyBase.New
-            Me.TableName = table.TableName
-            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
-                Me.CaseSensitive = table.CaseSensitive
-            End If
-            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
-                Me.Locale = table.Locale
-            End If
-            If (table.Namespace <> table.DataSet.Namespace) Then
-                Me.Namespace = table.Namespace
-            End If
-            Me.Prefix = table.Prefix
-            Me.MinimumCapacity = table.MinimumCapacity
-        End Sub
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-            Me.InitVars()
-        End Sub
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property IDColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me._idColumn
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property ProductColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me._nameColumn
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property DescriptionColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me._descriptionColumn
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property VersionColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me._priceColumn
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property ReleaseDateColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me._releaseDateColumn
-            End Get
-        End Property
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    Partial Public Class tblComponentDataTable
+        Inherits Global.System.Data.TypedTableBase(Of tblComponentRow)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public ReadOnly Property tsColumn() As Global.System.Data.DataColumn
             Get
-                Return Me._codeColumn
+                Return Me._timestampColumn
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property IsDefaultColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me._isDefaultColumn
             End Get
         End Property
         
@@ -92,50 +35,68 @@ Partial Public Class dsRegistration
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Default ReadOnly Property Item(ByVal index As Integer) As tblProductRow
+        Public Default ReadOnly Property Item(ByVal index As Integer) As tblComponentRow
             Get
-                Return CType(Me.Rows(index),tblProductRow)
+                ' An index outside 0 to Count - 1 throws from the Rows collection.
+                Return CType(Me.Rows(index),tblComponentRow)
             End Get
         End Property
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event tblProductRowChanging As tblProductRowChangeEventHandler
+        Public Event tblComponentRowChanging As tblComponentRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event tblProductRowChanged As tblProductRowChangeEventHandler
+        Public Event tblComponentRowChanged As tblComponentRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event tblProductRowDeleting As tblProductRowChangeEventHandler
+        Public Event tblComponentRowDeleting As tblComponentRowChangeEventHandler
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event tblProductRowDeleted As tblProductRowChangeEventHandler
+        Public Event tblComponentRowDeleted As tblComponentRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Sub AddtblProductRow(ByVal row As tblProductRow)
+        Public Overloads Sub AddtblComponentRow(ByVal row As tblComponentRow)
             Me.Rows.Add(row)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Function AddtblProductRow(ByVal Product As String, ByVal Description As String, ByVal Version As Decimal, ByVal ReleaseDate As Date, ByVal ts() As Byte) As tblProductRow
-            Dim rowtblProductRow As tblProductRow = CType(Me.NewRow,tblProductRow)
-            Dim columnValuesArray() As Object = New Object() {Nothing, Product, Description, Version, ReleaseDate, ts}
-            rowtblProductRow.ItemArray = columnValuesArray
-            Me.Rows.Add(rowtblProductRow)
-            Return rowtblProductRow
+        Public Overloads Function AddtblComponentRow(ByVal Component As String, ByVal Description As String, ByVal Version As Decimal, ByVal parenttblProductRowByFK_tblProduct_tblComponent As tblProductRow, ByVal AppBitFlags As Integer, ByVal ReleaseDate As Date, ByVal ts() As Byte, ByVal IsDefault As Boolean) As tblComponentRow
+            Dim rowtblComponentRow As tblComponentRow = CType(Me.NewRow,tblComponentRow)
+            ' The array order must match the column order in InitClass: ID, Component,
+            ' Description, Version, ProductID, AppBitFlags, ReleaseDate, ts, IsDefault. Nothing at
+            ' index 0 leaves ID to the auto-increment.
+            Dim columnValuesArray() As Object = New Object() {Nothing, Component, Description, Version, Nothing, AppBitFlags, ReleaseDate, ts, IsDefault}
+            ' With no parent row, ProductID stays Nothing. ProductID does not allow DBNull, so the
+            ' Rows.Add below can then fail.
+            If (Not (parenttblProductRowByFK_tblProduct_tblComponent) Is Nothing) Then
+                ' ProductID is taken from the parent row's first column.
+                columnValuesArray(4) = parenttblProductRowByFK_tblProduct_tblComponent(0)
+            End If
+            ' The values are set on the detached row first, so constraints such as the unique ID
+            ' and MaxLength are checked when it is added.
+            rowtblComponentRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowtblComponentRow)
+            Return rowtblComponentRow
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function FindByID(ByVal ID As Integer) As tblProductRow
-            Return CType(Me.Rows.Find(New Object() {ID}),tblProductRow)
+        Public Function FindByID(ByVal ID As Integer) As tblComponentRow
+            ' Find needs a primary key; Constraint1 in InitClass provides it. Nothing is
+            ' returned when no row has this ID.
+            Return CType(Me.Rows.Find(New Object() {ID}),tblComponentRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As tblProductDataTable = CType(MyBase.Clone,tblProductDataTable)
+            ' The base Clone builds its copy through CreateInstance, so the cast to the typed
+            ' table holds. The cloned table's column fields start unset.
+            Dim cln As tblComponentDataTable = CType(MyBase.Clone,tblComponentDataTable)
+            ' Rebind the field references to the clone's own columns. Without this, the typed
+            ' column properties on the clone would return Nothing.
             cln.InitVars()
             Return cln
         End Function
@@ -143,18 +104,24 @@ Partial Public Class dsRegistration
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New tblProductDataTable()
+            Return New tblComponentDataTable()
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Friend Sub InitVars()
+            ' Lookup is by column name, so these names must stay identical to the ones in
+            ' InitClass. A name that does not match leaves its field Nothing.
             Me._idColumn = MyBase.Columns("ID")
-            Me._nameColumn = MyBase.Columns("Product")
+            Me._componentColumn = MyBase.Columns("Component")
             Me._descriptionColumn = MyBase.Columns("Description")
-            Me._priceColumn = MyBase.Columns("Version")
+            Me._versionColumn = MyBase.Columns("Version")
+            Me._productIdColumn = MyBase.Columns("ProductID")
+            Me._appBitFlagsColumn = MyBase.Columns("AppBitFlags")
             Me._releaseDateColumn = MyBase.Columns("ReleaseDate")
-            Me._codeColumn = MyBase.Columns("ts")
+            ' The "ts" column is held in _timestampColumn and exposed through tsColumn.
+            Me._timestampColumn = MyBase.Columns("ts")
+            Me._isDefaultColumn = MyBase.Columns("IsDefault")
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -162,76 +129,95 @@ Partial Public Class dsRegistration
         Private Sub InitClass()
             Me._idColumn = New Global.System.Data.DataColumn("ID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._idColumn)
-            Me._nameColumn = New Global.System.Data.DataColumn("Product", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._nameColumn)
+            Me._componentColumn = New Global.System.Data.DataColumn("Component", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._componentColumn)
             Me._descriptionColumn = New Global.System.Data.DataColumn("Description", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._descriptionColumn)
-            Me._priceColumn = New Global.System.Data.DataColumn("Version", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._priceColumn)
+            Me._versionColumn = New Global.System.Data.DataColumn("Version", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._versionColumn)
+            Me._productIdColumn = New Global.System.Data.DataColumn("ProductID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._productIdColumn)
+            Me._appBitFlagsColumn = New Global.System.Data.DataColumn("AppBitFlags", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._appBitFlagsColumn)
             Me._releaseDateColumn = New Global.System.Data.DataColumn("ReleaseDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me._releaseDateColumn)
-            Me._codeColumn = New Global.System.Data.DataColumn("ts", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me._codeColumn)
+            Me._timestampColumn = New Global.System.Data.DataColumn("ts", GetType(Byte()), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._timestampColumn)
+            Me._isDefaultColumn = New Global.System.Data.DataColumn("IsDefault", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me._isDefaultColumn)
+            ' The final True makes Constraint1 the primary key, which FindByID depends on.
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me._idColumn}, true))
+            ' ID is generated, required, unique and read-only, so callers never assign it.
             Me._idColumn.AutoIncrement = true
             Me._idColumn.AllowDBNull = false
             Me._idColumn.ReadOnly = true
             Me._idColumn.Unique = true
-            Me._nameColumn.AllowDBNull = false
-            Me._nameColumn.MaxLength = 50
+            Me._componentColumn.AllowDBNull = false
+            ' A Component longer than 50 characters, or a Description longer than 255, is rejected
+            ' when the value is assigned.
+            Me._componentColumn.MaxLength = 50
             Me._descriptionColumn.MaxLength = 255
-            Me._codeColumn.ReadOnly = true
+            Me._productIdColumn.AllowDBNull = false
+            ' ts is read-only for callers of this table.
+            Me._timestampColumn.ReadOnly = true
+            ' A new row gets IsDefault = True unless a value is supplied. AddtblComponentRow
+            ' always supplies one.
+            Me._isDefaultColumn.DefaultValue = CType(true,Boolean)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function NewtblProductRow() As tblProductRow
-            Return CType(Me.NewRow,tblProductRow)
+        Public Function NewtblComponentRow() As tblComponentRow
+            Return CType(Me.NewRow,tblComponentRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New tblProductRow(builder)
+            ' NewRow builds rows through this method, which is why the CType casts to
+            ' tblComponentRow elsewhere succeed.
+            Return New tblComponentRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(tblProductRow)
+            Return GetType(tblComponentRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            ' The base handler runs first, then the typed event is raised with the row cast to
+            ' tblComponentRow. The same order holds in the three handlers below.
             MyBase.OnRowChanged(e)
-            RaiseEvent tblProductRowChanged(Me, New tblProductRowChangeEvent(CType(e.Row,tblProductRow), e.Action))
+            RaiseEvent tblComponentRowChanged(Me, New tblComponentRowChangeEvent(CType(e.Row,tblComponentRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
-            RaiseEvent tblProductRowChanging(Me, New tblProductRowChangeEvent(CType(e.Row,tblProductRow), e.Action))
+            RaiseEvent tblComponentRowChanging(Me, New tblComponentRowChangeEvent(CType(e.Row,tblComponentRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
-            RaiseEvent tblProductRowDeleted(Me, New tblProductRowChangeEvent(CType(e.Row,tblProductRow), e.Action))
+            RaiseEvent tblComponentRowDeleted(Me, New tblComponentRowChangeEvent(CType(e.Row,tblComponentRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
-            RaiseEvent tblProductRowDeleting(Me, New tblProductRowChangeEvent(CType(e.Row,tblProductRow), e.Action))
+            RaiseEvent tblComponentRowDeleting(Me, New tblComponentRowChangeEvent(CType(e.Row,tblComponentRow), e.Action))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub RemovetblProductRow(ByVal row As tblProductRow)
+        Public Sub RemovetblComponentRow(ByVal row As tblComponentRow)
             Me.Rows.Remove(row)
         End Sub
         
@@ -242,6 +228,7 @@ Partial Public Class dsRegistration
             Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
             Dim ds As dsRegistration = New dsRegistration()
             Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
+            ' Allows any number of XML Schema elements, from zero to unbounded, ahead of the data.
             any1.Namespace = "http://www.w3.org/2001/XMLSchema"
             any1.MinOccurs = New Decimal(0)
             any1.MaxOccurs = Decimal.MaxValue
@@ -249,19 +236,26 @@ Partial Public Class dsRegistration
             sequence.Items.Add(any1)
             Dim any2 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
             any2.Namespace = "urn:schemas-microsoft-com:xml-diffgram-v1"
+            ' Exactly one diffgram element is required, because MaxOccurs is left at its default
+            ' of 1.
             any2.MinOccurs = New Decimal(1)
             any2.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
             sequence.Items.Add(any2)
             Dim attribute1 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
             attribute1.Name = "namespace"
+            ' The fixed namespace attribute comes from a fresh dsRegistration, so it always
+            ' reflects the dataset's own namespace.
             attribute1.FixedValue = ds.Namespace
             type.Attributes.Add(attribute1)
             Dim attribute2 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
             attribute2.Name = "tableTypeName"
-            attribute2.FixedValue = "tblProductDataTable"
+            attribute2.FixedValue = "tblComponentDataTable"
             type.Attributes.Add(attribute2)
             type.Particle = sequence
             Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
+            ' The set already holds at least one schema for this target namespace. Compare
+            ' serialized bytes before adding, because two schemas can share a namespace and still
+            ' differ.
             If xs.Contains(dsSchema.TargetNamespace) Then
                 Dim s1 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
                 Dim s2 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
@@ -271,24 +265,39 @@ Partial Public Class dsRegistration
                     Dim schemas As Global.System.Collections.IEnumerator = xs.Schemas(dsSchema.TargetNamespace).GetEnumerator
                     Do While schemas.MoveNext
                         schema = CType(schemas.Current,Global.System.Xml.Schema.XmlSchema)
+                        ' Clear s2 before each candidate is written, so bytes from the previous
+                        ' schema do not stay in the comparison.
                         s2.SetLength(0)
                         schema.Write(s2)
+                        ' Streams of different lengths cannot match, so the byte loop runs only
+                        ' when the lengths are equal.
                         If (s1.Length = s2.Length) Then
+                            ' Write leaves both streams positioned at their end. Rewind both
+                            ' before comparing.
                             s1.Position = 0
                             s2.Position = 0
                             
+                            ' Compare the two serialized schemas one byte at a time. Each ReadByte
+                            ' call advances both streams, so the loop stops at the first differing
+                            ' byte or when s1 is used up.
                             Do While ((s1.Position <> s1.Length)  _
                                         AndAlso (s1.ReadByte = s2.ReadByte))
                                 
                                 
                             Loop
+                            ' A position at the end of s1 is taken to mean the stored schema
+                            ' matches, so the existing entry is reused.
                             If (s1.Position = s1.Length) Then
+                                ' Returning here leaves xs unchanged, so the same dataset schema
+                                ' is not added to the set twice.
                                 Return type
                             End If
                         End If
                         
                     Loop
                 Finally
+                    ' This runs on every exit, including the early Return inside the loop, so both
+                    ' streams are always closed.
                     If (Not (s1) Is Nothing) Then
                         s1.Close
                     End If
@@ -297,6 +306,7 @@ Partial Public Class dsRegistration
                     End If
                 End Try
             End If
+            ' Reached when the namespace is absent or no stored schema matched byte for byte.
             xs.Add(dsSchema)
             Return type
         End Function
@@ -307,34 +317,18 @@ Partial Public Class dsRegistration
     '''</summary>
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Partial Public Class tblComponentDataTable
-        Inherits Global.System.Data.TypedTableBase(Of tblComponentRow)
-        
-        Private _idColumn As Global.System.Data.DataColumn
-        
-        Private _componentColumn As Global.System.Data.DataColumn
-        
-        Private _descriptionColumn As Global.System.Data.DataColumn
-        
-        Private _versionColumn As Global.System.Data.DataColumn
-        
-        Private _productIdColumn As Global.System.Data.DataColumn
-        
-        Private _appBitFlagsColumn As Global.System.Data.DataColumn
-        
-        Private _releaseDateColumn As Global.System.Data.DataColumn
-        
-        Private _spareColumnOne As Global.System.Data.DataColumn
-        
-        Private _isDefaultFlagColumnField As Global.System.Data.DataColumn
+    Partial Public Class tblRegistrationComponentDataTable
+        Inherits Global.System.Data.TypedTableBase(Of tblRegistrationComponentRow)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New()
             MyBase.New
-            Me.TableName = "tblComponent"
+            Me.TableName = "tblRegistrationComponent"
+            ' Schema setup is wrapped in BeginInit and EndInit so that column and constraint setup
+            ' completes as one initialization.
             Me.BeginInit
-            Me.CreateColumns
+            Me.InitClass
             Me.EndInit
         End Sub
         
@@ -343,15 +337,20 @@ Partial Public Class dsRegistration
         Friend Sub New(ByVal table As Global.System.Data.DataTable)
             MyBase.New
             Me.TableName = table.TableName
+            ' The table passed in must belong to a DataSet, because each comparison reads
+            ' table.DataSet. A setting is copied only when it differs from the dataset's, so
+            ' matching values stay inherited.
             If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
                 Me.CaseSensitive = table.CaseSensitive
             End If
+            ' Locales are compared by their string form rather than by object reference.
             If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
                 Me.Locale = table.Locale
             End If
             If (table.Namespace <> table.DataSet.Namespace) Then
                 Me.Namespace = table.Namespace
             End If
+            ' Prefix and MinimumCapacity are always copied, whether or not they match the dataset.
             Me.Prefix = table.Prefix
             Me.MinimumCapacity = table.MinimumCapacity
         End Sub
@@ -360,7 +359,9 @@ Partial Public Class dsRegistration
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
-            Me.BindColumns
+            ' The base constructor restores the columns from serialized data. InitVars
+            ' then points the typed fields at them.
+            Me.InitVars
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -373,51 +374,55 @@ Partial Public Class dsRegistration
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property ComponentColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property ComponentIDColumn() As Global.System.Data.DataColumn
             Get
-                Return Me._componentColumn
+                Return Me._componentIDColumn
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property DescriptionColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property UserRegistrationIDColumn() As Global.System.Data.DataColumn
             Get
-                Return Me._descriptionColumn
+                Return Me._userRegistrationIDColumn
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property VersionColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property DateRegisteredColumn() As Global.System.Data.DataColumn
             Get
-                Return Me._versionColumn
+                Return Me._dateRegisteredColumn
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property ProductIDColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property tsColumn() As Global.System.Data.DataColumn
             Get
-                Return Me._productIdColumn
+                Return Me._timestampColumn
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Browsable(false)>  _
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property AppBitFlagsColumn() As Global.System.Data.DataColumn
+        Public Default ReadOnly Property Item(ByVal index As Integer) As tblRegistrationComponentRow
             Get
-                Return Me._appBitFlagsColumn
+                Return CType(Me.Rows(index),tblRegistrationComponentRow)
             End Get
         End Property
         
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property ReleaseDateColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me._releaseDateColumn
-            End Get
-        End Property
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event tblRegistrationComponentRowChanging As tblRegistrationComponentRowChangeEventHandler
         
     End Class
     
