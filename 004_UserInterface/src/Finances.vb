@@ -5,15 +5,11 @@ Public Class Finances
     '' 
     '' the private data on this class
     ''
-    Private mdecTotalIncome As Decimal
-    Private mdecTotalExpenses As Decimal
-
     Private mDA As DataAccess.DAIncomeAndExpenditures = New DataAccess.DAIncomeAndExpenditures
     Private mDS As DataDictionary.PIMDataSet  '' the parent DS
     Private mXMLDS As DataDictionary.XMLData  '' the parent XML DS
     Private miInfoItem As InfoItemDef
-    Private mdtJobs As DataTable
-    Private mDefaultView As DataView
+    Private mdtBudget As DataTable
     Private miFamilyMember As Integer
 
     ''
@@ -31,8 +27,8 @@ Public Class Finances
 
         InitializeComponent()
 
-        ' sets appearence
-        SetAppearence()
+        ' sets appearance
+        SetAppearance()
 
         ' The control starts hidden and stays so until something sets Visible.
         Me.Visible = False
@@ -54,17 +50,17 @@ Public Class Finances
     ''' These settings replace the bold Tahoma fonts set in the designer with the user's chosen
     ''' font.
     ''' </summary>
-    Private Sub SetAppearence()
+    Private Sub SetAppearance()
         Dim userFont As Font = My.Application.GetUserData().Font
         Appearance.Font = userFont
         Appearance.Options.UseFont = True
 
         ' Only these four appearances take the user font. The others keep their defaults.
-        For Each apperance As DevExpress.Utils.AppearanceObject In FinanceView.Appearance
-            Select Case apperance.Name
+        For Each viewAppearance As DevExpress.Utils.AppearanceObject In FinanceView.Appearance
+            Select Case viewAppearance.Name
                 Case "FooterPanel", "GroupFooter", "GroupRow", "OddRow"
-                    apperance.Font = userFont
-                    apperance.Options.UseFont = True
+                    viewAppearance.Font = userFont
+                    viewAppearance.Options.UseFont = True
             End Select
         Next
 
@@ -72,8 +68,8 @@ Public Class Finances
         Me.BarManager.MainMenu.Appearance.Options.UseFont = True
     End Sub
 
-    Private Sub AddNewRow(ByVal e As DataAccess.DAIncomeAndExpenditures.FinanceType)
-        mDA.AddNewRow(Me.mdtJobs, e)
+    Private Sub AddNewRow(ByVal lineType As DataAccess.DAIncomeAndExpenditures.FinanceType)
+        mDA.AddNewRow(Me.mdtBudget, lineType)
 
     End Sub
 
@@ -87,9 +83,9 @@ Public Class Finances
 
         If Not e.Column.Tag Is Nothing AndAlso CType(e.Column.Tag, String) <> "Description" Then
             If IsDBNull(e.Value) Then
-                mDA.CalculateRow(mdtJobs, CType(FinanceView.GetRowCellValue(e.RowHandle, "ID"), Integer), e.Column.FieldName, 0)
+                mDA.CalculateRow(mdtBudget, CType(FinanceView.GetRowCellValue(e.RowHandle, "ID"), Integer), e.Column.FieldName, 0)
             Else
-                mDA.CalculateRow(mdtJobs, CType(FinanceView.GetRowCellValue(e.RowHandle, "ID"), Integer), e.Column.FieldName, CDec(e.Value))
+                mDA.CalculateRow(mdtBudget, CType(FinanceView.GetRowCellValue(e.RowHandle, "ID"), Integer), e.Column.FieldName, CDec(e.Value))
             End If
         End If
     End Sub
@@ -134,7 +130,7 @@ Public Class Finances
     Private Sub FinanceView_CustomSummaryCalculate(ByVal sender As Object, ByVal e As DevExpress.Data.CustomSummaryEventArgs) Handles FinanceView.CustomSummaryCalculate
         Dim view As DevExpress.XtraGrid.Views.Grid.GridView = CType(sender, DevExpress.XtraGrid.Views.Grid.GridView)
 
-        Dim fieldName As String = CType(CType(e.Item, DevExpress.XtraGrid.GridSummaryItem), DevExpress.XtraGrid.GridSummaryItem).FieldName
+        Dim fieldName As String = CType(e.Item, DevExpress.XtraGrid.GridSummaryItem).FieldName
         Dim tag As String = CType(CType(e.Item, DevExpress.XtraGrid.GridSummaryItem).Tag, String)
 
         Select Case tag
@@ -146,10 +142,10 @@ Public Class Finances
                     ' Once the table is there, the label ends with the number of lines of its type in it.
                     If CType(view.GetRowCellValue(e.RowHandle, "FinanceType"), String) = "Expenditure" Then
                         e.TotalValue = "Expense count: "
-                        If mdtJobs IsNot Nothing Then e.TotalValue = CStr(e.TotalValue) & mdtJobs.Select("FinanceType = 'Expenditure'").Length
+                        If mdtBudget IsNot Nothing Then e.TotalValue = CStr(e.TotalValue) & mdtBudget.Select("FinanceType = 'Expenditure'").Length
                     Else
                         e.TotalValue = "Income count: "
-                        If mdtJobs IsNot Nothing Then e.TotalValue = CStr(e.TotalValue) & mdtJobs.Select("FinanceType = 'Income'").Length
+                        If mdtBudget IsNot Nothing Then e.TotalValue = CStr(e.TotalValue) & mdtBudget.Select("FinanceType = 'Income'").Length
                     End If
                 End If
 
@@ -166,7 +162,7 @@ Public Class Finances
                     If e.SummaryProcess = DevExpress.Data.CustomSummaryProcess.Finalize Then
                         ' The net is worked out over the whole table, not the group. For example,
                         ' income 500.00 minus expenditure 320.00 in the same field shows 180.00.
-                        e.TotalValue = mDA.GetTotalIncome(mdtJobs, fieldName) - mDA.GetTotalExpenditure(mdtJobs, fieldName)
+                        e.TotalValue = mDA.GetTotalIncome(mdtBudget, fieldName) - mDA.GetTotalExpenditure(mdtBudget, fieldName)
                     End If
                 End If
         End Select
@@ -188,16 +184,16 @@ Public Class Finances
 
 
     ''' <summary>
-    ''' Create must run before Load, and mdtJobs must be set before any new-row or calculation call.
-    ''' Until then mdtJobs is Nothing.
+    ''' Create must run before Load, and mdtBudget must be set before any new-row or calculation call.
+    ''' Until then mdtBudget is Nothing.
     ''' </summary>
     Private Sub Finances_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim dbOps As New DataAccess.DAtmpDataTable
 
         dbOps.Create(Me.mXMLDS, Me.mDS, Me.miInfoItem, Me.miFamilyMember)
         dbOps.Load(Me.mXMLDS, Me.mDS, Me.miInfoItem)
-        mdtJobs = mDS.Tables(dbOps.TempTableName)
-        Me.IncomeGrid.DataSource = mdtJobs
+        mdtBudget = mDS.Tables(dbOps.TempTableName)
+        Me.IncomeGrid.DataSource = mdtBudget
 
         ' The saved layout is restored only after the grid is bound, so it applies to columns that
         ' are already populated.
