@@ -32,7 +32,7 @@ Partial Class NettWorth
         Me.BarDockLeft = New DevExpress.XtraBars.BarDockControl
         Me.BarDockRight = New DevExpress.XtraBars.BarDockControl
         Me.YearsSpinEdit = New DevExpress.XtraEditors.Repository.RepositoryItemSpinEdit
-        Me.IncomeGrid = New DevExpress.XtraGrid.GridControl
+        Me.NettWorthGrid = New DevExpress.XtraGrid.GridControl
         Me.NetWorthBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.FinanceView = New DevExpress.XtraGrid.Views.Grid.GridView
         Me.IdColumn = New DevExpress.XtraGrid.Columns.GridColumn
@@ -61,7 +61,7 @@ Partial Class NettWorth
         Me.ErrorProvider = New DevExpress.XtraEditors.DXErrorProvider.DXErrorProvider(Me.components)
         CType(Me.BarManager, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.YearsSpinEdit, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.IncomeGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.NettWorthGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.NetWorthBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.FinanceView, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.LoanAmountPopupEdit, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -172,17 +172,17 @@ Partial Class NettWorth
         Me.YearsSpinEdit.MinValue = New Decimal(New Integer() {1, 0, 0, 0})
         Me.YearsSpinEdit.Name = "spinYears"
         '
-        'IncomeGrid
+        'NettWorthGrid
         '
-        Me.IncomeGrid.DataSource = Me.NetWorthBindingSource
-        Me.IncomeGrid.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.IncomeGrid.Location = New System.Drawing.Point(0, 26)
-        Me.IncomeGrid.MainView = Me.FinanceView
-        Me.IncomeGrid.Name = "gridControlIncome"
-        Me.IncomeGrid.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.LoanAmountPopupEdit})
-        Me.IncomeGrid.Size = New System.Drawing.Size(813, 449)
-        Me.IncomeGrid.TabIndex = 5
-        Me.IncomeGrid.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.FinanceView})
+        Me.NettWorthGrid.DataSource = Me.NetWorthBindingSource
+        Me.NettWorthGrid.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.NettWorthGrid.Location = New System.Drawing.Point(0, 26)
+        Me.NettWorthGrid.MainView = Me.FinanceView
+        Me.NettWorthGrid.Name = "gridControlIncome"
+        Me.NettWorthGrid.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.LoanAmountPopupEdit})
+        Me.NettWorthGrid.Size = New System.Drawing.Size(813, 449)
+        Me.NettWorthGrid.TabIndex = 5
+        Me.NettWorthGrid.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.FinanceView})
         '
         'NetWorthBindingSource
         '
@@ -203,7 +203,7 @@ Partial Class NettWorth
         Me.FinanceView.Appearance.GroupRow.Options.UseFont = True
         Me.FinanceView.Appearance.GroupRow.Options.UseForeColor = True
         Me.FinanceView.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.IdColumn, Me.DescriptionColumn, Me.TypeColumn, Me.DefaultGrowthRateColumn, Me.LoanTermYearsColumn, Me.LoanInterestRateColumn, Me.LoanTypeColumn, Me.LoanAmountColumn})
-        Me.FinanceView.GridControl = Me.IncomeGrid
+        Me.FinanceView.GridControl = Me.NettWorthGrid
         Me.FinanceView.GroupFooterShowMode = DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleAlways
         Me.FinanceView.GroupFormat = "{1} {2}"
         Me.FinanceView.Name = "gridvwFinance"
@@ -436,7 +436,7 @@ Partial Class NettWorth
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Controls.Add(Me.LoanSetupPopup)
-        Me.Controls.Add(Me.IncomeGrid)
+        Me.Controls.Add(Me.NettWorthGrid)
         Me.Controls.Add(Me.BarDockLeft)
         Me.Controls.Add(Me.BarDockRight)
         Me.Controls.Add(Me.BarDockBottom)
@@ -446,7 +446,7 @@ Partial Class NettWorth
         Me.Size = New System.Drawing.Size(813, 475)
         CType(Me.BarManager, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.YearsSpinEdit, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.IncomeGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.NettWorthGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.NetWorthBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.FinanceView, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.LoanAmountPopupEdit, System.ComponentModel.ISupportInitialize).EndInit()
@@ -470,7 +470,7 @@ Partial Class NettWorth
     Friend WithEvents BarDockBottom As DevExpress.XtraBars.BarDockControl
     Friend WithEvents BarDockLeft As DevExpress.XtraBars.BarDockControl
     Friend WithEvents BarDockRight As DevExpress.XtraBars.BarDockControl
-    Friend WithEvents IncomeGrid As DevExpress.XtraGrid.GridControl
+    Friend WithEvents NettWorthGrid As DevExpress.XtraGrid.GridControl
     Friend WithEvents FinanceView As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents DeleteRecordItem As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents YearsSpinEdit As DevExpress.XtraEditors.Repository.RepositoryItemSpinEdit

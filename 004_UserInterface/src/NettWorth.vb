@@ -46,8 +46,6 @@ Public Class NettWorth
 
 #Region "Private Property"
 
-    Private _totalAssets As Decimal
-    Private _totalLiability As Decimal
     Private NettWorthData As DANettWorth = New DANettWorth
     Private NettWorthValues As NettWorthValues = New NettWorthValues
     Private _nettWorthDataTable As DataTable
@@ -127,16 +125,16 @@ Public Class NettWorth
                     NettWorthValues.DeleteRow(_dsXMLData, nettWorthID, nettWorthYear)
                     ' The cleared year and those after it are projected again from the year
                     ' before it (from the cleared year itself in the first year).
-                    nettWorthYear = Math.Max(nettWorthYear - 1, GetMaxHistoryYear)
+                    nettWorthYear = Math.Max(nettWorthYear - 1, EarliestYear)
                 Else
                     NettWorthValues.AddUpdateRow(_dsXMLData, nettWorthID, nettWorthYear, CType(e.Value, Decimal))
                 End If
 
-                NettWorthData.CalculateRow(_dsXMLData, _nettWorthDataTable, nettWorthID, nettWorthYear, GetMinProjectYear)
+                NettWorthData.CalculateRow(_dsXMLData, _nettWorthDataTable, nettWorthID, nettWorthYear, LatestYear)
 
             Case "DEFAULTGROWTHRATE"
 
-                NettWorthData.CalculateRow(_dsXMLData, _nettWorthDataTable, nettWorthID, GetMaxHistoryYear, GetMinProjectYear)
+                NettWorthData.CalculateRow(_dsXMLData, _nettWorthDataTable, nettWorthID, EarliestYear, LatestYear)
 
             Case "LOANAMOUNT"
 
@@ -392,8 +390,8 @@ Public Class NettWorth
             ' second run would list every loan type and starting year twice.
             LoanTypeEdit.Properties.Items.AddRange(My.Settings.LoanTypes)
 
-            Dim firstYear As Integer = GetMaxHistoryYear()
-            Dim lastYear As Integer = GetMinProjectYear()
+            Dim firstYear As Integer = EarliestYear()
+            Dim lastYear As Integer = LatestYear()
             Dim i As Integer
             ' The range is inclusive at both ends, and nothing is added when lastYear is below
             ' firstYear.
@@ -435,24 +433,24 @@ Public Class NettWorth
     ''' Returns the smallest field name among columns tagged NEWTYEARVALUE, or -1 if there are none;
     ''' for columns 2008, 2009 and 2010 it returns 2008.
     ''' </summary>
-    Private ReadOnly Property GetMaxHistoryYear() As Integer
+    Private ReadOnly Property EarliestYear() As Integer
         Get
 
-            Dim maxYear As Integer = -1
+            Dim earliest As Integer = -1
             For Each col As GridColumn In FinanceView.Columns
                 If Not col.Tag Is Nothing Then
                     If CType(col.Tag, String) = "NEWTYEARVALUE" Then
 
-                        If maxYear = -1 Then
-                            maxYear = CType(col.FieldName, Integer)
+                        If earliest = -1 Then
+                            earliest = CType(col.FieldName, Integer)
                         Else
-                            If CType(col.FieldName, Integer) < maxYear Then maxYear = CType(col.FieldName, Integer)
+                            If CType(col.FieldName, Integer) < earliest Then earliest = CType(col.FieldName, Integer)
                         End If
                     End If
                 End If
             Next
 
-            Return maxYear
+            Return earliest
 
         End Get
     End Property
@@ -461,24 +459,24 @@ Public Class NettWorth
     ''' Returns the largest field name among columns tagged NEWTYEARVALUE, or -1 if there are
     ''' none.
     ''' </summary>
-    Private ReadOnly Property GetMinProjectYear() As Integer
+    Private ReadOnly Property LatestYear() As Integer
         Get
 
-            Dim minYear As Integer = -1
+            Dim latest As Integer = -1
             For Each col As GridColumn In FinanceView.Columns
                 If Not col.Tag Is Nothing Then
                     If CType(col.Tag, String) = "NEWTYEARVALUE" Then
 
-                        If minYear = -1 Then
-                            minYear = CType(col.FieldName, Integer)
+                        If latest = -1 Then
+                            latest = CType(col.FieldName, Integer)
                         Else
-                            If CType(col.FieldName, Integer) > minYear Then minYear = CType(col.FieldName, Integer)
+                            If CType(col.FieldName, Integer) > latest Then latest = CType(col.FieldName, Integer)
                         End If
                     End If
                 End If
             Next
 
-            Return minYear
+            Return latest
 
         End Get
     End Property
@@ -683,7 +681,7 @@ Public Class NettWorth
 
     Public Sub PrintPreview() Implements PimView.IView.PrintPreview
         Try
-            Me.IncomeGrid.ShowPrintPreview()
+            Me.NettWorthGrid.ShowPrintPreview()
         Catch ex As Exception
             ELNEDORServices.WriteEvent(ex, "")
         End Try
