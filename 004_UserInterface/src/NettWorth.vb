@@ -1,17 +1,9 @@
 Imports DataAccess
-Imports UserInterface.PimView
 Imports DataDictionary
 Imports Framework
 Imports DevExpress.XtraGrid
-Imports DevExpress.XtraGrid.Views
 Imports DevExpress.XtraGrid.Columns
-Imports DevExpress.XtraGrid.Views.Base.ViewInfo
 Imports DevExpress.XtraGrid.Views.Grid.ViewInfo
-Imports DevExpress.XtraEditors.Controls
-Imports DevExpress.XtraEditors
-Imports DevExpress.XtraLayout
-Imports DevExpress.XtraLayout.Utils
-Imports System.ComponentModel
 Imports DevExpress.XtraBars
 
 Public Class NettWorth
