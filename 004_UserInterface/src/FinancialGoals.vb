@@ -15,7 +15,7 @@ Public Class FinancialGoals
         ' Add any initialization after the InitializeComponent() call.
         Visible = False
         ' Runs after InitializeComponent so the application font replaces the designer's fonts.
-        Apply_FonstStyle()
+        ApplyFontStyle()
         Dock = DockStyle.Fill
         iDef = InfoItem
         ds = dsPim
@@ -25,26 +25,25 @@ Public Class FinancialGoals
         Me.gridControlMain.DataSource = xmlDS.GoalDetails
     End Sub
 
-    Private Sub Apply_FonstStyle()
-        Dim f_out As Font = My.Application.GetUserData().Font
-        Me.Appearance.Font = f_out
+    Private Sub ApplyFontStyle()
+        Dim userFont As Font = My.Application.GetUserData().Font
+        Me.Appearance.Font = userFont
         Me.Appearance.Options.UseFont = True
-        Dim appCollection As DevExpress.XtraGrid.Views.Grid.GridViewAppearances = Me.grdvwMain.Appearance
-        Dim XXX As DevExpress.Utils.AppearanceObject
-        For Each XXX In Me.grdvwMain.Appearance
-            XXX.Font = f_out
-            XXX.Options.UseFont = True
+        Dim viewAppearance As DevExpress.Utils.AppearanceObject
+        For Each viewAppearance In Me.grdvwMain.Appearance
+            viewAppearance.Font = userFont
+            viewAppearance.Options.UseFont = True
         Next
-        Me.layoutSMARTR.Appearance.Card.Font = f_out
+        Me.layoutSMARTR.Appearance.Card.Font = userFont
         Me.layoutSMARTR.Appearance.Card.Options.UseFont = True
 
-        Me.layoutSMARTR.Appearance.FieldCaption.Font = f_out
+        Me.layoutSMARTR.Appearance.FieldCaption.Font = userFont
         Me.layoutSMARTR.Appearance.FieldCaption.Options.UseFont = True
 
-        Me.layoutSMARTR.Appearance.FieldValue.Font = f_out
+        Me.layoutSMARTR.Appearance.FieldValue.Font = userFont
         Me.layoutSMARTR.Appearance.FieldValue.Options.UseFont = True
 
-        Me.barMain.MainMenu.Appearance.Font = f_out
+        Me.barMain.MainMenu.Appearance.Font = userFont
         Me.barMain.MainMenu.Appearance.Options.UseFont = True
     End Sub
 
@@ -122,7 +121,7 @@ Public Class FinancialGoals
         End Try
     End Sub
 
-    Private Sub BarListItemFreeGoals_ListItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ListItemClickEventArgs) Handles BarListItem_GoalList.ListItemClick
+    Private Sub BarListItem_GoalList_ListItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ListItemClickEventArgs) Handles BarListItem_GoalList.ListItemClick
         Try
             ' The chosen entry's text becomes the new goal's description.
             Dim tag As String = Me.BarListItem_GoalList.Strings(e.Index)
@@ -139,21 +138,21 @@ Public Class FinancialGoals
             Me.grdvwMain.CloseEditor()
             Me.grdvwMain.UpdateCurrentRow()
 
-            Dim xmlRow As DataDictionary.XMLData.GoalDetailsRow = Me.xmlDS.GoalDetails.NewGoalDetailsRow
+            Dim goalRow As DataDictionary.XMLData.GoalDetailsRow = Me.xmlDS.GoalDetails.NewGoalDetailsRow
 
             Dim goalID As Integer = DataAccess.BaseFunctions.GetNextValue(Me.xmlDS.GoalDetails, "ID")
-            xmlRow.ID = goalID
-            xmlRow.Description = NewGoalText
-            xmlRow.Priority = DataAccess.BaseFunctions.GetNextValue(Me.xmlDS.GoalDetails, "Priority")
-            Me.xmlDS.GoalDetails.AddGoalDetailsRow(xmlRow)
+            goalRow.ID = goalID
+            goalRow.Description = NewGoalText
+            goalRow.Priority = DataAccess.BaseFunctions.GetNextValue(Me.xmlDS.GoalDetails, "Priority")
+            Me.xmlDS.GoalDetails.AddGoalDetailsRow(goalRow)
 
             ' Set before NewGoalSMARTRRow so the new SMARTR row takes this goal's ID. The default
             ' stays in place afterwards, so any later SMARTR row made without a GoalID gets the
             ' last added goal's ID.
             Me.xmlDS.GoalSMARTR.GoalIDColumn.DefaultValue = goalID
 
-            Dim srrRow As DataDictionary.XMLData.GoalSMARTRRow = Me.xmlDS.GoalSMARTR.NewGoalSMARTRRow
-            Me.xmlDS.GoalSMARTR.AddGoalSMARTRRow(srrRow)
+            Dim smartrRow As DataDictionary.XMLData.GoalSMARTRRow = Me.xmlDS.GoalSMARTR.NewGoalSMARTRRow
+            Me.xmlDS.GoalSMARTR.AddGoalSMARTRRow(smartrRow)
 
         Catch ex As Exception
             ' Rethrown to the caller, whose handler logs it.
