@@ -12,7 +12,7 @@ Public Class MyProperty
     Private mdsPim As PIMDataSet
     Private mdsXMLData As XMLData
     Private mPanelDisplayName As PanelDisplayName
-    Private mdsMyProperty As New dsMyProperty.dtSummaryDataTable
+    Private mdtSummary As New dsMyProperty.dtSummaryDataTable
     Private mFamilyMemberID As Integer
 
 
@@ -38,7 +38,6 @@ Public Class MyProperty
 
         Appearance.Font = gridFont
         Appearance.Options.UseFont = True
-        Dim MyPropertyGridViewAppearance As DevExpress.XtraGrid.Views.Grid.GridViewAppearances = Me.MyPropertyGridView.Appearance
         For Each appObjFont As DevExpress.Utils.AppearanceObject In Me.MyPropertyGridView.Appearance
             appObjFont.Font = gridFont
             appObjFont.Options.UseFont = True
@@ -56,9 +55,9 @@ Public Class MyProperty
         LoadItemSummary(InfoItemDef.My_Furniture)
         LoadItemSummary(InfoItemDef.My_Other_Items)
 
-        mdsMyProperty.AcceptChanges()
+        mdtSummary.AcceptChanges()
         ' Replaces the designer's type-only binding with the filled table.
-        bsMain.DataSource = mdsMyProperty
+        bsMain.DataSource = mdtSummary
     End Sub
 
     Private Sub LoadItemSummary(ByVal itemDef As InfoItemDef)
@@ -90,7 +89,7 @@ Public Class MyProperty
 
                     ' The title doubles as the grid's group key, so each category becomes one
                     ' group with its own total.
-                    Dim drSum As DataDictionary.dsMyProperty.dtSummaryRow = mdsMyProperty.AdddtSummaryRow(GetItemTitle(itemDef), strDescription, decCurrentValuation)
+                    mdtSummary.AdddtSummaryRow(GetItemTitle(itemDef), strDescription, decCurrentValuation)
                 Next
             End If
 
