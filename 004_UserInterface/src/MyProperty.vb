@@ -2,8 +2,6 @@ Option Explicit On
 Option Strict On
 
 Imports DataDictionary
-Imports UserInterface.PimView
-Imports DevExpress.Utils
 
 Public Class MyProperty
     Implements PimView.IView
