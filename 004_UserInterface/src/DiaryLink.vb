@@ -7,7 +7,7 @@ Public Class DiaryLink
     Inherits Link
 
 
-#Region "Propriétes"
+#Region "Properties"
     Private _Diary As MyDiary = Nothing
 
     Public Property Diary() As MyDiary
@@ -19,7 +19,7 @@ Public Class DiaryLink
         End Set
     End Property
 #End Region
-#Region "Constructeurs"
+#Region "Constructors"
 
 
 
@@ -42,13 +42,12 @@ Public Class DiaryLink
 
 
 
-#Region "Implementation des methodes"
+#Region "Method overrides"
     Public Overrides Sub CreateDocument(ByVal ps As DevExpress.XtraPrinting.PrintingSystem)
         ' Both guards return before MyBase.CreateDocument, so no detail, header or footer is
         ' built. The overrides below read _Diary without checking it and rely on these guards.
         If Me._Diary Is Nothing Then Exit Sub
         If Me._Diary.TEXTEdit1.Text.Length = 0 Then Exit Sub
-        Dim graph As BrickGraphics = ps.Graph
         MyBase.CreateDocument(ps)
 
     End Sub
@@ -59,7 +58,7 @@ Public Class DiaryLink
         gr.Font = New Font(My.Application.GetMainForm().Font.FontFamily, 10, FontStyle.Regular)
         ' The text is laid out in a fixed 600 by 1000 box starting at the top-left of the detail
         ' area.
-        Dim textBrickString As TextBrick = gr.DrawString(Me._Diary.TEXTEdit1.Text, gr.ForeColor, New RectangleF(0, 0, 600, 1000), BorderSide.None)
+        gr.DrawString(Me._Diary.TEXTEdit1.Text, gr.ForeColor, New RectangleF(0, 0, 600, 1000), BorderSide.None)
 
     End Sub
     Protected Overrides Sub CreateMarginalHeader(ByVal gr As DevExpress.XtraPrinting.BrickGraphics)
