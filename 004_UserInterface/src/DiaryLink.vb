@@ -1,6 +1,5 @@
 Imports DevExpress.XtraPrinting
 Imports System.Drawing
-Imports UserInterface.My
 
 
 Public Class DiaryLink
