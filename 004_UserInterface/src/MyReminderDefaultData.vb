@@ -4,7 +4,6 @@ Public Class MyReminderDefaultData
     ''' Keeps every initializer default.
     ''' </summary>
     Public Sub New()
-        Return
     End Sub
 
     ''' <summary>
@@ -15,7 +14,6 @@ Public Class MyReminderDefaultData
         m_Description = description
         m_Panel = panel
         m_Completed = complete
-        Return
     End Sub
 
     Public Property RemindDate() As Date
