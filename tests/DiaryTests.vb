@@ -32,7 +32,7 @@ Public Class DiaryTests
     <Fact>
     Public Sub HealthRecords_AreWrittenByTheScreenWhenTheWholeStoreIsSaved()
         Dim main As frmMain = Program.LoggedInMainWindow()
-        main.tlQuickDates.FocusedNode = main.tlQuickDates.FindNodeByKeyID(InfoItemDef.My_Health)
+        main.tlstNavigation.FocusedNode = main.tlstNavigation.FindNodeByKeyID(InfoItemDef.My_Health)
         main.ChangeMenuItem()
         Assert.NotNull(Program.Panel(Of MyHealth)(main))
         main.PIMDataSet1.Tables(TableNames.MeasurementData).Rows.Add(Nothing, "Asthma", "Dr Brown")

@@ -31,7 +31,7 @@ Public Class FinancesTests
     End Sub
 
     Private Shared Function Open(ByVal main As frmMain, ByVal node As PanelDisplayName) As Finances
-        main.tlQuickDates.FocusedNode = main.tlQuickDates.FindNodeByKeyID(node)
+        main.tlstNavigation.FocusedNode = main.tlstNavigation.FindNodeByKeyID(node)
         main.ChangeMenuItem()
         Return Program.Panel(Of Finances)(main)
     End Function

@@ -11,7 +11,7 @@ Public Class MainWindowTests
         Program.ClickMenu(main, "&Log Off")
         Dim login As LoginScreen = main.Controls.OfType(Of LoginScreen).Single
         Assert.False(main.SplitContainerControl1.Visible)
-        Assert.False(main.bnExit.Enabled)
+        Assert.False(main.BarButtonItem_Logout.Enabled)
 
         login.txtPassword.Text = "Secret#2026"
         Program.WithDialogs(Sub() login.btnLogin.PerformClick())
@@ -36,9 +36,9 @@ Public Class MainWindowTests
         Dim press As Reflection.MethodInfo = GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Dim click As Reflection.MethodInfo = GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         For Each item As PanelDisplayName In {PanelDisplayName.My_Addresses, PanelDisplayName.My_Contacts, PanelDisplayName.My_Education}
-            Dim node As Rectangle = main.tlQuickDates.FindNodeByKeyID(item).Bounds
-            press.Invoke(main.tlQuickDates, {New MouseEventArgs(MouseButtons.Left, 1, node.X + 2, node.Y + 2, 0)})
-            click.Invoke(main.tlQuickDates, {EventArgs.Empty})
+            Dim node As Rectangle = main.tlstNavigation.FindNodeByKeyID(item).Bounds
+            press.Invoke(main.tlstNavigation, {New MouseEventArgs(MouseButtons.Left, 1, node.X + 2, node.Y + 2, 0)})
+            click.Invoke(main.tlstNavigation, {EventArgs.Empty})
             System.Windows.Forms.Application.DoEvents()
             Assert.Equal(item, main.CurrentPanel)
         Next

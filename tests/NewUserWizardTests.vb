@@ -47,8 +47,8 @@ Public Class NewUserWizardTests
         login.txtPassword.Text = "Secret#2026"
         Program.WithDialogs(Sub() login.btnLogin.PerformClick())
         Assert.Equal(LoginState.FirstLogin, main.LoggedIn)
-        Assert.True(main.tlQuickDates.Visible)
-        Assert.NotNull(main.tlQuickDates.FindNodeByKeyID(CInt(InfoItemDef.My_Information)))
+        Assert.True(main.tlstNavigation.Visible)
+        Assert.NotNull(main.tlstNavigation.FindNodeByKeyID(CInt(InfoItemDef.My_Information)))
 
         ' In that first session a member added in Manage family shows at once; the same name again is refused.
         Dim family As New Wizards.frmManageFamily(main.XMLData, "Ann Smith")

@@ -23,7 +23,7 @@ Public Class RecordScreenTests
 
     ''' <summary>Opens a navigation item; returns the table its screen shows.</summary>
     Private Shared Function Open(ByVal main As frmMain, ByVal item As InfoItemDef) As DataTable
-        main.tlQuickDates.FocusedNode = main.tlQuickDates.FindNodeByKeyID(item)
+        main.tlstNavigation.FocusedNode = main.tlstNavigation.FindNodeByKeyID(item)
         main.ChangeMenuItem()
         System.Windows.Forms.Application.DoEvents()
         Return main.PIMDataSet1.Tables(TableNames.MeasurementData)

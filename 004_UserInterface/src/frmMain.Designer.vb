@@ -9,7 +9,7 @@ Partial Class frmMain
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmMain))
         Me.XmlData = New DataDictionary.XMLData()
-        Me.tlQuickDates = New DevExpress.XtraTreeList.TreeList()
+        Me.tlstNavigation = New DevExpress.XtraTreeList.TreeList()
         Me.colSideBarID = New DevExpress.XtraTreeList.Columns.TreeListColumn()
         Me.colDisplayOrder = New DevExpress.XtraTreeList.Columns.TreeListColumn()
         Me.colTitle = New DevExpress.XtraTreeList.Columns.TreeListColumn()
@@ -19,35 +19,35 @@ Partial Class frmMain
         Me.colDefaultViewType = New DevExpress.XtraTreeList.Columns.TreeListColumn()
         Me.colIsHidden = New DevExpress.XtraTreeList.Columns.TreeListColumn()
         Me.ctxTreeView = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.ActivateNodeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.itmMove = New System.Windows.Forms.ToolStripMenuItem()
         Me.ImageCollection = New DevExpress.Utils.ImageCollection(Me.components)
         Me.SplitContainerControl1 = New DevExpress.XtraEditors.SplitContainerControl()
         Me.PIMDataSet1 = New DataDictionary.PIMDataSet()
         Me.BarManager = New DevExpress.XtraBars.BarManager(Me.components)
-        Me.Bar1 = New DevExpress.XtraBars.Bar()
-        Me.bnExit = New DevExpress.XtraBars.BarButtonItem()
-        Me.ExitApplicationToolStripMenuItem = New DevExpress.XtraBars.BarButtonItem()
+        Me.MainMenuBar = New DevExpress.XtraBars.Bar()
+        Me.BarButtonItem_Logout = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarButtonItem_Exit = New DevExpress.XtraBars.BarButtonItem()
         Me.btnHelp = New DevExpress.XtraBars.BarButtonItem()
-        Me.FifthButtonItem = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarButtonItem_Services = New DevExpress.XtraBars.BarButtonItem()
         Me.BarStaticItem7 = New DevExpress.XtraBars.BarButtonItem()
-        Me.BarStaticItem9 = New DevExpress.XtraBars.BarStaticItem()
-        Me.BarSubItem1 = New DevExpress.XtraBars.BarSubItem()
-        Me.btnReportNavMode = New DevExpress.XtraBars.BarButtonItem()
-        Me.BarListItem1 = New DevExpress.XtraBars.BarListItem()
+        Me.BarStaticItem_CurrentPerson = New DevExpress.XtraBars.BarStaticItem()
+        Me.CurrentPersonItem = New DevExpress.XtraBars.BarSubItem()
+        Me.ManageFamilyItem = New DevExpress.XtraBars.BarButtonItem()
+        Me.FamilyMemberListItem = New DevExpress.XtraBars.BarListItem()
         Me.ThirdButtonItem = New DevExpress.XtraBars.BarButtonItem()
-        Me.MainButtonItem = New DevExpress.XtraBars.BarButtonItem()
-        Me.SixthButtonItem = New DevExpress.XtraBars.BarButtonItem()
-        Me.BarButtonItem4 = New DevExpress.XtraBars.BarButtonItem()
-        Me.SecondButtonItem = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarButtonItem_TipsHints = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarButtonItem_Videos = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarButtonItem_WebSite = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarButtonItem_Print = New DevExpress.XtraBars.BarButtonItem()
         Me.BarDockControlLeft = New DevExpress.XtraBars.BarDockControl()
         Me.BarDockControlRight = New DevExpress.XtraBars.BarDockControl()
         Me.BarDockControlTop = New DevExpress.XtraBars.BarDockControl()
         Me.BarDockControlBottom = New DevExpress.XtraBars.BarDockControl()
         Me.DockManager = New DevExpress.XtraBars.Docking.DockManager(Me.components)
-        Me.dpLeft = New DevExpress.XtraBars.Docking.AutoHideContainer()
-        Me.DockPanel1 = New DevExpress.XtraBars.Docking.DockPanel()
+        Me.hideContainerBottom = New DevExpress.XtraBars.Docking.AutoHideContainer()
+        Me.DockPanel_Reminders = New DevExpress.XtraBars.Docking.DockPanel()
         Me.DockPanel1_Container = New DevExpress.XtraBars.Docking.ControlContainer()
-        Me.imgBars = New DevExpress.Utils.ImageCollection(Me.components)
+        Me.ReminderImages = New DevExpress.Utils.ImageCollection(Me.components)
         Me.reminderCount = New DevExpress.XtraBars.BarSubItem()
         Me.InboxBarSubItem = New DevExpress.XtraBars.BarLinkContainerItem()
         Me.BarButtonItem5 = New DevExpress.XtraBars.BarButtonItem()
@@ -63,9 +63,9 @@ Partial Class frmMain
         Me.FifthEditItem = New DevExpress.XtraBars.BarEditItem()
         Me.SecondEditItem = New DevExpress.XtraBars.BarEditItem()
         Me.SixthEditItem = New DevExpress.XtraBars.BarEditItem()
-        Me.timerDegrade = New System.Windows.Forms.Timer(Me.components)
+        Me.ActivityTimer = New System.Windows.Forms.Timer(Me.components)
         CType(Me.XmlData, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.tlQuickDates, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.tlstNavigation, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.ctxTreeView.SuspendLayout()
         CType(Me.ImageCollection, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.SplitContainerControl1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -73,9 +73,9 @@ Partial Class frmMain
         CType(Me.PIMDataSet1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.BarManager, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DockManager, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.dpLeft.SuspendLayout()
-        Me.DockPanel1.SuspendLayout()
-        CType(Me.imgBars, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.hideContainerBottom.SuspendLayout()
+        Me.DockPanel_Reminders.SuspendLayout()
+        CType(Me.ReminderImages, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.HyperLinkEditor, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -84,48 +84,48 @@ Partial Class frmMain
         Me.XmlData.DataSetName = "NewDataSet"
         Me.XmlData.SchemaSerializationMode = System.Data.SchemaSerializationMode.IncludeSchema
         '
-        'tlQuickDates
+        'tlstNavigation
         '
-        Me.tlQuickDates.Appearance.Empty.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.tlQuickDates.Appearance.Empty.BackColor2 = System.Drawing.Color.LightSteelBlue
-        Me.tlQuickDates.Appearance.Empty.Options.UseBackColor = True
-        Me.tlQuickDates.Appearance.FocusedCell.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
-        Me.tlQuickDates.Appearance.FocusedCell.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.tlQuickDates.Appearance.FocusedCell.Options.UseBackColor = True
-        Me.tlQuickDates.Appearance.FocusedRow.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.tlQuickDates.Appearance.FocusedRow.Options.UseBackColor = True
-        Me.tlQuickDates.Appearance.Row.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.tlQuickDates.Appearance.Row.BackColor2 = System.Drawing.Color.LightSteelBlue
-        Me.tlQuickDates.Appearance.Row.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold)
-        Me.tlQuickDates.Appearance.Row.Options.UseBackColor = True
-        Me.tlQuickDates.Appearance.Row.Options.UseFont = True
-        Me.tlQuickDates.Appearance.SelectedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(128, Byte), Integer))
-        Me.tlQuickDates.Appearance.SelectedRow.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.tlQuickDates.Appearance.SelectedRow.Options.UseBackColor = True
-        Me.tlQuickDates.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.tlQuickDates.Columns.AddRange(New DevExpress.XtraTreeList.Columns.TreeListColumn() {Me.colSideBarID, Me.colDisplayOrder, Me.colTitle, Me.colInformationItemDefinitionID, Me.colItemClassificationID, Me.colParentID, Me.colDefaultViewType, Me.colIsHidden})
-        Me.tlQuickDates.ContextMenuStrip = Me.ctxTreeView
-        Me.tlQuickDates.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.tlQuickDates.KeyFieldName = "SideBarID"
-        Me.tlQuickDates.Location = New System.Drawing.Point(0, 0)
-        Me.tlQuickDates.LookAndFeel.SkinName = "Blue"
-        Me.tlQuickDates.LookAndFeel.UseDefaultLookAndFeel = False
-        Me.tlQuickDates.Name = "tlQuickDates"
-        Me.tlQuickDates.OptionsBehavior.AllowExpandOnDblClick = False
-        Me.tlQuickDates.OptionsBehavior.Editable = False
-        Me.tlQuickDates.OptionsBehavior.EnableFiltering = True
-        Me.tlQuickDates.OptionsView.ShowButtons = False
-        Me.tlQuickDates.OptionsView.ShowColumns = False
-        Me.tlQuickDates.OptionsView.ShowIndentAsRowStyle = True
-        Me.tlQuickDates.OptionsView.ShowIndicator = False
-        Me.tlQuickDates.OptionsView.ShowRoot = False
-        Me.tlQuickDates.OptionsView.ShowVertLines = False
-        Me.tlQuickDates.RootValue = 1
-        Me.tlQuickDates.SelectImageList = Me.ImageCollection
-        Me.tlQuickDates.Size = New System.Drawing.Size(250, 676)
-        Me.tlQuickDates.TabIndex = 5
-        Me.tlQuickDates.TreeLevelWidth = 12
-        Me.tlQuickDates.TreeLineStyle = DevExpress.XtraTreeList.LineStyle.Percent50
+        Me.tlstNavigation.Appearance.Empty.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.tlstNavigation.Appearance.Empty.BackColor2 = System.Drawing.Color.LightSteelBlue
+        Me.tlstNavigation.Appearance.Empty.Options.UseBackColor = True
+        Me.tlstNavigation.Appearance.FocusedCell.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.tlstNavigation.Appearance.FocusedCell.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.tlstNavigation.Appearance.FocusedCell.Options.UseBackColor = True
+        Me.tlstNavigation.Appearance.FocusedRow.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.tlstNavigation.Appearance.FocusedRow.Options.UseBackColor = True
+        Me.tlstNavigation.Appearance.Row.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.tlstNavigation.Appearance.Row.BackColor2 = System.Drawing.Color.LightSteelBlue
+        Me.tlstNavigation.Appearance.Row.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.tlstNavigation.Appearance.Row.Options.UseBackColor = True
+        Me.tlstNavigation.Appearance.Row.Options.UseFont = True
+        Me.tlstNavigation.Appearance.SelectedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.tlstNavigation.Appearance.SelectedRow.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.tlstNavigation.Appearance.SelectedRow.Options.UseBackColor = True
+        Me.tlstNavigation.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+        Me.tlstNavigation.Columns.AddRange(New DevExpress.XtraTreeList.Columns.TreeListColumn() {Me.colSideBarID, Me.colDisplayOrder, Me.colTitle, Me.colInformationItemDefinitionID, Me.colItemClassificationID, Me.colParentID, Me.colDefaultViewType, Me.colIsHidden})
+        Me.tlstNavigation.ContextMenuStrip = Me.ctxTreeView
+        Me.tlstNavigation.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.tlstNavigation.KeyFieldName = "SideBarID"
+        Me.tlstNavigation.Location = New System.Drawing.Point(0, 0)
+        Me.tlstNavigation.LookAndFeel.SkinName = "Blue"
+        Me.tlstNavigation.LookAndFeel.UseDefaultLookAndFeel = False
+        Me.tlstNavigation.Name = "tlQuickDates"
+        Me.tlstNavigation.OptionsBehavior.AllowExpandOnDblClick = False
+        Me.tlstNavigation.OptionsBehavior.Editable = False
+        Me.tlstNavigation.OptionsBehavior.EnableFiltering = True
+        Me.tlstNavigation.OptionsView.ShowButtons = False
+        Me.tlstNavigation.OptionsView.ShowColumns = False
+        Me.tlstNavigation.OptionsView.ShowIndentAsRowStyle = True
+        Me.tlstNavigation.OptionsView.ShowIndicator = False
+        Me.tlstNavigation.OptionsView.ShowRoot = False
+        Me.tlstNavigation.OptionsView.ShowVertLines = False
+        Me.tlstNavigation.RootValue = 1
+        Me.tlstNavigation.SelectImageList = Me.ImageCollection
+        Me.tlstNavigation.Size = New System.Drawing.Size(250, 676)
+        Me.tlstNavigation.TabIndex = 5
+        Me.tlstNavigation.TreeLevelWidth = 12
+        Me.tlstNavigation.TreeLineStyle = DevExpress.XtraTreeList.LineStyle.Percent50
         '
         'colSideBarID
         '
@@ -179,16 +179,16 @@ Partial Class frmMain
         '
         'ctxTreeView
         '
-        Me.ctxTreeView.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ActivateNodeToolStripMenuItem})
+        Me.ctxTreeView.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.itmMove})
         Me.ctxTreeView.Name = "ctxTreeView"
         Me.ctxTreeView.Size = New System.Drawing.Size(214, 26)
         '
-        'ActivateNodeToolStripMenuItem
+        'itmMove
         '
-        Me.ActivateNodeToolStripMenuItem.CheckOnClick = True
-        Me.ActivateNodeToolStripMenuItem.Name = "ActivateNodeToolStripMenuItem"
-        Me.ActivateNodeToolStripMenuItem.Size = New System.Drawing.Size(213, 22)
-        Me.ActivateNodeToolStripMenuItem.Text = "&Activate Refresh on Bar Click"
+        Me.itmMove.CheckOnClick = True
+        Me.itmMove.Name = "ActivateNodeToolStripMenuItem"
+        Me.itmMove.Size = New System.Drawing.Size(213, 22)
+        Me.itmMove.Text = "&Activate Refresh on Bar Click"
         '
         'ImageCollection
         '
@@ -210,7 +210,7 @@ Partial Class frmMain
         Me.SplitContainerControl1.FixedPanel = DevExpress.XtraEditors.SplitFixedPanel.None
         Me.SplitContainerControl1.Location = New System.Drawing.Point(0, 24)
         Me.SplitContainerControl1.Name = "SplitContainerControl1"
-        Me.SplitContainerControl1.Panel1.Controls.Add(Me.tlQuickDates)
+        Me.SplitContainerControl1.Panel1.Controls.Add(Me.tlstNavigation)
         Me.SplitContainerControl1.Panel1.Text = "Panel1"
         Me.SplitContainerControl1.Panel2.Text = "SplitContainerControl1.Panel2"
         Me.SplitContainerControl1.Size = New System.Drawing.Size(989, 676)
@@ -228,47 +228,47 @@ Partial Class frmMain
         Me.BarManager.AllowCustomization = False
         Me.BarManager.AllowQuickCustomization = False
         Me.BarManager.AllowShowToolbarsPopup = False
-        Me.BarManager.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.Bar1})
+        Me.BarManager.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.MainMenuBar})
         Me.BarManager.DockControls.Add(Me.BarDockControlTop)
         Me.BarManager.DockControls.Add(Me.BarDockControlBottom)
         Me.BarManager.DockControls.Add(Me.BarDockControlLeft)
         Me.BarManager.DockControls.Add(Me.BarDockControlRight)
         Me.BarManager.DockManager = Me.DockManager
         Me.BarManager.Form = Me
-        Me.BarManager.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.ExitApplicationToolStripMenuItem, Me.bnExit, Me.btnHelp, Me.BarButtonItem4, Me.BarSubItem1, Me.reminderCount, Me.InboxBarSubItem, Me.BarButtonItem5, Me.UserNameLabel, Me.BarListItem1, Me.btnReportNavMode, Me.BarStaticItem7, Me.BarStaticItem9, Me.BarEditItem8, Me.MainButtonItem, Me.SecondButtonItem, Me.ThirdButtonItem, Me.SubMenuItem, Me.ListMenuItem, Me.FirstEditItem, Me.FourthButtonItem, Me.ThirdEditItem, Me.FourthEditItem, Me.FifthEditItem, Me.SecondEditItem, Me.SixthEditItem, Me.FifthButtonItem, Me.SixthButtonItem})
-        Me.BarManager.MainMenu = Me.Bar1
+        Me.BarManager.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.BarButtonItem_Exit, Me.BarButtonItem_Logout, Me.btnHelp, Me.BarButtonItem_WebSite, Me.CurrentPersonItem, Me.reminderCount, Me.InboxBarSubItem, Me.BarButtonItem5, Me.UserNameLabel, Me.FamilyMemberListItem, Me.ManageFamilyItem, Me.BarStaticItem7, Me.BarStaticItem_CurrentPerson, Me.BarEditItem8, Me.BarButtonItem_TipsHints, Me.BarButtonItem_Print, Me.ThirdButtonItem, Me.SubMenuItem, Me.ListMenuItem, Me.FirstEditItem, Me.FourthButtonItem, Me.ThirdEditItem, Me.FourthEditItem, Me.FifthEditItem, Me.SecondEditItem, Me.SixthEditItem, Me.BarButtonItem_Services, Me.BarButtonItem_Videos})
+        Me.BarManager.MainMenu = Me.MainMenuBar
         Me.BarManager.MaxItemId = 37
         Me.BarManager.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.HyperLinkEditor})
         '
-        'Bar1
+        'MainMenuBar
         '
-        Me.Bar1.BarName = "Main menu"
-        Me.Bar1.DockCol = 0
-        Me.Bar1.DockRow = 0
-        Me.Bar1.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
-        Me.Bar1.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.bnExit), New DevExpress.XtraBars.LinkPersistInfo(Me.ExitApplicationToolStripMenuItem), New DevExpress.XtraBars.LinkPersistInfo(Me.btnHelp), New DevExpress.XtraBars.LinkPersistInfo(Me.FifthButtonItem), New DevExpress.XtraBars.LinkPersistInfo(Me.BarStaticItem7), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.BarStaticItem9, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(Me.BarSubItem1), New DevExpress.XtraBars.LinkPersistInfo(Me.ThirdButtonItem, True), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.MainButtonItem, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(Me.SixthButtonItem), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.BarButtonItem4, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(Me.SecondButtonItem)})
-        Me.Bar1.OptionsBar.AllowQuickCustomization = False
-        Me.Bar1.OptionsBar.DisableClose = True
-        Me.Bar1.OptionsBar.DisableCustomization = True
-        Me.Bar1.OptionsBar.DrawDragBorder = False
-        Me.Bar1.OptionsBar.UseWholeRow = True
-        Me.Bar1.Text = "Main menu"
+        Me.MainMenuBar.BarName = "Main menu"
+        Me.MainMenuBar.DockCol = 0
+        Me.MainMenuBar.DockRow = 0
+        Me.MainMenuBar.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.MainMenuBar.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem_Logout), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem_Exit), New DevExpress.XtraBars.LinkPersistInfo(Me.btnHelp), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem_Services), New DevExpress.XtraBars.LinkPersistInfo(Me.BarStaticItem7), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.BarStaticItem_CurrentPerson, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(Me.CurrentPersonItem), New DevExpress.XtraBars.LinkPersistInfo(Me.ThirdButtonItem, True), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.BarButtonItem_TipsHints, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem_Videos), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.BarButtonItem_WebSite, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem_Print)})
+        Me.MainMenuBar.OptionsBar.AllowQuickCustomization = False
+        Me.MainMenuBar.OptionsBar.DisableClose = True
+        Me.MainMenuBar.OptionsBar.DisableCustomization = True
+        Me.MainMenuBar.OptionsBar.DrawDragBorder = False
+        Me.MainMenuBar.OptionsBar.UseWholeRow = True
+        Me.MainMenuBar.Text = "Main menu"
         '
-        'bnExit
+        'BarButtonItem_Logout
         '
-        Me.bnExit.Caption = "&Log Off"
-        Me.bnExit.Hint = "Log off"
-        Me.bnExit.Id = 1
-        Me.bnExit.Name = "bnExit"
-        Me.bnExit.Tag = DataDictionary.Constants.Menu_LogOff
+        Me.BarButtonItem_Logout.Caption = "&Log Off"
+        Me.BarButtonItem_Logout.Hint = "Log off"
+        Me.BarButtonItem_Logout.Id = 1
+        Me.BarButtonItem_Logout.Name = "bnExit"
+        Me.BarButtonItem_Logout.Tag = DataDictionary.Constants.Menu_LogOff
         '
-        'ExitApplicationToolStripMenuItem
+        'BarButtonItem_Exit
         '
-        Me.ExitApplicationToolStripMenuItem.Caption = "E&xit"
-        Me.ExitApplicationToolStripMenuItem.Hint = "Close the program"
-        Me.ExitApplicationToolStripMenuItem.Id = 0
-        Me.ExitApplicationToolStripMenuItem.Name = "ExitApplicationToolStripMenuItem"
-        Me.ExitApplicationToolStripMenuItem.Tag = DataDictionary.Constants.Menu_Exit
+        Me.BarButtonItem_Exit.Caption = "E&xit"
+        Me.BarButtonItem_Exit.Hint = "Close the program"
+        Me.BarButtonItem_Exit.Id = 0
+        Me.BarButtonItem_Exit.Name = "ExitApplicationToolStripMenuItem"
+        Me.BarButtonItem_Exit.Tag = DataDictionary.Constants.Menu_Exit
         '
         'btnHelp
         '
@@ -280,16 +280,16 @@ Partial Class frmMain
         Me.btnHelp.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
         Me.btnHelp.Tag = DataDictionary.Constants.Menu_PIMHelp
         '
-        'FifthButtonItem
+        'BarButtonItem_Services
         '
-        Me.FifthButtonItem.ButtonStyle = DevExpress.XtraBars.BarButtonStyle.DropDown
-        Me.FifthButtonItem.Caption = "&Services"
-        Me.FifthButtonItem.Glyph = CType(resources.GetObject("btnHelpAbout.Glyph"), System.Drawing.Image)
-        Me.FifthButtonItem.Hint = "Restricted and hidden items"
-        Me.FifthButtonItem.Id = 28
-        Me.FifthButtonItem.Name = "btnHelpAbout"
-        Me.FifthButtonItem.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
-        Me.FifthButtonItem.Tag = ""
+        Me.BarButtonItem_Services.ButtonStyle = DevExpress.XtraBars.BarButtonStyle.DropDown
+        Me.BarButtonItem_Services.Caption = "&Services"
+        Me.BarButtonItem_Services.Glyph = CType(resources.GetObject("btnHelpAbout.Glyph"), System.Drawing.Image)
+        Me.BarButtonItem_Services.Hint = "Restricted and hidden items"
+        Me.BarButtonItem_Services.Id = 28
+        Me.BarButtonItem_Services.Name = "btnHelpAbout"
+        Me.BarButtonItem_Services.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        Me.BarButtonItem_Services.Tag = ""
         '
         'BarStaticItem7
         '
@@ -301,38 +301,38 @@ Partial Class frmMain
         Me.BarStaticItem7.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
         Me.BarStaticItem7.Tag = DataDictionary.Constants.Menu_About
         '
-        'BarStaticItem9
+        'BarStaticItem_CurrentPerson
         '
-        Me.BarStaticItem9.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Left
-        Me.BarStaticItem9.Border = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.BarStaticItem9.Caption = "User name"
-        Me.BarStaticItem9.Id = 14
-        Me.BarStaticItem9.Name = "BarStaticItem9"
-        Me.BarStaticItem9.TextAlignment = System.Drawing.StringAlignment.Far
+        Me.BarStaticItem_CurrentPerson.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Left
+        Me.BarStaticItem_CurrentPerson.Border = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+        Me.BarStaticItem_CurrentPerson.Caption = "User name"
+        Me.BarStaticItem_CurrentPerson.Id = 14
+        Me.BarStaticItem_CurrentPerson.Name = "BarStaticItem9"
+        Me.BarStaticItem_CurrentPerson.TextAlignment = System.Drawing.StringAlignment.Far
         '
-        'BarSubItem1
+        'CurrentPersonItem
         '
-        Me.BarSubItem1.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Left
-        Me.BarSubItem1.Caption = "Family &member"
-        Me.BarSubItem1.Glyph = CType(resources.GetObject("BarSubItem1.Glyph"), System.Drawing.Image)
-        Me.BarSubItem1.Hint = "The family member whose records are shown"
-        Me.BarSubItem1.Id = 4
-        Me.BarSubItem1.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnReportNavMode, True), New DevExpress.XtraBars.LinkPersistInfo(Me.BarListItem1, True)})
-        Me.BarSubItem1.Name = "BarSubItem1"
-        Me.BarSubItem1.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        Me.CurrentPersonItem.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Left
+        Me.CurrentPersonItem.Caption = "Family &member"
+        Me.CurrentPersonItem.Glyph = CType(resources.GetObject("BarSubItem1.Glyph"), System.Drawing.Image)
+        Me.CurrentPersonItem.Hint = "The family member whose records are shown"
+        Me.CurrentPersonItem.Id = 4
+        Me.CurrentPersonItem.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.ManageFamilyItem, True), New DevExpress.XtraBars.LinkPersistInfo(Me.FamilyMemberListItem, True)})
+        Me.CurrentPersonItem.Name = "BarSubItem1"
+        Me.CurrentPersonItem.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
         '
-        'btnReportNavMode
+        'ManageFamilyItem
         '
-        Me.btnReportNavMode.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Right
-        Me.btnReportNavMode.Caption = "&Manage family..."
-        Me.btnReportNavMode.Id = 12
-        Me.btnReportNavMode.Name = "btnReportNavMode"
+        Me.ManageFamilyItem.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Right
+        Me.ManageFamilyItem.Caption = "&Manage family..."
+        Me.ManageFamilyItem.Id = 12
+        Me.ManageFamilyItem.Name = "btnReportNavMode"
         '
-        'BarListItem1
+        'FamilyMemberListItem
         '
-        Me.BarListItem1.Caption = "Members"
-        Me.BarListItem1.Id = 11
-        Me.BarListItem1.Name = "BarListItem1"
+        Me.FamilyMemberListItem.Caption = "Members"
+        Me.FamilyMemberListItem.Id = 11
+        Me.FamilyMemberListItem.Name = "BarListItem1"
                 '
         'ThirdButtonItem
         '
@@ -345,44 +345,44 @@ Partial Class frmMain
         Me.ThirdButtonItem.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
         Me.ThirdButtonItem.Tag = DataDictionary.Constants.Menu_Calculator
         '
-        'MainButtonItem
+        'BarButtonItem_TipsHints
         '
-        Me.MainButtonItem.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Right
-        Me.MainButtonItem.Caption = "&Tips"
-        Me.MainButtonItem.Glyph = CType(resources.GetObject("BarButtonItem3.Glyph"), System.Drawing.Image)
-        Me.MainButtonItem.Hint = "Tips"
-        Me.MainButtonItem.Id = 16
-        Me.MainButtonItem.Name = "BarButtonItem3"
-        Me.MainButtonItem.Tag = DataDictionary.Constants.Menu_Tips
+        Me.BarButtonItem_TipsHints.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Right
+        Me.BarButtonItem_TipsHints.Caption = "&Tips"
+        Me.BarButtonItem_TipsHints.Glyph = CType(resources.GetObject("BarButtonItem3.Glyph"), System.Drawing.Image)
+        Me.BarButtonItem_TipsHints.Hint = "Tips"
+        Me.BarButtonItem_TipsHints.Id = 16
+        Me.BarButtonItem_TipsHints.Name = "BarButtonItem3"
+        Me.BarButtonItem_TipsHints.Tag = DataDictionary.Constants.Menu_Tips
         '
-        'SixthButtonItem
+        'BarButtonItem_Videos
         '
-        Me.SixthButtonItem.Caption = "Tutorial &Videos"
-        Me.SixthButtonItem.Glyph = CType(resources.GetObject("HelpAboutToolStripMenuItem.Glyph"), System.Drawing.Image)
-        Me.SixthButtonItem.Id = 36
-        Me.SixthButtonItem.Name = "HelpAboutToolStripMenuItem"
-        Me.SixthButtonItem.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
-        Me.SixthButtonItem.Tag = DataDictionary.Constants.Menu_Tutorial
+        Me.BarButtonItem_Videos.Caption = "Tutorial &Videos"
+        Me.BarButtonItem_Videos.Glyph = CType(resources.GetObject("HelpAboutToolStripMenuItem.Glyph"), System.Drawing.Image)
+        Me.BarButtonItem_Videos.Id = 36
+        Me.BarButtonItem_Videos.Name = "HelpAboutToolStripMenuItem"
+        Me.BarButtonItem_Videos.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        Me.BarButtonItem_Videos.Tag = DataDictionary.Constants.Menu_Tutorial
         '
-        'BarButtonItem4
+        'BarButtonItem_WebSite
         '
-        Me.BarButtonItem4.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Right
-        Me.BarButtonItem4.Caption = "&Web Site"
-        Me.BarButtonItem4.Glyph = CType(resources.GetObject("BarButtonItem4.Glyph"), System.Drawing.Image)
-        Me.BarButtonItem4.Hint = "Our web site"
-        Me.BarButtonItem4.Id = 3
-        Me.BarButtonItem4.Name = "BarButtonItem4"
-        Me.BarButtonItem4.Tag = DataDictionary.Constants.Menu_Web
+        Me.BarButtonItem_WebSite.Alignment = DevExpress.XtraBars.BarItemLinkAlignment.Right
+        Me.BarButtonItem_WebSite.Caption = "&Web Site"
+        Me.BarButtonItem_WebSite.Glyph = CType(resources.GetObject("BarButtonItem4.Glyph"), System.Drawing.Image)
+        Me.BarButtonItem_WebSite.Hint = "Our web site"
+        Me.BarButtonItem_WebSite.Id = 3
+        Me.BarButtonItem_WebSite.Name = "BarButtonItem4"
+        Me.BarButtonItem_WebSite.Tag = DataDictionary.Constants.Menu_Web
         '
-        'SecondButtonItem
+        'BarButtonItem_Print
         '
-        Me.SecondButtonItem.Caption = "&Print"
-        Me.SecondButtonItem.Glyph = CType(resources.GetObject("SecondButtonItem.Glyph"), System.Drawing.Image)
-        Me.SecondButtonItem.Hint = "Print preview of this screen"
-        Me.SecondButtonItem.Id = 17
-        Me.SecondButtonItem.Name = "SecondButtonItem"
-        Me.SecondButtonItem.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
-        Me.SecondButtonItem.Tag = DataDictionary.Constants.Menu_PrintScreen
+        Me.BarButtonItem_Print.Caption = "&Print"
+        Me.BarButtonItem_Print.Glyph = CType(resources.GetObject("SecondButtonItem.Glyph"), System.Drawing.Image)
+        Me.BarButtonItem_Print.Hint = "Print preview of this screen"
+        Me.BarButtonItem_Print.Id = 17
+        Me.BarButtonItem_Print.Name = "SecondButtonItem"
+        Me.BarButtonItem_Print.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        Me.BarButtonItem_Print.Tag = DataDictionary.Constants.Menu_PrintScreen
         '
         'BarDockControlTop
         '
@@ -414,43 +414,43 @@ Partial Class frmMain
         '
         'DockManager
         '
-        Me.DockManager.AutoHideContainers.AddRange(New DevExpress.XtraBars.Docking.AutoHideContainer() {Me.dpLeft})
+        Me.DockManager.AutoHideContainers.AddRange(New DevExpress.XtraBars.Docking.AutoHideContainer() {Me.hideContainerBottom})
         Me.DockManager.DockingOptions.FloatOnDblClick = False
         Me.DockManager.DockingOptions.ShowCaptionImage = True
         Me.DockManager.Form = Me
-        Me.DockManager.Images = Me.imgBars
+        Me.DockManager.Images = Me.ReminderImages
         Me.DockManager.TopZIndexControls.AddRange(New String() {"DevExpress.XtraBars.BarDockControl", "DevExpress.XtraBars.StandaloneBarDockControl", "System.Windows.Forms.StatusBar", "DevExpress.XtraBars.Ribbon.RibbonStatusBar"})
         '
-        'dpLeft
+        'hideContainerBottom
         '
-        Me.dpLeft.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(239, Byte), Integer))
-        Me.dpLeft.Controls.Add(Me.DockPanel1)
-        Me.dpLeft.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.dpLeft.Location = New System.Drawing.Point(0, 700)
-        Me.dpLeft.Name = "dpLeft"
-        Me.dpLeft.Size = New System.Drawing.Size(989, 22)
+        Me.hideContainerBottom.BackColor = System.Drawing.Color.FromArgb(CType(CType(235, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(239, Byte), Integer))
+        Me.hideContainerBottom.Controls.Add(Me.DockPanel_Reminders)
+        Me.hideContainerBottom.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.hideContainerBottom.Location = New System.Drawing.Point(0, 700)
+        Me.hideContainerBottom.Name = "dpLeft"
+        Me.hideContainerBottom.Size = New System.Drawing.Size(989, 22)
         '
-        'DockPanel1
+        'DockPanel_Reminders
         '
-        Me.DockPanel1.Controls.Add(Me.DockPanel1_Container)
-        Me.DockPanel1.Dock = DevExpress.XtraBars.Docking.DockingStyle.Bottom
-        Me.DockPanel1.ID = New System.Guid("a2236b6d-5113-46b4-8c79-dec4f5b6239b")
-        Me.DockPanel1.ImageIndex = 2
-        Me.DockPanel1.Location = New System.Drawing.Point(0, 0)
-        Me.DockPanel1.Name = "DockPanel1"
-        Me.DockPanel1.Options.AllowDockLeft = False
-        Me.DockPanel1.Options.AllowDockRight = False
-        Me.DockPanel1.Options.AllowDockTop = False
-        Me.DockPanel1.Options.AllowFloating = False
-        Me.DockPanel1.Options.FloatOnDblClick = False
-        Me.DockPanel1.Options.ShowCloseButton = False
-        Me.DockPanel1.Options.ShowMaximizeButton = False
-        Me.DockPanel1.OriginalSize = New System.Drawing.Size(0, 0)
-        Me.DockPanel1.SavedDock = DevExpress.XtraBars.Docking.DockingStyle.Bottom
-        Me.DockPanel1.SavedIndex = 0
-        Me.DockPanel1.Size = New System.Drawing.Size(989, 369)
-        Me.DockPanel1.Text = "Today's Appointments"
-        Me.DockPanel1.Visibility = DevExpress.XtraBars.Docking.DockVisibility.AutoHide
+        Me.DockPanel_Reminders.Controls.Add(Me.DockPanel1_Container)
+        Me.DockPanel_Reminders.Dock = DevExpress.XtraBars.Docking.DockingStyle.Bottom
+        Me.DockPanel_Reminders.ID = New System.Guid("a2236b6d-5113-46b4-8c79-dec4f5b6239b")
+        Me.DockPanel_Reminders.ImageIndex = 2
+        Me.DockPanel_Reminders.Location = New System.Drawing.Point(0, 0)
+        Me.DockPanel_Reminders.Name = "DockPanel1"
+        Me.DockPanel_Reminders.Options.AllowDockLeft = False
+        Me.DockPanel_Reminders.Options.AllowDockRight = False
+        Me.DockPanel_Reminders.Options.AllowDockTop = False
+        Me.DockPanel_Reminders.Options.AllowFloating = False
+        Me.DockPanel_Reminders.Options.FloatOnDblClick = False
+        Me.DockPanel_Reminders.Options.ShowCloseButton = False
+        Me.DockPanel_Reminders.Options.ShowMaximizeButton = False
+        Me.DockPanel_Reminders.OriginalSize = New System.Drawing.Size(0, 0)
+        Me.DockPanel_Reminders.SavedDock = DevExpress.XtraBars.Docking.DockingStyle.Bottom
+        Me.DockPanel_Reminders.SavedIndex = 0
+        Me.DockPanel_Reminders.Size = New System.Drawing.Size(989, 369)
+        Me.DockPanel_Reminders.Text = "Today's Appointments"
+        Me.DockPanel_Reminders.Visibility = DevExpress.XtraBars.Docking.DockVisibility.AutoHide
         '
         'DockPanel1_Container
         '
@@ -459,11 +459,11 @@ Partial Class frmMain
         Me.DockPanel1_Container.Size = New System.Drawing.Size(983, 341)
         Me.DockPanel1_Container.TabIndex = 0
         '
-        'imgBars
+        'ReminderImages
         '
-        Me.imgBars.ImageStream = CType(resources.GetObject("imgBars.ImageStream"), DevExpress.Utils.ImageCollectionStreamer)
-        Me.imgBars.Images.SetKeyName(1, "Down16.ico")
-        Me.imgBars.Images.SetKeyName(2, "Menu.ico")
+        Me.ReminderImages.ImageStream = CType(resources.GetObject("imgBars.ImageStream"), DevExpress.Utils.ImageCollectionStreamer)
+        Me.ReminderImages.Images.SetKeyName(1, "Down16.ico")
+        Me.ReminderImages.Images.SetKeyName(2, "Menu.ico")
         '
         'reminderCount
         '
@@ -567,9 +567,9 @@ Partial Class frmMain
         Me.SixthEditItem.Id = 35
         Me.SixthEditItem.Name = "BarEditItem1"
         '
-        'timerDegrade
+        'ActivityTimer
         '
-        Me.timerDegrade.Interval = 60000
+        Me.ActivityTimer.Interval = 60000
         '
         'frmMain
         '
@@ -579,7 +579,7 @@ Partial Class frmMain
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(989, 722)
         Me.Controls.Add(Me.SplitContainerControl1)
-        Me.Controls.Add(Me.dpLeft)
+        Me.Controls.Add(Me.hideContainerBottom)
         Me.Controls.Add(Me.BarDockControlLeft)
         Me.Controls.Add(Me.BarDockControlRight)
         Me.Controls.Add(Me.BarDockControlBottom)
@@ -592,7 +592,7 @@ Partial Class frmMain
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = My.MySettings.Default.ApplicationName
         CType(Me.XmlData, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.tlQuickDates, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.tlstNavigation, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ctxTreeView.ResumeLayout(False)
         CType(Me.ImageCollection, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.SplitContainerControl1, System.ComponentModel.ISupportInitialize).EndInit()
@@ -600,9 +600,9 @@ Partial Class frmMain
         CType(Me.PIMDataSet1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.BarManager, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DockManager, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.dpLeft.ResumeLayout(False)
-        Me.DockPanel1.ResumeLayout(False)
-        CType(Me.imgBars, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.hideContainerBottom.ResumeLayout(False)
+        Me.DockPanel_Reminders.ResumeLayout(False)
+        CType(Me.ReminderImages, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.HyperLinkEditor, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 

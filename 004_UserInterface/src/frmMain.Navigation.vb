@@ -22,7 +22,7 @@ Partial Public Class frmMain
         End Get
         Set(ByVal Value As Boolean)
             _allowMemberChange = Value
-            Me.BarSubItem1.Enabled = Value
+            Me.CurrentPersonItem.Enabled = Value
         End Set
     End Property
 
@@ -46,17 +46,17 @@ Partial Public Class frmMain
         End If
         My.Settings.UserWindowState = Me.WindowState
         ' The timer is stopped so it cannot fire while the form closes.
-        Me.timerDegrade.Enabled = False
+        Me.ActivityTimer.Enabled = False
     End Sub
     Private Sub RefreshMenuOnKey(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If Me._isLoading Then
             ' Turning the timer off and on again restarts its countdown.
-            Me.timerDegrade.Enabled = False
-            Me.timerDegrade.Enabled = True
+            Me.ActivityTimer.Enabled = False
+            Me.ActivityTimer.Enabled = True
         End If
     End Sub
-    Private Sub HandleLogout(ByVal sender As Object, ByVal e As System.EventArgs) Handles timerDegrade.Tick
-        Me.timerDegrade.Enabled = False
+    Private Sub HandleLogout(ByVal sender As Object, ByVal e As System.EventArgs) Handles ActivityTimer.Tick
+        Me.ActivityTimer.Enabled = False
         If Me._isLoading Then
             ' Data is saved and the logout state is set only when a known panel item is open.
             If (_currentInfoItem <> InfoItemDef.Unknown) Then
@@ -86,7 +86,7 @@ Partial Public Class frmMain
             End If
             MenuOnRight = My.Application.GetUserData().MenuOnLHS
             RearrangeMainPanels(Nothing, Nothing)
-            Me.tlQuickDates.Visible = False
+            Me.tlstNavigation.Visible = False
             SetMainMenuEnabled(False)
             SetSecondaryMenuEnabled(False)
             SetMainMenuBarEnabled(False)
@@ -102,7 +102,7 @@ Partial Public Class frmMain
             End If
             ' The side navigation is hidden after the restore, so a saved layout cannot make it
             ' visible.
-            DockPanel1.Visibility = DevExpress.XtraBars.Docking.DockVisibility.Hidden
+            DockPanel_Reminders.Visibility = DevExpress.XtraBars.Docking.DockVisibility.Hidden
             _familyData.SetData(Me.XMLData)
 
             If My.Application._isFirstRun Then
@@ -114,13 +114,13 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub RearrangeMainPanels(ByVal sender As Object, ByVal e As System.EventArgs) Handles ActivateNodeToolStripMenuItem.Click
+    Private Sub RearrangeMainPanels(ByVal sender As Object, ByVal e As System.EventArgs) Handles itmMove.Click
         Try
             Me.Cursor = Cursors.WaitCursor
             Me.SuspendLayout()
-            MenuOnRight = Me.ActivateNodeToolStripMenuItem.Checked
+            MenuOnRight = Me.itmMove.Checked
             Dim ctrl As Control
-            If Me.ActivateNodeToolStripMenuItem.Checked Then
+            If Me.itmMove.Checked Then
                 Me.FirstSplitPanel = Me.SplitContainerControl1.Panel2
                 Me.SecondSplitPanel = Me.SplitContainerControl1.Panel1
             Else
@@ -128,9 +128,9 @@ Partial Public Class frmMain
                 Me.SecondSplitPanel = Me.SplitContainerControl1.Panel2
             End If
 
-            ' Controls are swapped only when tlQuickDates is not already in the panel chosen for the
+            ' Controls are swapped only when tlstNavigation is not already in the panel chosen for the
             ' menu.
-            If Not Me.FirstSplitPanel.Controls.Contains(Me.tlQuickDates) Then
+            If Not Me.FirstSplitPanel.Controls.Contains(Me.tlstNavigation) Then
                 For Each ctrl In Me.FirstSplitPanel.Controls
                     Me.SecondSplitPanel.Controls.Add(ctrl)
                 Next
@@ -150,7 +150,7 @@ Partial Public Class frmMain
                     Me.SplitContainerControl1.SplitterPosition = Me.SplitContainerControl1.Width - 250
                 End If
             End If
-            Me.tlQuickDates.ExpandAll()
+            Me.tlstNavigation.ExpandAll()
         Catch ex As Exception
             ELNEDORServices.WriteEvent(ex, "")
         Finally
@@ -163,7 +163,7 @@ Partial Public Class frmMain
         Try
             ' The timer stops while minimized and is set up again once the window is visible.
             If Me.WindowState = FormWindowState.Minimized Then
-                Me.timerDegrade.Enabled = False
+                Me.ActivityTimer.Enabled = False
             ElseIf Me.Visible Then
                 SetupAutoLogout()
             End If
@@ -172,7 +172,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub HandleEnterKeyMenu(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tlQuickDates.KeyUp
+    Private Sub HandleEnterKeyMenu(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tlstNavigation.KeyUp
         Try
             If e.KeyCode = Keys.Enter Then
                 ChangeMenuItem()
@@ -181,7 +181,7 @@ Partial Public Class frmMain
             ELNEDORServices.WriteEvent(ex, "")
         End Try
     End Sub
-    Private Sub HandleMenuRefreshClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tlQuickDates.Click
+    Private Sub HandleMenuRefreshClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tlstNavigation.Click
         Try
             ChangeMenuItem()
         Catch ex As Exception
@@ -189,7 +189,7 @@ Partial Public Class frmMain
         End Try
     End Sub
     Public Sub SelectMenuNodeItem(ByVal NodeID As InfoItemDef)
-        If Me.tlQuickDates.CanSelect Then
+        If Me.tlstNavigation.CanSelect Then
             ' The tree is keyed by side-bar ID (PanelDisplayName): My_Finances selects node 4, and the
             ' ElseIf keeps My_Goals to one step, to node 46 (My_GoalsF), so neither ends up at the other.
             If NodeID = InfoItemDef.My_Finances Then
@@ -198,9 +198,9 @@ Partial Public Class frmMain
                 NodeID = InfoItemDef.My_GoalsF
             End If
             Dim trlNode As DevExpress.XtraTreeList.Nodes.TreeListNode
-            trlNode = Me.tlQuickDates.FindNodeByKeyID(CInt(NodeID))
+            trlNode = Me.tlstNavigation.FindNodeByKeyID(CInt(NodeID))
             If Not trlNode Is Nothing Then
-                Me.tlQuickDates.FocusedNode = trlNode
+                Me.tlstNavigation.FocusedNode = trlNode
                 trlNode.Selected = True
             End If
             ' This runs even when no node matches; it opens a panel only if the focused node
@@ -209,9 +209,9 @@ Partial Public Class frmMain
         End If
     End Sub
     Public Sub OpenPanelByItemDef(ByVal NodeID As InfoItemDef)
-        If Me.tlQuickDates.CanSelect Then
+        If Me.tlstNavigation.CanSelect Then
             Me.Focus()
-            Me.tlQuickDates.Focus()
+            Me.tlstNavigation.Focus()
             If NodeID = InfoItemDef.My_Family_History Then NodeID = InfoItemDef.My_Health
             ' My_Family_History opens the My_Health panel. Select(...)(0) throws when vwSideBar
             ' has no row for the ID.
@@ -271,9 +271,9 @@ Partial Public Class frmMain
         ' panel to reopen.
         If Reset Then mCurrentTreeNode = Nothing
         ResetAutoLogoutTimer()
-        If (IsFocusedNodeChanged() And Me.tlQuickDates.FocusedNode Is Nothing = False) Then
+        If (IsFocusedNodeChanged() And Me.tlstNavigation.FocusedNode Is Nothing = False) Then
             Dim row As PIMDataSet.vwSideBarRow
-            row = DirectCast(CType(Me.tlQuickDates.GetDataRecordByNode(Me.tlQuickDates.FocusedNode), System.Data.DataRowView).Row, PIMDataSet.vwSideBarRow)
+            row = DirectCast(CType(Me.tlstNavigation.GetDataRecordByNode(Me.tlstNavigation.FocusedNode), System.Data.DataRowView).Row, PIMDataSet.vwSideBarRow)
             OpenPanelUsingSideBar(row)
         End If
     End Sub
@@ -292,28 +292,28 @@ Partial Public Class frmMain
         Return isChanged
     End Function
     Private Function GetFocusedNode() As DevExpress.XtraTreeList.Nodes.TreeListNode
-        Return Me.tlQuickDates.FocusedNode
+        Return Me.tlstNavigation.FocusedNode
     End Function
 #End Region 'Menu Treeview Interface
 
 #Region "Family Member Selection"
 
-    Private Sub RefreshMemberList(ByVal sender As Object, ByVal e As System.EventArgs) Handles BarSubItem1.Popup
+    Private Sub RefreshMemberList(ByVal sender As Object, ByVal e As System.EventArgs) Handles CurrentPersonItem.Popup
         If Me.LoggedIn <> LoginState.NotLoggedIn Then
             Dim mFamilyMemberOLD As String
             mFamilyMemberOLD = SelectedName
-            Me.BarListItem1.Strings.Clear()
-            Me.BarListItem1.Strings.AddRange(_familyData.MemberList)
+            Me.FamilyMemberListItem.Strings.Clear()
+            Me.FamilyMemberListItem.Strings.AddRange(_familyData.MemberList)
             ' The current member is removed, so the list shows only the members that can be
             ' switched to.
-            Me.BarListItem1.Strings.Remove(SelectedName)
-            If Not (Me.btnReportNavMode.Enabled) Then
-                Me.btnReportNavMode.Enabled = True
+            Me.FamilyMemberListItem.Strings.Remove(SelectedName)
+            If Not (Me.ManageFamilyItem.Enabled) Then
+                Me.ManageFamilyItem.Enabled = True
             End If
         Else
-            Me.BarSubItem1.Caption = cDEFAULTMEMBER
+            Me.CurrentPersonItem.Caption = cDEFAULTMEMBER
             Me.AllowChangeMember = False
-            Me.btnReportNavMode.Enabled = False
+            Me.ManageFamilyItem.Enabled = False
         End If
     End Sub
 
@@ -335,8 +335,8 @@ Partial Public Class frmMain
 
             _familyData.SetData(Me.XMLData)
             _familyData.SetDefaultName(PimCommon.SecurityInfo.Instance.SettingsRow.UserName)
-            Me.BarListItem1.Strings.Clear()
-            Me.BarListItem1.Strings.AddRange(_familyData.MemberList)
+            Me.FamilyMemberListItem.Strings.Clear()
+            Me.FamilyMemberListItem.Strings.AddRange(_familyData.MemberList)
             ' After an import the selection resets to the logged-in user's name.
             SelectedName = PimCommon.SecurityInfo.Instance.SettingsRow.UserName
         Catch ex As Exception
@@ -346,12 +346,12 @@ Partial Public Class frmMain
             If Not stream Is Nothing Then stream.Close()
         End Try
     End Sub
-    Private Sub HandleMemberSelected(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ListItemClickEventArgs) Handles BarListItem1.ListItemClick
-        SelectedName = Me.BarListItem1.Strings(e.Index)
+    Private Sub HandleMemberSelected(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ListItemClickEventArgs) Handles FamilyMemberListItem.ListItemClick
+        SelectedName = Me.FamilyMemberListItem.Strings(e.Index)
         Me._pimView.ChangeFamilyMember(_familyData.FindFamilyIDByName(SelectedName))
     End Sub
 
-    Private Sub HandleManageFamilyClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnReportNavMode.ItemClick
+    Private Sub HandleManageFamilyClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles ManageFamilyItem.ItemClick
         Try
             ' The ID is taken before the dialog because the dialog may rename or delete the
             ' member; the name is looked up again by this ID afterwards.
@@ -381,7 +381,7 @@ Partial Public Class frmMain
             If Me.LoggedIn <> LoginState.NotLoggedIn Then
                 If Me._currentUserName Is Nothing OrElse Me._currentUserName.Equals(cDEFAULTMEMBER) Then
                     Me._currentUserName = Me._familyData.GetDefaultName
-                    Me.BarSubItem1.Caption = Me._currentUserName
+                    Me.CurrentPersonItem.Caption = Me._currentUserName
                 End If
             End If
             If Me._currentUserName Is Nothing Then
@@ -389,13 +389,13 @@ Partial Public Class frmMain
             Else
                 ' The caption is what this getter returns, and the field is copied from it; it
                 ' returns Nothing only when no name was ever set and the user is not logged in.
-                Me._currentUserName = Me.BarSubItem1.Caption
+                Me._currentUserName = Me.CurrentPersonItem.Caption
                 Return Me._currentUserName
             End If
         End Get
         Set(ByVal value As String)
             Me._currentUserName = value
-            Me.BarSubItem1.Caption = Me._currentUserName
+            Me.CurrentPersonItem.Caption = Me._currentUserName
         End Set
     End Property
 
@@ -439,10 +439,10 @@ Partial Public Class frmMain
     Private Sub bbMyGoalsPrintPreview_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox.Click
         ' The popup is closed before the panel changes; print preview then runs on the newly
         ' opened view.
-        Me.FifthButtonItem.DropDownControl.HidePopup()
+        Me.BarButtonItem_Services.DropDownControl.HidePopup()
         Dim sDefItem As ServiceMenuItem = DirectCast(CType(Me.ListBox, DevExpress.XtraEditors.BaseListBoxControl).SelectedItem, ServiceMenuItem)
         Me.SelectMenuNodeItem(sDefItem.Panel)
-        If Not Me._pimView Is Nothing And Me.FifthButtonItem.Enabled Then
+        If Not Me._pimView Is Nothing And Me.BarButtonItem_Services.Enabled Then
             Me._pimView.PrintPreview()
         End If
     End Sub
@@ -456,13 +456,13 @@ Partial Public Class frmMain
             ' While the menus are disabled, the family-member edit link stays enabled.
             Me.BarEditItem8.Enabled = True
         End If
-        Me.tlQuickDates.Enabled = toggleStatus
+        Me.tlstNavigation.Enabled = toggleStatus
     End Sub
     Public Sub ShowTutorialMenu(ByVal state As Boolean)
-        Me.SixthButtonItem.Enabled = state
+        Me.BarButtonItem_Videos.Enabled = state
     End Sub
     Public Sub ShowMainMenuBar(ByVal state As Boolean)
-        Me.Bar1.Visible = state
+        Me.MainMenuBar.Visible = state
     End Sub
 #End Region 'Main Menu Bar Functional Interface
 

@@ -29,9 +29,9 @@ Partial Public Class frmMain
                     Me.SplitContainerControl1.Visible = False
                     Me.Controls.Add(_loginScreen)
                     _loginScreen.Show()
-                    Me.bnExit.Enabled = False
+                    Me.BarButtonItem_Logout.Enabled = False
                     Me.Icon = My.Resources.closedIcon
-                    Me.DockPanel1.Visibility = DevExpress.XtraBars.Docking.DockVisibility.Hidden
+                    Me.DockPanel_Reminders.Visibility = DevExpress.XtraBars.Docking.DockVisibility.Hidden
                     SetSecondaryMenuEnabled(False)
                     SetMainMenuBarEnabled(False)
                     SetFifthButtonEnabled(False)
@@ -41,8 +41,8 @@ Partial Public Class frmMain
                     ' NOT LOGGED-IN
                 Case LoginState.NotLoggedIn
                     Me.Icon = My.Resources.closedIcon
-                    DockPanel1.Visibility = DevExpress.XtraBars.Docking.DockVisibility.Hidden
-                    Me.bnExit.Enabled = False
+                    DockPanel_Reminders.Visibility = DevExpress.XtraBars.Docking.DockVisibility.Hidden
+                    Me.BarButtonItem_Logout.Enabled = False
                     ' Only the split panel that holds the content area is left visible, and the
                     ' login screen is then loaded into it.
                     If Me.SecondSplitPanel Is Me.SplitContainerControl1.Panel1 Then
@@ -66,7 +66,7 @@ Partial Public Class frmMain
                     ' Auto-logout is set up again on every return from the log-in screen.
                     SetupAutoLogout()
                     Me.Icon = My.Resources.openIcon
-                    DockPanel1.Visibility = DevExpress.XtraBars.Docking.DockVisibility.AutoHide
+                    DockPanel_Reminders.Visibility = DevExpress.XtraBars.Docking.DockVisibility.AutoHide
                     SetSecondaryMenuEnabled(True)
                     SetFifthButtonEnabled(True)
                     SetMainMenuBarEnabled(True)
@@ -119,12 +119,12 @@ Partial Public Class frmMain
                 side.Load(Me.XMLData, Me.PIMDataSet1, False)
                 ' Old nodes are cleared before the data source is replaced, so a reload does not
                 ' keep stale entries.
-                Me.tlQuickDates.ClearNodes()
-                Me.tlQuickDates.DataSource = Me.PIMDataSet1.vwSideBar
+                Me.tlstNavigation.ClearNodes()
+                Me.tlstNavigation.DataSource = Me.PIMDataSet1.vwSideBar
                 ' The column is looked up by the enum's name, so NavOrder must match the data
                 ' source's column name exactly.
-                Me.tlQuickDates.Columns.Item(SideBarEnum.DisplayOrder.ToString).SortOrder = SortOrder.Ascending
-                Me.tlQuickDates.ExpandAll()
+                Me.tlstNavigation.Columns.Item(SideBarEnum.DisplayOrder.ToString).SortOrder = SortOrder.Ascending
+                Me.tlstNavigation.ExpandAll()
             Catch ex As Exception
                 ELNEDORServices.WriteEvent(ex, "")
             End Try
@@ -170,9 +170,9 @@ Partial Public Class frmMain
             ' Adding the ListBox to the new container takes it out of the previous one, because a
             ' control has only one parent.
             ctrContainer.Controls.Add(ListBox)
-            If FifthButtonItem.DropDownControl IsNot Nothing Then FifthButtonItem.DropDownControl.Dispose()
-            FifthButtonItem.DropDownControl = ctrContainer
-            FifthButtonItem.DropDownEnabled = True
+            If BarButtonItem_Services.DropDownControl IsNot Nothing Then BarButtonItem_Services.DropDownControl.Dispose()
+            BarButtonItem_Services.DropDownControl = ctrContainer
+            BarButtonItem_Services.DropDownEnabled = True
         Catch ex As Exception
             ELNEDORServices.WriteEvent(ex, "")
         End Try
@@ -447,7 +447,7 @@ Partial Public Class frmMain
                         End If
                 End Select
                 ' This runs even when viewType matched neither case and no screen was loaded.
-                SetValueInScreenTypeColumn(Me.tlQuickDates.FocusedNode, viewType)
+                SetValueInScreenTypeColumn(Me.tlstNavigation.FocusedNode, viewType)
 
             End If
 

@@ -19,8 +19,6 @@ Partial Public Class frmMain
     Inherits DevExpress.XtraEditors.XtraForm
 
     Friend WithEvents HyperLinkEditor As DevExpress.XtraEditors.Repository.RepositoryItemHyperLinkEdit
-    Friend WithEvents MainButtonItem As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents SecondButtonItem As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents ThirdButtonItem As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents SubMenuItem As DevExpress.XtraBars.BarSubItem
     Friend WithEvents ListMenuItem As DevExpress.XtraBars.BarListItem
@@ -37,9 +35,7 @@ Partial Public Class frmMain
     Friend WithEvents FourthTextEditor As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
     Friend WithEvents SixthEditItem As DevExpress.XtraBars.BarEditItem
     Friend WithEvents SecondComboBox As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
-    Friend WithEvents FifthButtonItem As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents ImageCollection As DevExpress.Utils.ImageCollection
-    Friend WithEvents SixthButtonItem As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents TreeListColumn As DevExpress.XtraTreeList.Columns.TreeListColumn
     Friend WithEvents ListBox As DevExpress.XtraEditors.ListBoxControl = New DevExpress.XtraEditors.ListBoxControl()
 
@@ -108,7 +104,7 @@ Partial Public Class frmMain
     End Property
 
     Private Sub UpdateMenuOnRightCaption()
-        With ActivateNodeToolStripMenuItem
+        With itmMove
             .Checked = _isBusy
             If (.Checked = True) Then
                 ' The caption names the side the menu would move to, the opposite of the current
@@ -147,7 +143,7 @@ Partial Public Class frmMain
                     BuildServicesMenu()
                     RearrangeMainPanels(Nothing, Nothing)
 
-                    tlQuickDates.Visible = True
+                    tlstNavigation.Visible = True
                     SplitContainerControl1.PanelVisibility = SplitPanelVisibility.Both
                     SetMainMenuEnabled(True)
 
@@ -157,11 +153,11 @@ Partial Public Class frmMain
                 End If
                 If _loginState = LoginState.FirstLogin Or _loginState = LoginState.ReturningLogin Then
                     Me.Icon = My.Resources.openIcon
-                    Me.DockPanel1.Visibility = DockVisibility.AutoHide
+                    Me.DockPanel_Reminders.Visibility = DockVisibility.AutoHide
                     ' Make sure Reminders are set up properly
                     If _loginState = LoginState.FirstLogin Then
                         Dim ctlReminders As New MyReminders(TaskData(), AppointmentData())
-                        With Me.DockPanel1.ControlContainer
+                        With Me.DockPanel_Reminders.ControlContainer
                             .Controls.Add(ctlReminders)
                         End With
                         ctlReminders.Dock = DockStyle.Fill
@@ -200,7 +196,7 @@ Partial Public Class frmMain
             If _isExiting = Overdue Then Exit Sub
             _isExiting = Overdue
             If Overdue Then
-                DockPanel1.ImageIndex = 1
+                DockPanel_Reminders.ImageIndex = 1
                 ' A missing overdue.wav is skipped without error; the dock image still switches to
                 ' the overdue one.
                 Dim clipFile As String = My.Computer.FileSystem.CombinePath(UserUtil.AppStartPath(), "overdue.wav")
@@ -211,7 +207,7 @@ Partial Public Class frmMain
                 End If
 
             Else
-                DockPanel1.ImageIndex = 2
+                DockPanel_Reminders.ImageIndex = 2
             End If
 
 
@@ -225,21 +221,21 @@ Partial Public Class frmMain
 #End Region
 
     Private Sub SetMainMenuEnabled(ByVal Enable As Boolean)
-        bnExit.Enabled = Enable
+        BarButtonItem_Logout.Enabled = Enable
 
     End Sub
     Private Sub SetSecondaryMenuEnabled(e As Boolean)
-        SecondButtonItem.Enabled = e
+        BarButtonItem_Print.Enabled = e
     End Sub
     Private Sub SetMainMenuBarEnabled(e As Boolean)
         ThirdButtonItem.Enabled = e
-        MainButtonItem.Enabled = e
-        BarButtonItem4.Enabled = e
+        BarButtonItem_TipsHints.Enabled = e
+        BarButtonItem_WebSite.Enabled = e
         BarStaticItem7.Enabled = e
     End Sub
 
     Private Sub SetFifthButtonEnabled(e As Boolean)
-        FifthButtonItem.Enabled = e
+        BarButtonItem_Services.Enabled = e
     End Sub
 #Region "Reminders"
     ''' <summary>All the user's reminders.</summary>
@@ -257,13 +253,13 @@ Partial Public Class frmMain
 
     Public Sub SetupAutoLogout()
         Try
-            timerDegrade.Enabled = False
+            ActivityTimer.Enabled = False
             ' LogOutDelay is in minutes and Interval is in milliseconds, so a delay of 15 gives
             ' 900000. The timer is disabled first, so if anything here throws, auto logout stays
             ' off.
-            timerDegrade.Interval = My.Application.GetUserData().LogOutDelay * 60000
+            ActivityTimer.Interval = My.Application.GetUserData().LogOutDelay * 60000
             If My.Application.GetUserData().LogoutActive Then
-                timerDegrade.Enabled = True
+                ActivityTimer.Enabled = True
                 ' ResetAutoLogoutTimer restarts the timer only while this flag is True.
                 _isLoading = True
             Else
@@ -278,7 +274,7 @@ Partial Public Class frmMain
 
     Private Sub ResetAutoLogoutTimer()
         If _isLoading Then
-            With timerDegrade
+            With ActivityTimer
                 ' Turning the timer off and on again restarts the countdown from the full
                 ' interval. Before SetupAutoLogout has run, the flag is False and nothing happens.
                 .Enabled = False

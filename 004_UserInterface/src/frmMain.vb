@@ -57,7 +57,6 @@ Partial Public Class frmMain
     Friend WithEvents BarButtonItem_Help As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents CurrentPersonItem As DevExpress.XtraBars.BarSubItem
     Friend WithEvents BarButtonItem2 As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents BarSubItem1 As DevExpress.XtraBars.BarSubItem
     Friend WithEvents BarLinkContainerItem1 As DevExpress.XtraBars.BarLinkContainerItem
     Friend WithEvents BarStaticItem1 As DevExpress.XtraBars.BarStaticItem
     Friend WithEvents FamilyMemberListItem As DevExpress.XtraBars.BarListItem
@@ -75,7 +74,6 @@ Partial Public Class frmMain
     Friend WithEvents BarButtonItem_About As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarButtonItem_calculator As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarSubItem_Services As DevExpress.XtraBars.BarSubItem
-    Friend WithEvents BarListItem1 As DevExpress.XtraBars.BarListItem
     Friend WithEvents BarButtonItem3 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarEditItem2 As DevExpress.XtraBars.BarEditItem
     Friend WithEvents Repository_Services As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
@@ -93,30 +91,19 @@ Partial Public Class frmMain
     Friend WithEvents MenuNodeImages As DevExpress.Utils.ImageCollection
     Friend WithEvents BarButtonItem_Videos As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents colIsHidden As DevExpress.XtraTreeList.Columns.TreeListColumn
-    Friend WithEvents tlQuickDates As DevExpress.XtraTreeList.TreeList
     Friend WithEvents ctxTreeView As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents ActivateNodeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SplitContainerControl1 As DevExpress.XtraEditors.SplitContainerControl
     Friend WithEvents PIMDataSet1 As DataDictionary.PIMDataSet
     Friend WithEvents BarManager As DevExpress.XtraBars.BarManager
-    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
-    Friend WithEvents bnExit As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents ExitApplicationToolStripMenuItem As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnHelp As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarStaticItem7 As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents BarStaticItem9 As DevExpress.XtraBars.BarStaticItem
-    Friend WithEvents btnReportNavMode As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents BarButtonItem4 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem_WebSite As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents DockManager As DevExpress.XtraBars.Docking.DockManager
-    Friend WithEvents dpLeft As DevExpress.XtraBars.Docking.AutoHideContainer
-    Friend WithEvents DockPanel1 As DevExpress.XtraBars.Docking.DockPanel
-    Friend WithEvents imgBars As DevExpress.Utils.ImageCollection
     Friend WithEvents reminderCount As DevExpress.XtraBars.BarSubItem
     Friend WithEvents InboxBarSubItem As DevExpress.XtraBars.BarLinkContainerItem
     Friend WithEvents BarButtonItem5 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents UserNameLabel As DevExpress.XtraBars.BarStaticItem
     Friend WithEvents BarEditItem8 As DevExpress.XtraBars.BarEditItem
-    Friend WithEvents timerDegrade As System.Windows.Forms.Timer
 
 #Region "Common Constants"
 
