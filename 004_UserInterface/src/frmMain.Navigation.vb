@@ -48,8 +48,8 @@ Partial Public Class frmMain
         ' The timer is stopped so it cannot fire while the form closes.
         Me.ActivityTimer.Enabled = False
     End Sub
-    Private Sub RefreshMenuOnKey(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        If Me._isLoading Then
+    Private Sub ResetAutoLogoutOnKey(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        If Me._autoLogoutActive Then
             ' Turning the timer off and on again restarts its countdown.
             Me.ActivityTimer.Enabled = False
             Me.ActivityTimer.Enabled = True
@@ -57,7 +57,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub HandleLogout(ByVal sender As Object, ByVal e As System.EventArgs) Handles ActivityTimer.Tick
         Me.ActivityTimer.Enabled = False
-        If Me._isLoading Then
+        If Me._autoLogoutActive Then
             ' Data is saved and the logout state is set only when a known panel item is open.
             If (_currentInfoItem <> InfoItemDef.Unknown) Then
                 Me._pimView.SaveData()
@@ -71,7 +71,7 @@ Partial Public Class frmMain
             Dim oDlg As New frmSplashScreen
             oDlg.ShowDialog(Me)
             oDlg.Dispose()
-            _isLoading = False
+            _autoLogoutActive = False
             Me.SetHeading()
             ' The saved size is applied before maximizing, so restoring from maximized returns to
             ' that size.
@@ -87,10 +87,10 @@ Partial Public Class frmMain
             MenuOnRight = My.Application.GetUserData().MenuOnLHS
             RearrangeMainPanels(Nothing, Nothing)
             Me.tlstNavigation.Visible = False
-            SetMainMenuEnabled(False)
-            SetSecondaryMenuEnabled(False)
+            SetLogOffEnabled(False)
+            SetPrintEnabled(False)
             SetMainMenuBarEnabled(False)
-            SetFifthButtonEnabled(False)
+            SetServicesEnabled(False)
             ShowTutorialMenu(False)
             ShowMainMenuBar(False)
             Me.UpdateLoginState(LoginState.NotLoggedIn)
@@ -121,28 +121,28 @@ Partial Public Class frmMain
             MenuOnRight = Me.itmMove.Checked
             Dim ctrl As Control
             If Me.itmMove.Checked Then
-                Me.FirstSplitPanel = Me.SplitContainerControl1.Panel2
-                Me.SecondSplitPanel = Me.SplitContainerControl1.Panel1
+                Me.MenuSplitPanel = Me.SplitContainerControl1.Panel2
+                Me.ContentSplitPanel = Me.SplitContainerControl1.Panel1
             Else
-                Me.FirstSplitPanel = Me.SplitContainerControl1.Panel1
-                Me.SecondSplitPanel = Me.SplitContainerControl1.Panel2
+                Me.MenuSplitPanel = Me.SplitContainerControl1.Panel1
+                Me.ContentSplitPanel = Me.SplitContainerControl1.Panel2
             End If
 
             ' Controls are swapped only when tlstNavigation is not already in the panel chosen for the
             ' menu.
-            If Not Me.FirstSplitPanel.Controls.Contains(Me.tlstNavigation) Then
-                For Each ctrl In Me.FirstSplitPanel.Controls
-                    Me.SecondSplitPanel.Controls.Add(ctrl)
+            If Not Me.MenuSplitPanel.Controls.Contains(Me.tlstNavigation) Then
+                For Each ctrl In Me.MenuSplitPanel.Controls
+                    Me.ContentSplitPanel.Controls.Add(ctrl)
                 Next
-                For Each ctrl In Me.SecondSplitPanel.Controls
-                    If Me.FirstSplitPanel.Controls.Contains(ctrl) Then
-                        Me.FirstSplitPanel.Controls.Remove(ctrl)
+                For Each ctrl In Me.ContentSplitPanel.Controls
+                    If Me.MenuSplitPanel.Controls.Contains(ctrl) Then
+                        Me.MenuSplitPanel.Controls.Remove(ctrl)
                     Else
-                        Me.FirstSplitPanel.Controls.Add(ctrl)
-                        Me.SecondSplitPanel.Controls.Remove(ctrl)
+                        Me.MenuSplitPanel.Controls.Add(ctrl)
+                        Me.ContentSplitPanel.Controls.Remove(ctrl)
                     End If
                 Next
-                If Me.FirstSplitPanel Is Me.SplitContainerControl1.Panel1 Then
+                If Me.MenuSplitPanel Is Me.SplitContainerControl1.Panel1 Then
                     Me.SplitContainerControl1.SplitterPosition = 250
                 Else
                     ' The menu panel stays 250 wide from either edge; with a width of 1000 the
@@ -239,8 +239,8 @@ Partial Public Class frmMain
         End Try
     End Sub
     Private Sub OpenPanelUsingSideBar(ByVal row As PIMDataSet.vwSideBarRow)
-        Dim mPanel As PanelDisplayName = PanelDisplayName.Unknown
-        Dim mType As String = cHEALTHVIEW
+        Dim sideBarPanel As PanelDisplayName = PanelDisplayName.Unknown
+        Dim viewType As String = cHEALTHVIEW
         Dim validationAccess As New DARestrictedAccess
         ' Save runs before _currentInfoItem is replaced, so the outgoing panel's item decides
         ' whether all data or only MeasurementData is saved.
@@ -251,16 +251,16 @@ Partial Public Class frmMain
         Else
             _currentInfoItem = CType(row.InformationItemDefinitionID, InfoItemDef)
         End If
-        mPanel = CType(row.SideBarID, PanelDisplayName)
-        mType = row.DefaultViewType
+        sideBarPanel = CType(row.SideBarID, PanelDisplayName)
+        viewType = row.DefaultViewType
         ' An empty DefaultViewType falls back to the tab view.
-        If String.IsNullOrEmpty(mType) Then mType = cTABVIEW
+        If String.IsNullOrEmpty(viewType) Then viewType = cTABVIEW
         Dim blnRestricted As Boolean
         blnRestricted = validationAccess.GetRestrictedAccess(XMLData.SideBarRestricted, row.SideBarID)
         If blnRestricted Then
-            LoadPanel(mPanel, _currentInfoItem, mType, True)
+            LoadPanel(sideBarPanel, _currentInfoItem, viewType, True)
         Else
-            LoadPanel(mPanel, _currentInfoItem, mType, False)
+            LoadPanel(sideBarPanel, _currentInfoItem, viewType, False)
         End If
     End Sub
 #End Region 'Form Event Handlers
@@ -400,11 +400,11 @@ Partial Public Class frmMain
     End Property
 
     Public Function GetSelectedUserIDByPanel(ByVal panel As PanelDisplayName) As Integer
-        Dim blnDoesSupportMultipleUser As Boolean
+        Dim blnSingleUserPanel As Boolean
         ' The flag holds the negation of DoesSupportMultipleUserByPanel, so panels for which that
         ' call is False always get member ID 1.
-        blnDoesSupportMultipleUser = Not _familyData.DoesSupportMultipleUserByPanel(panel)
-        If blnDoesSupportMultipleUser = True Then
+        blnSingleUserPanel = Not _familyData.DoesSupportMultipleUserByPanel(panel)
+        If blnSingleUserPanel = True Then
             Return 1
         End If
         Return _familyData.FindFamilyIDByName(SelectedName)
@@ -415,7 +415,7 @@ Partial Public Class frmMain
     Public Sub ShowRegistrationWizard()
         ' Only the content side of the splitter stays visible, so the menu side is hidden while
         ' the wizard runs.
-        If Me.SecondSplitPanel Is Me.SplitContainerControl1.Panel1 Then
+        If Me.ContentSplitPanel Is Me.SplitContainerControl1.Panel1 Then
             Me.SplitContainerControl1.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Panel1
         Else
             Me.SplitContainerControl1.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Panel2
@@ -436,7 +436,7 @@ Partial Public Class frmMain
 
 #Region "Object Show/Hide functions"
 
-    Private Sub bbMyGoalsPrintPreview_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox.Click
+    Private Sub HandleServiceSelected(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox.Click
         ' The popup is closed before the panel changes; print preview then runs on the newly
         ' opened view.
         Me.BarButtonItem_Services.DropDownControl.HidePopup()
@@ -450,7 +450,7 @@ Partial Public Class frmMain
 
 #Region "Main Menu Bar Functional Interface"
     Public Sub ToggleMenuEnabled(ByVal toggleStatus As Boolean)
-        SetFifthButtonEnabled(toggleStatus)
+        SetServicesEnabled(toggleStatus)
         SetMainMenuBarEnabled(toggleStatus)
         If toggleStatus = False Then
             ' While the menus are disabled, the family-member edit link stays enabled.

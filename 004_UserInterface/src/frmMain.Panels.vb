@@ -22,7 +22,7 @@ Partial Public Class frmMain
             Select Case e
                 ' LOGGING OUT
                 Case LoginState.LoggingOut
-                    SetMainMenuEnabled(False)
+                    SetLogOffEnabled(False)
                     ' The login screen goes straight onto the form, not into the content panel,
                     ' and the split container is hidden while it shows.
                     _loginScreen = New LoginScreen(LoginState.LoggingOut)
@@ -32,9 +32,9 @@ Partial Public Class frmMain
                     Me.BarButtonItem_Logout.Enabled = False
                     Me.Icon = My.Resources.closedIcon
                     Me.DockPanel_Reminders.Visibility = DevExpress.XtraBars.Docking.DockVisibility.Hidden
-                    SetSecondaryMenuEnabled(False)
+                    SetPrintEnabled(False)
                     SetMainMenuBarEnabled(False)
-                    SetFifthButtonEnabled(False)
+                    SetServicesEnabled(False)
                     ShowTutorialMenu(False)
                     ShowMainMenuBar(False)
 
@@ -45,7 +45,7 @@ Partial Public Class frmMain
                     Me.BarButtonItem_Logout.Enabled = False
                     ' Only the split panel that holds the content area is left visible, and the
                     ' login screen is then loaded into it.
-                    If Me.SecondSplitPanel Is Me.SplitContainerControl1.Panel1 Then
+                    If Me.ContentSplitPanel Is Me.SplitContainerControl1.Panel1 Then
                         Me.SplitContainerControl1.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Panel1
                     Else
                         Me.SplitContainerControl1.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Panel2
@@ -55,7 +55,7 @@ Partial Public Class frmMain
 
                     ' RE-LOGIN
                 Case LoginState.ReturningLogin
-                    SetMainMenuEnabled(True)
+                    SetLogOffEnabled(True)
 
                     ' _loginScreen must still hold the screen added while logging out, because it
                     ' is removed and disposed here.
@@ -67,8 +67,8 @@ Partial Public Class frmMain
                     SetupAutoLogout()
                     Me.Icon = My.Resources.openIcon
                     DockPanel_Reminders.Visibility = DevExpress.XtraBars.Docking.DockVisibility.AutoHide
-                    SetSecondaryMenuEnabled(True)
-                    SetFifthButtonEnabled(True)
+                    SetPrintEnabled(True)
+                    SetServicesEnabled(True)
                     SetMainMenuBarEnabled(True)
                     ShowMainMenuBar(True)
 
@@ -121,7 +121,7 @@ Partial Public Class frmMain
                 ' keep stale entries.
                 Me.tlstNavigation.ClearNodes()
                 Me.tlstNavigation.DataSource = Me.PIMDataSet1.vwSideBar
-                ' The column is looked up by the enum's name, so NavOrder must match the data
+                ' The column is looked up by the enum's name, so DisplayOrder must match the data
                 ' source's column name exactly.
                 Me.tlstNavigation.Columns.Item(SideBarEnum.DisplayOrder.ToString).SortOrder = SortOrder.Ascending
                 Me.tlstNavigation.ExpandAll()
@@ -227,7 +227,7 @@ Partial Public Class frmMain
 
             Me.Cursor = Cursors.WaitCursor
 
-            SecondSplitPanel.Visible = False
+            ContentSplitPanel.Visible = False
             Me.SuspendLayout()
 
             ' Remove ALL controls
@@ -250,8 +250,8 @@ Partial Public Class frmMain
             ' If restricted access is requested (-e.g. viewing ACTUAL or BUDGET information)
             If RestrictedAccess = True Then
                 ' Hide all menu items - they are not relevent in this location
-                SetSecondaryMenuEnabled(False)
-                SetFifthButtonEnabled(False)
+                SetPrintEnabled(False)
+                SetServicesEnabled(False)
 
                     ' Assign a password based upon the selected member
                     Dim password As String
@@ -274,14 +274,14 @@ Partial Public Class frmMain
                             PanelDisplayName.Security_Settings, PanelDisplayName.PIM_Services, _
                             PanelDisplayName.ContactInfo_Screen, PanelDisplayName.Registration_Wizard
 
-                        SetSecondaryMenuEnabled(False)
-                        SetFifthButtonEnabled(False)
+                        SetPrintEnabled(False)
+                        SetServicesEnabled(False)
 
                         ' Display All toolbar buttons
                     Case Else
 
-                        SetSecondaryMenuEnabled(True)
-                        SetFifthButtonEnabled(True)
+                        SetPrintEnabled(True)
+                        SetServicesEnabled(True)
 
                 End Select
 
@@ -295,7 +295,7 @@ Partial Public Class frmMain
                         _pimView = New UserInterface.DataUpgradeWizard
                         p = _pimView
 
-                        SecondSplitPanel.Controls.Add(p)
+                        ContentSplitPanel.Controls.Add(p)
                         p.Visible = True
                         ' Each dedicated screen leaves through Exit Sub. That skips the default
                         ' viewers and the ScreenType update, but the Finally block still disposes
@@ -310,7 +310,7 @@ Partial Public Class frmMain
                         ShowTutorialMenu(False)
                         p = _pimView
 
-                        SecondSplitPanel.Controls.Add(p)
+                        ContentSplitPanel.Controls.Add(p)
                         p.Visible = True
                         Exit Sub
 
@@ -319,7 +319,7 @@ Partial Public Class frmMain
                         _pimView = New UserInterface.TutorialVideos
                         p = _pimView
 
-                        SecondSplitPanel.Controls.Add(p)
+                        ContentSplitPanel.Controls.Add(p)
                         p.Visible = True
                         Exit Sub
 
@@ -327,7 +327,7 @@ Partial Public Class frmMain
                         _pimView = New UserInterface.UpdateContactInfo
                         p = _pimView
 
-                        SecondSplitPanel.Controls.Add(p)
+                        ContentSplitPanel.Controls.Add(p)
                         p.Visible = True
                         Exit Sub
 
@@ -335,7 +335,7 @@ Partial Public Class frmMain
                         _pimView = New UserInterface.LoginScreen(UserInterface.LoginState.NotLoggedIn)
                         p = _pimView
 
-                        SecondSplitPanel.Controls.Add(p)
+                        ContentSplitPanel.Controls.Add(p)
                         p.Visible = True
                         ' Hide Tutorials Video number (there are no videos to view at the Login screen)
                         ShowTutorialMenu(False)
@@ -345,7 +345,7 @@ Partial Public Class frmMain
                         _pimView = New UserInterface.PIMServices
                         p = _pimView
 
-                        SecondSplitPanel.Controls.Add(p)
+                        ContentSplitPanel.Controls.Add(p)
                         p.Visible = True
                         Exit Sub
 
@@ -353,7 +353,7 @@ Partial Public Class frmMain
                         _pimView = New Finances(PIMDataSet1, XMLData, infoItemDef, GetSelectedUserIDByPanel(DisplayPanel))
                         p = _pimView
 
-                        SecondSplitPanel.Controls.Add(p)
+                        ContentSplitPanel.Controls.Add(p)
                         p.Visible = True
                         Exit Sub
 
@@ -361,7 +361,7 @@ Partial Public Class frmMain
                         _pimView = New NettWorth(XMLData, PIMDataSet1)
                         p = _pimView
 
-                        SecondSplitPanel.Controls.Add(p)
+                        ContentSplitPanel.Controls.Add(p)
                         p.Visible = True
                         Exit Sub
 
@@ -373,7 +373,7 @@ Partial Public Class frmMain
                         _currentInfoItem = InfoItemDef.Income_and_Expenditure_Budget
                         p = _pimView
 
-                        SecondSplitPanel.Controls.Add(p)
+                        ContentSplitPanel.Controls.Add(p)
                         p.Visible = True
                         Exit Sub
 
@@ -381,7 +381,7 @@ Partial Public Class frmMain
                         _pimView = New FinancialGoals(XMLData, PIMDataSet1, infoItemDef)
                         p = _pimView
 
-                        SecondSplitPanel.Controls.Add(p)
+                        ContentSplitPanel.Controls.Add(p)
                         p.Visible = True
                         Exit Sub
 
@@ -389,7 +389,7 @@ Partial Public Class frmMain
                         _pimView = New RegistrationWizard(XMLData)
                         p = _pimView
 
-                        SecondSplitPanel.Controls.Add(p)
+                        ContentSplitPanel.Controls.Add(p)
                         p.Visible = True
                         Exit Sub
 
@@ -397,21 +397,21 @@ Partial Public Class frmMain
                         _pimView = New SecuritySettings(XMLData)
                         p = _pimView
 
-                        SecondSplitPanel.Controls.Add(p)
+                        ContentSplitPanel.Controls.Add(p)
                         p.Visible = True
                         Exit Sub
 
                     Case PanelDisplayName.My_Property
                         _pimView = New MyProperty(PanelDisplayName.My_Property, InfoItemDef.My_Property, PIMDataSet1, XMLData, GetSelectedUserIDByPanel(DisplayPanel))
                         p = _pimView
-                        SecondSplitPanel.Controls.Add(p)
+                        ContentSplitPanel.Controls.Add(p)
                         p.Visible = True
                         Exit Sub
 
                     Case PanelDisplayName.My_Diary
                         _pimView = New MyDiary(XMLData, PIMDataSet1, GetSelectedUserIDByPanel(DisplayPanel))
                         p = _pimView
-                        SecondSplitPanel.Controls.Add(p)
+                        ContentSplitPanel.Controls.Add(p)
                         p.Visible = True
                         Exit Sub
 
@@ -420,7 +420,7 @@ Partial Public Class frmMain
                         _pimView = New UserInterface.MyHealth(DisplayPanel, infoItemDef, PIMDataSet1, XMLData, GetSelectedUserIDByPanel(DisplayPanel))
                         p = _pimView
 
-                        SecondSplitPanel.Controls.Add(p)
+                        ContentSplitPanel.Controls.Add(p)
                         p.Visible = True
                         Exit Sub
 
@@ -435,14 +435,14 @@ Partial Public Class frmMain
                         If ((Not infoItemDef = InfoItemDef.Unknown)) And (Not infoItemDef = InfoItemDef.Financial_Information) Then
                             _pimView = New GridViewScreen(DisplayPanel, infoItemDef, PIMDataSet1, XMLData, GetSelectedUserIDByPanel(DisplayPanel))
                             p = _pimView
-                            SecondSplitPanel.Controls.Add(p)
+                            ContentSplitPanel.Controls.Add(p)
                             p.Visible = True
                         End If
                     Case Constants.viewCard
                         If Not infoItemDef = InfoItemDef.Unknown Then
                             _pimView = New CardViewScreen(DisplayPanel, infoItemDef, PIMDataSet1, XMLData, GetSelectedUserIDByPanel(DisplayPanel))
                             p = _pimView
-                            SecondSplitPanel.Controls.Add(p)
+                            ContentSplitPanel.Controls.Add(p)
                             p.Visible = True
                         End If
                 End Select
@@ -458,7 +458,7 @@ Partial Public Class frmMain
             DisposeControl(dialog)
 
             ' Allow updates
-            Me.SecondSplitPanel.Visible = True
+            Me.ContentSplitPanel.Visible = True
             Me.ResumeLayout()
 
             ' Reset the cursor
@@ -503,11 +503,11 @@ Partial Public Class frmMain
 
         Try
 
-            If SecondSplitPanel IsNot Nothing Then
+            If ContentSplitPanel IsNot Nothing Then
 
-                    For Each p In SecondSplitPanel.Controls
+                    For Each p In ContentSplitPanel.Controls
 
-                        SecondSplitPanel.Controls.Remove(p)
+                        ContentSplitPanel.Controls.Remove(p)
                         DisposeControl(p)
 
                     Next
@@ -569,9 +569,9 @@ Partial Public Class frmMain
             ' With no table, the whole data set is still encrypted and written.
             If Not dt Is Nothing Then
                 'serialise back
-                Dim _InfoItemDB As New DAtmpDataTable
+                Dim infoItemTable As New DAtmpDataTable
 
-                _InfoItemDB.Save(dt, itemDef, Me.XMLData)
+                infoItemTable.Save(dt, itemDef, Me.XMLData)
 
             End If
 

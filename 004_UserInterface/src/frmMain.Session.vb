@@ -90,22 +90,22 @@ Partial Public Class frmMain
 #Region "Menu handling"
 
     ''' <summary>
-    ''' The value is kept in _isBusy. Setting it also updates the menu item's check mark and
+    ''' The value is kept in _menuOnRight. Setting it also updates the menu item's check mark and
     ''' caption.
     ''' </summary>
     Public Property MenuOnRight() As Boolean
         Get
-            Return _isBusy
+            Return _menuOnRight
         End Get
         Set(ByVal Value As Boolean)
-            _isBusy = Value
+            _menuOnRight = Value
             UpdateMenuOnRightCaption()
         End Set
     End Property
 
     Private Sub UpdateMenuOnRightCaption()
         With itmMove
-            .Checked = _isBusy
+            .Checked = _menuOnRight
             If (.Checked = True) Then
                 ' The caption names the side the menu would move to, the opposite of the current
                 ' one.
@@ -118,9 +118,9 @@ Partial Public Class frmMain
 #End Region
 
 
-#Region "Group Header Checkbox"
-    Private Property FirstSplitPanel As DevExpress.XtraEditors.SplitGroupPanel
-    Private Property SecondSplitPanel As DevExpress.XtraEditors.SplitGroupPanel
+#Region "Split Panels"
+    Private Property MenuSplitPanel As DevExpress.XtraEditors.SplitGroupPanel
+    Private Property ContentSplitPanel As DevExpress.XtraEditors.SplitGroupPanel
 
 #End Region
 
@@ -145,7 +145,7 @@ Partial Public Class frmMain
 
                     tlstNavigation.Visible = True
                     SplitContainerControl1.PanelVisibility = SplitPanelVisibility.Both
-                    SetMainMenuEnabled(True)
+                    SetLogOffEnabled(True)
 
                     SelectMenuNodeItem(InfoItemDef.My_Information)
                 ElseIf _loginState = LoginState.ReturningLogin Then
@@ -187,14 +187,14 @@ Partial Public Class frmMain
             Return _loginState
         End Get
     End Property
-    Private _isExiting As Boolean = False
+    Private _remindersOverdue As Boolean = False
     Public Sub ShowReminderStatus(ByVal Overdue As Boolean)
         Try
             ' Acts only when the overdue state changes, so the sound plays once per switch to
-            ' overdue and not on every call. _isExiting starts False, so a first call with False
+            ' overdue and not on every call. _remindersOverdue starts False, so a first call with False
             ' leaves the image unchanged.
-            If _isExiting = Overdue Then Exit Sub
-            _isExiting = Overdue
+            If _remindersOverdue = Overdue Then Exit Sub
+            _remindersOverdue = Overdue
             If Overdue Then
                 DockPanel_Reminders.ImageIndex = 1
                 ' A missing overdue.wav is skipped without error; the dock image still switches to
@@ -220,11 +220,11 @@ Partial Public Class frmMain
     End Sub
 #End Region
 
-    Private Sub SetMainMenuEnabled(ByVal Enable As Boolean)
+    Private Sub SetLogOffEnabled(ByVal Enable As Boolean)
         BarButtonItem_Logout.Enabled = Enable
 
     End Sub
-    Private Sub SetSecondaryMenuEnabled(e As Boolean)
+    Private Sub SetPrintEnabled(e As Boolean)
         BarButtonItem_Print.Enabled = e
     End Sub
     Private Sub SetMainMenuBarEnabled(e As Boolean)
@@ -234,7 +234,7 @@ Partial Public Class frmMain
         BarStaticItem7.Enabled = e
     End Sub
 
-    Private Sub SetFifthButtonEnabled(e As Boolean)
+    Private Sub SetServicesEnabled(e As Boolean)
         BarButtonItem_Services.Enabled = e
     End Sub
 #Region "Reminders"
@@ -261,9 +261,9 @@ Partial Public Class frmMain
             If My.Application.GetUserData().LogoutActive Then
                 ActivityTimer.Enabled = True
                 ' ResetAutoLogoutTimer restarts the timer only while this flag is True.
-                _isLoading = True
+                _autoLogoutActive = True
             Else
-                _isLoading = False
+                _autoLogoutActive = False
             End If
 
         Catch ex As Exception
@@ -273,7 +273,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ResetAutoLogoutTimer()
-        If _isLoading Then
+        If _autoLogoutActive Then
             With ActivityTimer
                 ' Turning the timer off and on again restarts the countdown from the full
                 ' interval. Before SetupAutoLogout has run, the flag is False and nothing happens.

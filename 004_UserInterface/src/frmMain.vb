@@ -116,11 +116,11 @@ Partial Public Class frmMain
 #End Region
 
 #Region "Member Variables"
-    Private _isLoading As Boolean
+    Private _autoLogoutActive As Boolean
 
     Private _loginScreen As LoginScreen
 
-    Private _isBusy As Boolean
+    Private _menuOnRight As Boolean
 
     Private _treePanel As DevExpress.XtraEditors.SplitGroupPanel
     Private _splitterPanel As DevExpress.XtraEditors.SplitGroupPanel
