@@ -49,8 +49,8 @@ Public Class LoginScreen
     End Sub
 #End Region
 
-#Region "SetSettingsFormActivePadsImage"
-    Private Sub SetSettingsFormActivePadsImage()
+#Region "LoadPersonalImage"
+    Private Sub LoadPersonalImage()
 
         With _SecuritySettingsRow
             Dim encryptedItem As SecureItem.EncryptedItem
@@ -210,7 +210,7 @@ Public Class LoginScreen
 
         txtPinButtonEdit.Visible = False
         lblPin.Visible = False
-        SetSettingsFormActivePadsImage()
+        LoadPersonalImage()
 
         txtUsername.EditValue = _SecuritySettingsRow.UserName
         txtPassword.Focus()

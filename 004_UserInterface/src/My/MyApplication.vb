@@ -12,7 +12,7 @@ Namespace My
 Partial Friend Class MyApplication
 
     Private _UserData As UserData
-    Private _skins As DevExpress.XtraEditors.StyleController
+    Private _styleController As DevExpress.XtraEditors.StyleController
 
     Private _isEvaluation As Boolean = True
 
@@ -102,12 +102,12 @@ Partial Friend Class MyApplication
     End Sub
 
     Public Function GetStyleController() As DevExpress.XtraEditors.StyleController
-        If Me._skins Is Nothing Then
-            Me._skins = New DevExpress.XtraEditors.StyleController()
+        If Me._styleController Is Nothing Then
+            Me._styleController = New DevExpress.XtraEditors.StyleController()
         End If
-        Me._skins.Appearance.Font = CType(Me.GetUserData().Font, Font)
-        Me._skins.Appearance.Options.UseFont = True
-        Return Me._skins
+        Me._styleController.Appearance.Font = CType(Me.GetUserData().Font, Font)
+        Me._styleController.Appearance.Options.UseFont = True
+        Return Me._styleController
     End Function
 
     Public Sub ApplySkin(skinName As String)

@@ -137,7 +137,7 @@ Public Class SecurityInfo
 
 #Region " Event Handlers "
 
-    Private Sub m_Security_SecuritySettingsRowChanged(ByVal sender As Object, ByVal e As SecuritySettingsRowChangeEvent) Handles _dtSecuritySettings.SecuritySettingsRowChanged
+    Private Sub SettingsRowChanged(ByVal sender As Object, ByVal e As SecuritySettingsRowChangeEvent) Handles _dtSecuritySettings.SecuritySettingsRowChanged
         ' Only modified rows count; added or deleted rows do not set the flag.
         If e.Action = DataRowAction.Change Then m_DataChanged = True
     End Sub
