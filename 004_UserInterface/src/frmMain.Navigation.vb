@@ -300,8 +300,6 @@ Partial Public Class frmMain
 
     Private Sub RefreshMemberList(ByVal sender As Object, ByVal e As System.EventArgs) Handles CurrentPersonItem.Popup
         If Me.LoggedIn <> LoginState.NotLoggedIn Then
-            Dim mFamilyMemberOLD As String
-            mFamilyMemberOLD = SelectedName
             Me.FamilyMemberListItem.Strings.Clear()
             Me.FamilyMemberListItem.Strings.AddRange(_familyData.MemberList)
             ' The current member is removed, so the list shows only the members that can be
@@ -440,8 +438,8 @@ Partial Public Class frmMain
         ' The popup is closed before the panel changes; print preview then runs on the newly
         ' opened view.
         Me.BarButtonItem_Services.DropDownControl.HidePopup()
-        Dim sDefItem As ServiceMenuItem = DirectCast(CType(Me.ListBox, DevExpress.XtraEditors.BaseListBoxControl).SelectedItem, ServiceMenuItem)
-        Me.SelectMenuNodeItem(sDefItem.Panel)
+        Dim serviceItem As ServiceMenuItem = DirectCast(Me.ListBox.SelectedItem, ServiceMenuItem)
+        Me.SelectMenuNodeItem(serviceItem.Panel)
         If Not Me._pimView Is Nothing And Me.BarButtonItem_Services.Enabled Then
             Me._pimView.PrintPreview()
         End If

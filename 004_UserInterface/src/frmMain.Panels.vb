@@ -491,7 +491,6 @@ Partial Public Class frmMain
                 End If
                 e.Visible = False
                 e.Dispose()
-                e = Nothing
             End If
         End If
 

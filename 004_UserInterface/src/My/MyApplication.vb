@@ -105,7 +105,7 @@ Partial Friend Class MyApplication
         If Me._styleController Is Nothing Then
             Me._styleController = New DevExpress.XtraEditors.StyleController()
         End If
-        Me._styleController.Appearance.Font = CType(Me.GetUserData().Font, Font)
+        Me._styleController.Appearance.Font = Me.GetUserData().Font
         Me._styleController.Appearance.Options.UseFont = True
         Return Me._styleController
     End Function

@@ -108,14 +108,12 @@ Public Class SecurityInfo
 
     Private Sub LoadSecurityObjects()
 
-        Dim encryptedData As New System.Xml.XmlDocument
-
         Try
             m_DataSet = New SecurityData
 
             Dim doc As System.Xml.XmlDocument
             doc = UserInterface.UserStorage.Storage.GetXMLDocument(UserInterface.UserStorage.Storage.StorageName.Security)
-            encryptedData = Framework.ELNEDORServices.XMLEncryptDecrypt(doc, Framework.ELNEDORServices.CryptoAction.Decrypt)
+            Framework.ELNEDORServices.XMLEncryptDecrypt(doc, Framework.ELNEDORServices.CryptoAction.Decrypt)
 
             Dim xtr As New System.Xml.XmlTextReader(doc.OuterXml, System.Xml.XmlNodeType.Document, Nothing)
             ' With no resolver, DTDs and external entities are not fetched while reading.

@@ -28,7 +28,6 @@ Public Class Storage
             Dim encItem As SecureData.SecureItem.ItemEncryptor = SecureData.SecureItem.ItemEncryptor.Instance()
 
             item = encItem.DecryptFromFile(FilePath)
-            encItem = Nothing
 
         Catch ex As IO.FileNotFoundException
             Throw
@@ -46,7 +45,6 @@ Public Class Storage
             Dim encItem As SecureData.SecureItem.ItemEncryptor = SecureData.SecureItem.ItemEncryptor.Instance()
             ' For images the last argument is empty, while documents pass their source path.
             item = encItem.EncryptToFile(ImageToEncrypt, SecureData.SecureItem.CryptoItemType.Image, My.Application.GetUserData().BinaryFolder, FileName, "")
-            encItem = Nothing
         Catch ex As Exception
             Throw New Exception(String.Format("Error adding Encrypted File {0}", ex.Message))
         End Try
@@ -61,7 +59,6 @@ Public Class Storage
         Try
             Dim encItem As SecureData.SecureItem.ItemEncryptor = SecureData.SecureItem.ItemEncryptor.Instance()
             item = encItem.EncryptToFile(OriginalFileName, SecureData.SecureItem.CryptoItemType.File, My.Application.GetUserData().BinaryFolder, FileName, OriginalFileName)
-            encItem = Nothing
         Catch ex As Exception
             Throw New Exception(String.Format("Error adding Encrypted File {0}", ex.Message))
         End Try

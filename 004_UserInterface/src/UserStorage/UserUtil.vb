@@ -51,7 +51,6 @@ Namespace UserStorage
             If fs.DirectoryExists(TempFolder) = False Then
                 fs.CreateDirectory(TempFolder)
             End If
-            fs = Nothing
             Return TempFolder
         End Function
 
@@ -77,7 +76,6 @@ Namespace UserStorage
             If fs.DirectoryExists(TempFolder) = True Then
                 fs.DeleteDirectory(TempFolder, FileIO.DeleteDirectoryOption.DeleteAllContents)
             End If
-            fs = Nothing
         End Sub
     End Module
 End Namespace
