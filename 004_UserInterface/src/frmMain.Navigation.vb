@@ -1,9 +1,7 @@
-Imports IPLWIhost
 Imports UserInterface.PimView
 Imports DataDictionary
 Imports UserInterface.PimCommon
 Imports DevExpress.Utils
-Imports DevExpress.XtraScheduler
 Imports DataAccess
 Imports Framework
 

@@ -9,10 +9,8 @@ Imports DevExpress.XtraEditors.Repository
 Imports DordeLix
 Imports Framework
 
-Imports DevExpress.XtraScheduler
 Imports DevExpress.XtraWizard
 Imports DevExpress
-Imports UserInterface.GedcomViewer
 Imports UserInterface.PimCommon
 
 Partial Public Class frmMain

@@ -1,5 +1,3 @@
-Imports UserInterface.Classes
-
 Partial Public Class frmMain
     Inherits DevExpress.XtraEditors.XtraForm
 

@@ -4,7 +4,6 @@ Imports DevExpress.UserSkins
 Imports Framework
 Imports DataDictionary
 Imports Licensing
-Imports StringResources
 Imports UserInterface.PimCommon
 Imports UserInterface.UserStorage
 
