@@ -104,7 +104,7 @@ Partial Public Class frmMain
             _familyData.SetData(Me.XMLData)
 
             If My.Application._isFirstRun Then
-                Me.LoadPanel(PanelDisplayName.Registration_Wizard, InfoItemDef.Unknown, DevExpress.XtraBars.Docking.DockVisibility.Unknown, False)
+                Me.LoadPanel(PanelDisplayName.Registration_Wizard, InfoItemDef.Unknown, Constants.viewGrid, False)
             End If
 
         Catch ex As Exception
@@ -416,7 +416,7 @@ Partial Public Class frmMain
         Else
             Me.SplitContainerControl1.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Panel2
         End If
-        LoadPanel(PanelDisplayName.Registration_Wizard, InfoItemDef.Unknown, DevExpress.XtraBars.Docking.DockVisibility.Unknown, False)
+        LoadPanel(PanelDisplayName.Registration_Wizard, InfoItemDef.Unknown, Constants.viewGrid, False)
         ' Clearing the flag stops the wizard from opening at the next start.
         My.Application._isFirstRun = False
     End Sub
