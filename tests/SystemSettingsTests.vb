@@ -131,7 +131,7 @@ Public Class SystemSettingsTests
         Finish()
         Assert.Equal(Not restricted, CBool(table.Select("SideBarID = " & CInt(first.Panel))(0)("HasRestrictedAccess")))
         ' The Services popup lists the restricted items at once.
-        Assert.Equal(Not restricted, _main.ListBox.Items.Cast(Of ServiceMenuItem).Any(Function(i) i.Panel = first.Panel))
+        Assert.Equal(Not restricted, _main.lstServices.Items.Cast(Of ServiceMenuItem).Any(Function(i) i.Panel = first.Panel))
     End Sub
 
     <Fact>

@@ -12,7 +12,6 @@ Public Class LoginScreen
     Inherits XtraUserControl
     Implements IView
     Private BadPasswordCount As Integer = 1
-    Private imageFileChanged As Boolean = False
     Private _SecuritySettingsRow As SecurityData.SecuritySettingsRow
     Private _LoginState As LoginState
 

@@ -27,8 +27,6 @@ Partial Public Class frmMain
     Private mCurrentTreeNode As DevExpress.XtraTreeList.Nodes.TreeListNode
 
 #Region "Form Event Handlers"
-    Private Sub OnMainFormLoad(ByVal sender As Object, ByVal e As System.EventArgs)
-    End Sub
     Private Sub HandleFormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Me.LoggedIn <> LoginState.NotLoggedIn Then
             If Me.PIMDataSet1.Tables.Contains(TableNames.MeasurementData) Then
@@ -432,11 +430,11 @@ Partial Public Class frmMain
 
 #Region "Object Show/Hide functions"
 
-    Private Sub HandleServiceSelected(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox.Click
+    Private Sub HandleServiceSelected(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstServices.Click
         ' The popup is closed before the panel changes; print preview then runs on the newly
         ' opened view.
         Me.BarButtonItem_Services.DropDownControl.HidePopup()
-        Dim serviceItem As ServiceMenuItem = DirectCast(Me.ListBox.SelectedItem, ServiceMenuItem)
+        Dim serviceItem As ServiceMenuItem = DirectCast(Me.lstServices.SelectedItem, ServiceMenuItem)
         Me.SelectMenuNodeItem(serviceItem.Panel)
         If Not Me._pimView Is Nothing And Me.BarButtonItem_Services.Enabled Then
             Me._pimView.PrintPreview()

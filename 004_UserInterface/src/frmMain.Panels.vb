@@ -158,18 +158,18 @@ Partial Public Class frmMain
             Dim ctrContainer As New DevExpress.XtraBars.PopupControlContainer
 
             ctrContainer.ShowSizeGrip = True
-            ' The same ListBox is reused on every rebuild. It is cleared first so items are not
+            ' The same lstServices is reused on every rebuild. It is cleared first so items are not
             ' added twice.
-            ListBox.Items.Clear()
-            ListBox.Items.AddRange(ServicesMenu.Items)
-            ListBox.Width = 200
+            lstServices.Items.Clear()
+            lstServices.Items.AddRange(ServicesMenu.Items)
+            lstServices.Width = 200
             ctrContainer.Height = 300
             ' Dock Fill makes the list follow the container size, so the container's height of 300
             ' decides the visible height.
-            ListBox.Dock = DockStyle.Fill
-            ' Adding the ListBox to the new container takes it out of the previous one, because a
+            lstServices.Dock = DockStyle.Fill
+            ' Adding the lstServices to the new container takes it out of the previous one, because a
             ' control has only one parent.
-            ctrContainer.Controls.Add(ListBox)
+            ctrContainer.Controls.Add(lstServices)
             If BarButtonItem_Services.DropDownControl IsNot Nothing Then BarButtonItem_Services.DropDownControl.Dispose()
             BarButtonItem_Services.DropDownControl = ctrContainer
             BarButtonItem_Services.DropDownEnabled = True

@@ -35,7 +35,7 @@ Partial Public Class frmMain
     Friend WithEvents SecondComboBox As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
     Friend WithEvents ImageCollection As DevExpress.Utils.ImageCollection
     Friend WithEvents TreeListColumn As DevExpress.XtraTreeList.Columns.TreeListColumn
-    Friend WithEvents ListBox As DevExpress.XtraEditors.ListBoxControl = New DevExpress.XtraEditors.ListBoxControl()
+    Friend WithEvents lstServices As DevExpress.XtraEditors.ListBoxControl = New DevExpress.XtraEditors.ListBoxControl()
 
 #Region "Variables"
 

@@ -105,7 +105,6 @@ Partial Public Class frmMain
 
 #Region "Common Constants"
 
-    Private Const ZeroConstant As Integer = 0
     ' The view types of a side-bar entry with no viewer of its own, and the member caption when none is
     ' selected.
     Private Const cHEALTHVIEW As String = "Health"
@@ -120,24 +119,10 @@ Partial Public Class frmMain
 
     Private _menuOnRight As Boolean
 
-    Private _treePanel As DevExpress.XtraEditors.SplitGroupPanel
-    Private _splitterPanel As DevExpress.XtraEditors.SplitGroupPanel
     Private _currentInfoItem As InfoItemDef
     Private _currentPanel As PanelDisplayName
     Private _allowMemberChange As Boolean
     Private _pimView As UserInterface.PimView.IView
-
-    ''' <summary>
-    ''' Declared Private WithEvents, so its Handles clauses attach only once an instance is assigned
-    ''' and detach when it is set to Nothing. Unlike the Friend fields above, other classes in the
-    ''' assembly cannot reach it.
-    ''' </summary>
-    Private WithEvents lstServices As DevExpress.XtraEditors.ListBoxControl
-
-    Private Const NotAuthenticatedText As String = "Not Authenticated"
-
-    Private _principalNode As DevExpress.XtraTreeList.Nodes.TreeListNode
-    Private _isSessionActive As Boolean
 
     Private _currentUserName As String
 
