@@ -15,11 +15,11 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Perform the Login
     ''' </summary>
-    ''' <param name="e"></param>
+    ''' <param name="state"></param>
     ''' -----------------------------------------------------------------------------
-    Private Sub UpdateLoginState(ByVal e As LoginState)
+    Private Sub UpdateLoginState(ByVal state As LoginState)
         Try
-            Select Case e
+            Select Case state
                 ' LOGGING OUT
                 Case LoginState.LoggingOut
                     SetLogOffEnabled(False)
@@ -185,12 +185,12 @@ Partial Public Class frmMain
 #End Region
 
 #Region "Set the value in the Navigation Tree 'ScreenType' column (currently column [6] is 'ScreenType')."
-    Private Sub SetValueInScreenTypeColumn(ByVal e As TreeListNode, ByVal ScreenType As String)
+    Private Sub SetValueInScreenTypeColumn(ByVal node As TreeListNode, ByVal ScreenType As String)
         Try
             ' The column is picked by position, so this depends on ScreenType staying sixth
             ' (zero-based) in the tree's data source. A Nothing node, e.g. with no focused row,
             ' throws here and is only logged.
-            e.Item(6) = ScreenType
+            node.Item(6) = ScreenType
         Catch ex As Exception
             ELNEDORServices.WriteEvent(ex, "")
         Finally
