@@ -12,7 +12,6 @@ Public Class LoginScreen
     Inherits XtraUserControl
     Implements IView
     Private BadPasswordCount As Integer = 1
-    Private imageFileChanged As Boolean = False
     Private _SecuritySettingsRow As SecurityData.SecuritySettingsRow
     Private _LoginState As LoginState
 
@@ -49,8 +48,8 @@ Public Class LoginScreen
     End Sub
 #End Region
 
-#Region "SetSettingsFormActivePadsImage"
-    Private Sub SetSettingsFormActivePadsImage()
+#Region "LoadPersonalImage"
+    Private Sub LoadPersonalImage()
 
         With _SecuritySettingsRow
             Dim encryptedItem As SecureItem.EncryptedItem
@@ -210,7 +209,7 @@ Public Class LoginScreen
 
         txtPinButtonEdit.Visible = False
         lblPin.Visible = False
-        SetSettingsFormActivePadsImage()
+        LoadPersonalImage()
 
         txtUsername.EditValue = _SecuritySettingsRow.UserName
         txtPassword.Focus()

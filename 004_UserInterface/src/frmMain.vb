@@ -1,5 +1,3 @@
-Imports UserInterface.Classes
-
 Partial Public Class frmMain
     Inherits DevExpress.XtraEditors.XtraForm
 
@@ -57,7 +55,6 @@ Partial Public Class frmMain
     Friend WithEvents BarButtonItem_Help As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents CurrentPersonItem As DevExpress.XtraBars.BarSubItem
     Friend WithEvents BarButtonItem2 As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents BarSubItem1 As DevExpress.XtraBars.BarSubItem
     Friend WithEvents BarLinkContainerItem1 As DevExpress.XtraBars.BarLinkContainerItem
     Friend WithEvents BarStaticItem1 As DevExpress.XtraBars.BarStaticItem
     Friend WithEvents FamilyMemberListItem As DevExpress.XtraBars.BarListItem
@@ -75,7 +72,6 @@ Partial Public Class frmMain
     Friend WithEvents BarButtonItem_About As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarButtonItem_calculator As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarSubItem_Services As DevExpress.XtraBars.BarSubItem
-    Friend WithEvents BarListItem1 As DevExpress.XtraBars.BarListItem
     Friend WithEvents BarButtonItem3 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarEditItem2 As DevExpress.XtraBars.BarEditItem
     Friend WithEvents Repository_Services As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
@@ -93,34 +89,22 @@ Partial Public Class frmMain
     Friend WithEvents MenuNodeImages As DevExpress.Utils.ImageCollection
     Friend WithEvents BarButtonItem_Videos As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents colIsHidden As DevExpress.XtraTreeList.Columns.TreeListColumn
-    Friend WithEvents tlQuickDates As DevExpress.XtraTreeList.TreeList
     Friend WithEvents ctxTreeView As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents ActivateNodeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SplitContainerControl1 As DevExpress.XtraEditors.SplitContainerControl
     Friend WithEvents PIMDataSet1 As DataDictionary.PIMDataSet
     Friend WithEvents BarManager As DevExpress.XtraBars.BarManager
-    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
-    Friend WithEvents bnExit As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents ExitApplicationToolStripMenuItem As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnHelp As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarStaticItem7 As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents BarStaticItem9 As DevExpress.XtraBars.BarStaticItem
-    Friend WithEvents btnReportNavMode As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents BarButtonItem4 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem_WebSite As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents DockManager As DevExpress.XtraBars.Docking.DockManager
-    Friend WithEvents dpLeft As DevExpress.XtraBars.Docking.AutoHideContainer
-    Friend WithEvents DockPanel1 As DevExpress.XtraBars.Docking.DockPanel
-    Friend WithEvents imgBars As DevExpress.Utils.ImageCollection
     Friend WithEvents reminderCount As DevExpress.XtraBars.BarSubItem
     Friend WithEvents InboxBarSubItem As DevExpress.XtraBars.BarLinkContainerItem
     Friend WithEvents BarButtonItem5 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents UserNameLabel As DevExpress.XtraBars.BarStaticItem
     Friend WithEvents BarEditItem8 As DevExpress.XtraBars.BarEditItem
-    Friend WithEvents timerDegrade As System.Windows.Forms.Timer
 
 #Region "Common Constants"
 
-    Private Const ZeroConstant As Integer = 0
     ' The view types of a side-bar entry with no viewer of its own, and the member caption when none is
     ' selected.
     Private Const cHEALTHVIEW As String = "Health"
@@ -129,30 +113,16 @@ Partial Public Class frmMain
 #End Region
 
 #Region "Member Variables"
-    Private _isLoading As Boolean
+    Private _autoLogoutActive As Boolean
 
     Private _loginScreen As LoginScreen
 
-    Private _isBusy As Boolean
+    Private _menuOnRight As Boolean
 
-    Private _treePanel As DevExpress.XtraEditors.SplitGroupPanel
-    Private _splitterPanel As DevExpress.XtraEditors.SplitGroupPanel
     Private _currentInfoItem As InfoItemDef
     Private _currentPanel As PanelDisplayName
     Private _allowMemberChange As Boolean
     Private _pimView As UserInterface.PimView.IView
-
-    ''' <summary>
-    ''' Declared Private WithEvents, so its Handles clauses attach only once an instance is assigned
-    ''' and detach when it is set to Nothing. Unlike the Friend fields above, other classes in the
-    ''' assembly cannot reach it.
-    ''' </summary>
-    Private WithEvents lstServices As DevExpress.XtraEditors.ListBoxControl
-
-    Private Const NotAuthenticatedText As String = "Not Authenticated"
-
-    Private _principalNode As DevExpress.XtraTreeList.Nodes.TreeListNode
-    Private _isSessionActive As Boolean
 
     Private _currentUserName As String
 

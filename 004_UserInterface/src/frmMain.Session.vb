@@ -9,18 +9,14 @@ Imports DevExpress.XtraEditors.Repository
 Imports DordeLix
 Imports Framework
 
-Imports DevExpress.XtraScheduler
 Imports DevExpress.XtraWizard
 Imports DevExpress
-Imports UserInterface.GedcomViewer
 Imports UserInterface.PimCommon
 
 Partial Public Class frmMain
     Inherits DevExpress.XtraEditors.XtraForm
 
     Friend WithEvents HyperLinkEditor As DevExpress.XtraEditors.Repository.RepositoryItemHyperLinkEdit
-    Friend WithEvents MainButtonItem As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents SecondButtonItem As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents ThirdButtonItem As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents SubMenuItem As DevExpress.XtraBars.BarSubItem
     Friend WithEvents ListMenuItem As DevExpress.XtraBars.BarListItem
@@ -37,11 +33,9 @@ Partial Public Class frmMain
     Friend WithEvents FourthTextEditor As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
     Friend WithEvents SixthEditItem As DevExpress.XtraBars.BarEditItem
     Friend WithEvents SecondComboBox As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
-    Friend WithEvents FifthButtonItem As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents ImageCollection As DevExpress.Utils.ImageCollection
-    Friend WithEvents SixthButtonItem As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents TreeListColumn As DevExpress.XtraTreeList.Columns.TreeListColumn
-    Friend WithEvents ListBox As DevExpress.XtraEditors.ListBoxControl = New DevExpress.XtraEditors.ListBoxControl()
+    Friend WithEvents lstServices As DevExpress.XtraEditors.ListBoxControl = New DevExpress.XtraEditors.ListBoxControl()
 
 #Region "Variables"
 
@@ -94,22 +88,22 @@ Partial Public Class frmMain
 #Region "Menu handling"
 
     ''' <summary>
-    ''' The value is kept in _isBusy. Setting it also updates the menu item's check mark and
+    ''' The value is kept in _menuOnRight. Setting it also updates the menu item's check mark and
     ''' caption.
     ''' </summary>
     Public Property MenuOnRight() As Boolean
         Get
-            Return _isBusy
+            Return _menuOnRight
         End Get
         Set(ByVal Value As Boolean)
-            _isBusy = Value
+            _menuOnRight = Value
             UpdateMenuOnRightCaption()
         End Set
     End Property
 
     Private Sub UpdateMenuOnRightCaption()
-        With ActivateNodeToolStripMenuItem
-            .Checked = _isBusy
+        With itmMove
+            .Checked = _menuOnRight
             If (.Checked = True) Then
                 ' The caption names the side the menu would move to, the opposite of the current
                 ' one.
@@ -122,9 +116,9 @@ Partial Public Class frmMain
 #End Region
 
 
-#Region "Group Header Checkbox"
-    Private Property FirstSplitPanel As DevExpress.XtraEditors.SplitGroupPanel
-    Private Property SecondSplitPanel As DevExpress.XtraEditors.SplitGroupPanel
+#Region "Split Panels"
+    Private Property MenuSplitPanel As DevExpress.XtraEditors.SplitGroupPanel
+    Private Property ContentSplitPanel As DevExpress.XtraEditors.SplitGroupPanel
 
 #End Region
 
@@ -147,9 +141,9 @@ Partial Public Class frmMain
                     BuildServicesMenu()
                     RearrangeMainPanels(Nothing, Nothing)
 
-                    tlQuickDates.Visible = True
+                    tlstNavigation.Visible = True
                     SplitContainerControl1.PanelVisibility = SplitPanelVisibility.Both
-                    SetMainMenuEnabled(True)
+                    SetLogOffEnabled(True)
 
                     SelectMenuNodeItem(InfoItemDef.My_Information)
                 ElseIf _loginState = LoginState.ReturningLogin Then
@@ -157,11 +151,11 @@ Partial Public Class frmMain
                 End If
                 If _loginState = LoginState.FirstLogin Or _loginState = LoginState.ReturningLogin Then
                     Me.Icon = My.Resources.openIcon
-                    Me.DockPanel1.Visibility = DockVisibility.AutoHide
+                    Me.DockPanel_Reminders.Visibility = DockVisibility.AutoHide
                     ' Make sure Reminders are set up properly
                     If _loginState = LoginState.FirstLogin Then
                         Dim ctlReminders As New MyReminders(TaskData(), AppointmentData())
-                        With Me.DockPanel1.ControlContainer
+                        With Me.DockPanel_Reminders.ControlContainer
                             .Controls.Add(ctlReminders)
                         End With
                         ctlReminders.Dock = DockStyle.Fill
@@ -191,16 +185,16 @@ Partial Public Class frmMain
             Return _loginState
         End Get
     End Property
-    Private _isExiting As Boolean = False
+    Private _remindersOverdue As Boolean = False
     Public Sub ShowReminderStatus(ByVal Overdue As Boolean)
         Try
             ' Acts only when the overdue state changes, so the sound plays once per switch to
-            ' overdue and not on every call. _isExiting starts False, so a first call with False
+            ' overdue and not on every call. _remindersOverdue starts False, so a first call with False
             ' leaves the image unchanged.
-            If _isExiting = Overdue Then Exit Sub
-            _isExiting = Overdue
+            If _remindersOverdue = Overdue Then Exit Sub
+            _remindersOverdue = Overdue
             If Overdue Then
-                DockPanel1.ImageIndex = 1
+                DockPanel_Reminders.ImageIndex = 1
                 ' A missing overdue.wav is skipped without error; the dock image still switches to
                 ' the overdue one.
                 Dim clipFile As String = My.Computer.FileSystem.CombinePath(UserUtil.AppStartPath(), "overdue.wav")
@@ -211,7 +205,7 @@ Partial Public Class frmMain
                 End If
 
             Else
-                DockPanel1.ImageIndex = 2
+                DockPanel_Reminders.ImageIndex = 2
             End If
 
 
@@ -224,22 +218,22 @@ Partial Public Class frmMain
     End Sub
 #End Region
 
-    Private Sub SetMainMenuEnabled(ByVal Enable As Boolean)
-        bnExit.Enabled = Enable
+    Private Sub SetLogOffEnabled(ByVal Enable As Boolean)
+        BarButtonItem_Logout.Enabled = Enable
 
     End Sub
-    Private Sub SetSecondaryMenuEnabled(e As Boolean)
-        SecondButtonItem.Enabled = e
+    Private Sub SetPrintEnabled(e As Boolean)
+        BarButtonItem_Print.Enabled = e
     End Sub
     Private Sub SetMainMenuBarEnabled(e As Boolean)
         ThirdButtonItem.Enabled = e
-        MainButtonItem.Enabled = e
-        BarButtonItem4.Enabled = e
+        BarButtonItem_TipsHints.Enabled = e
+        BarButtonItem_WebSite.Enabled = e
         BarStaticItem7.Enabled = e
     End Sub
 
-    Private Sub SetFifthButtonEnabled(e As Boolean)
-        FifthButtonItem.Enabled = e
+    Private Sub SetServicesEnabled(e As Boolean)
+        BarButtonItem_Services.Enabled = e
     End Sub
 #Region "Reminders"
     ''' <summary>All the user's reminders.</summary>
@@ -257,17 +251,17 @@ Partial Public Class frmMain
 
     Public Sub SetupAutoLogout()
         Try
-            timerDegrade.Enabled = False
+            ActivityTimer.Enabled = False
             ' LogOutDelay is in minutes and Interval is in milliseconds, so a delay of 15 gives
             ' 900000. The timer is disabled first, so if anything here throws, auto logout stays
             ' off.
-            timerDegrade.Interval = My.Application.GetUserData().LogOutDelay * 60000
+            ActivityTimer.Interval = My.Application.GetUserData().LogOutDelay * 60000
             If My.Application.GetUserData().LogoutActive Then
-                timerDegrade.Enabled = True
+                ActivityTimer.Enabled = True
                 ' ResetAutoLogoutTimer restarts the timer only while this flag is True.
-                _isLoading = True
+                _autoLogoutActive = True
             Else
-                _isLoading = False
+                _autoLogoutActive = False
             End If
 
         Catch ex As Exception
@@ -277,8 +271,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ResetAutoLogoutTimer()
-        If _isLoading Then
-            With timerDegrade
+        If _autoLogoutActive Then
+            With ActivityTimer
                 ' Turning the timer off and on again restarts the countdown from the full
                 ' interval. Before SetupAutoLogout has run, the flag is False and nothing happens.
                 .Enabled = False
