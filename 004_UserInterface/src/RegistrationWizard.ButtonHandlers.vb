@@ -94,22 +94,22 @@ Partial Public Class RegistrationWizard
 
                         If sOpenFile.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
 
-                            Dim e1 As String
-                            e1 = .FileName
+                            Dim fileName As String
+                            fileName = .FileName
 
                             ' An empty file name stores nothing and leaves the current picture
                             ' and Tag as they are.
-                            If e1.Length > 0 Then
+                            If fileName.Length > 0 Then
 
                                 ' The list shows the picture read back from the stored
                                 ' encrypted item, not the picked file, and Tag keeps that item
                                 ' next to it.
-                                Using picked As Image = Image.FromFile(e1)
-                                    Dim Val2 As SecureData.SecureItem.EncryptedItem = UserInterface.UserStorage.Storage.SaveFileSystemEncryptedImage(picked, "")
+                                Using picked As Image = Image.FromFile(fileName)
+                                    Dim storedImage As SecureData.SecureItem.EncryptedItem = UserInterface.UserStorage.Storage.SaveFileSystemEncryptedImage(picked, "")
 
-                                    imgLogonPicture.Image = CType(Val2.GetImage, Image)
+                                    imgLogonPicture.Image = CType(storedImage.GetImage, Image)
 
-                                    imgLogonPicture.Tag = Val2
+                                    imgLogonPicture.Tag = storedImage
                                 End Using
 
                             End If
@@ -134,7 +134,7 @@ Partial Public Class RegistrationWizard
 
 
     End Sub
-    Private Sub SetStartupShortcut(ByVal Action As Boolean)
+    Private Sub SetStartupShortcut(ByVal create As Boolean)
 
         Try
 
@@ -143,7 +143,7 @@ Partial Public Class RegistrationWizard
             ' Using disposes the script host after either call.
             Using s As New IPLWIhost.ScriptHost
 
-                If Action = True Then
+                If create = True Then
 
                     ' Creating and deleting use the same shortcut name, so the delete finds
                     ' the shortcut made here. True creates it and False removes it.
@@ -204,13 +204,13 @@ Partial Public Class RegistrationWizard
 
                     _isValidated = False
                     OriginalStorePath = My.Application.GetUserData().LiveDataPath
-                    _backupPath = UserStorage.UserUtil.DefaultUserStoreFolder()
+                    _newStorePath = UserStorage.UserUtil.DefaultUserStoreFolder()
 
-                    beLiveDataFilePath.Text = _backupPath
+                    beLiveDataFilePath.Text = _newStorePath
 
                     ' Apply only copies when the default folder differs from the live data
                     ' path.
-                    If _backupPath <> OriginalStorePath Then
+                    If _newStorePath <> OriginalStorePath Then
 
                         _isValidated = True
 
@@ -231,19 +231,19 @@ Partial Public Class RegistrationWizard
                     If shw.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
 
                         _isValidated = False
-                        _backupPath = shw.SelectedPath
+                        _newStorePath = shw.SelectedPath
 
                         ' The chosen folder gets a "UserStore" subfolder, so picking D:\Data
                         ' gives D:\Data\UserStore.
-                        _backupPath = My.Computer.FileSystem.CombinePath(_backupPath, "UserStore")
+                        _newStorePath = My.Computer.FileSystem.CombinePath(_newStorePath, "UserStore")
 
                         ' As in the "def" branch, the old path is the live data path.
                         OriginalStorePath = My.Application.GetUserData().LiveDataPath
-                        beLiveDataFilePath.Text = _backupPath
+                        beLiveDataFilePath.Text = _newStorePath
 
                         ' Picking the live data folder leaves _isValidated False, so Apply
                         ' copies nothing.
-                        If _backupPath <> OriginalStorePath Then
+                        If _newStorePath <> OriginalStorePath Then
 
                             _isValidated = True
 
@@ -282,7 +282,7 @@ Partial Public Class RegistrationWizard
 
                 'Starts copying
 
-                CopyFolder(OriginalStorePath, _backupPath, FileIO.UIOption.OnlyErrorDialogs)
+                CopyFolder(OriginalStorePath, _newStorePath, FileIO.UIOption.OnlyErrorDialogs)
 
                 ' The flag is cleared only after the copy succeeds, so after a failure a
                 ' second Apply tries the same copy again.
@@ -307,7 +307,7 @@ Partial Public Class RegistrationWizard
     ''' rethrown with "Error while moving data" in front, and the wait cursor is reset in
     ''' Finally either way.
     ''' </summary>
-    Private Sub CopyFolder(ByVal source As String, ByVal target As String, ByVal Option1 As FileIO.UIOption)
+    Private Sub CopyFolder(ByVal source As String, ByVal target As String, ByVal showUI As FileIO.UIOption)
 
         Try
 
@@ -328,7 +328,7 @@ Partial Public Class RegistrationWizard
 
                 ' ThrowException makes a user cancel in the copy dialog raise an exception
                 ' like any other failure.
-                vFS.CopyDirectory(source, target, Option1, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+                vFS.CopyDirectory(source, target, showUI, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
 
             Else
                 Throw New Exception(source & " doesn't exist.  Data Move terminated.")
@@ -367,7 +367,7 @@ Partial Public Class RegistrationWizard
 
             Else
 
-                Dim DefaultPath As String
+                Dim backupPath As String
 
                 Dim shw As FolderBrowserDialog = dlgFolderLocation
                 shw.Description = "UserStore Management - Set Backup Path"
@@ -376,12 +376,12 @@ Partial Public Class RegistrationWizard
 
                 If shw.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
 
-                    DefaultPath = shw.SelectedPath
+                    backupPath = shw.SelectedPath
 
                     ' The chosen folder gets a "UserStore Backup" subfolder.
-                    DefaultPath = My.Computer.FileSystem.CombinePath(DefaultPath, "UserStore Backup")
+                    backupPath = My.Computer.FileSystem.CombinePath(backupPath, "UserStore Backup")
 
-                    beBackupDataFilePath.Text = DefaultPath
+                    beBackupDataFilePath.Text = backupPath
 
                 End If
 
@@ -469,34 +469,34 @@ Partial Public Class RegistrationWizard
 
             If cboPenDrive.SelectedIndex <> -1 Then
 
-                Dim SelectedItem As String = CType(cboPenDrive.EditValue, String)
+                Dim selectedDrive As String = CType(cboPenDrive.EditValue, String)
 
                 ' Find the Current Drive we are running on
 
-                Dim DriveOne As String = My.Computer.FileSystem.GetDriveInfo(UserStorage.UserUtil.AppStartPath()).Name
+                Dim currentDrive As String = My.Computer.FileSystem.GetDriveInfo(UserStorage.UserUtil.AppStartPath()).Name
 
 
                 ' Both values are drive root names such as "E:\", so the drive the program
                 ' runs from is refused.
-                If DriveOne <> SelectedItem Then
+                If currentDrive <> selectedDrive Then
 
                     ' The program folder is copied to <drive>\FDV User Store, then the live
                     ' data goes into its "Live Data" subfolder, for example E:\FDV User
                     ' Store\Live Data.
-                    Dim DriveTwo As String = My.Computer.FileSystem.CombinePath(SelectedItem, "FDV User Store")
+                    Dim driveStoreFolder As String = My.Computer.FileSystem.CombinePath(selectedDrive, "FDV User Store")
 
 
-                    CopyFolder(UserStorage.UserUtil.AppStartPath(), DriveTwo, FileIO.UIOption.OnlyErrorDialogs)
+                    CopyFolder(UserStorage.UserUtil.AppStartPath(), driveStoreFolder, FileIO.UIOption.OnlyErrorDialogs)
 
-                    Dim SourceData As String = My.Computer.FileSystem.CombinePath(DriveTwo, "Live Data")
+                    Dim driveLiveDataFolder As String = My.Computer.FileSystem.CombinePath(driveStoreFolder, "Live Data")
 
-                    CopyFolder(My.Application.GetUserData().LiveDataPath, SourceData, FileIO.UIOption.OnlyErrorDialogs)
+                    CopyFolder(My.Application.GetUserData().LiveDataPath, driveLiveDataFolder, FileIO.UIOption.OnlyErrorDialogs)
 
                     Dim vFs As Microsoft.VisualBasic.MyServices.FileSystemProxy = My.Computer.FileSystem
 
                     Dim SourceFile As String = vFs.CombinePath(UserStorage.UserUtil.AppStartPath(), IO.Path.GetFileName(Application.ExecutablePath))
 
-                    Dim DestinationFile As String = vFs.CombinePath(SelectedItem, "RestoreData.exe")
+                    Dim DestinationFile As String = vFs.CombinePath(selectedDrive, "RestoreData.exe")
 
                     ' An existing RestoreData.exe at the drive root is kept. The copy is made
                     ' only when that file is missing.

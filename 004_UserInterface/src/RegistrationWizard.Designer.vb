@@ -119,6 +119,6 @@ Partial Public Class RegistrationWizard
     Private _sideBarRestrictedHandler As SideBarRestrictedHandler
     Private _xmlData As DataDictionary.XMLData
     Private _dataFilePath As String
-    Private _backupPath As String
+    Private _newStorePath As String
 
 End Class

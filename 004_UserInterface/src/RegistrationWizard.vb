@@ -6,7 +6,7 @@ Partial Public Class RegistrationWizard
   Implements PimView.IView
 
 
-  Private _isLoading As Boolean = False
+  Private _userRegistered As Boolean = False
 
   Private _isValidated As Boolean = False
 
@@ -40,7 +40,7 @@ Partial Public Class RegistrationWizard
   ''' If the chosen skin differs from the stored one, the stored skin is reapplied. Then the menu
   ''' panel is shown and My Information is selected.
   ''' </summary>
-  Private Sub OnSkinPageValidating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles wzRegistration.CancelClick
+  Private Sub OnWizardCancelClick(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles wzRegistration.CancelClick
     Try
       Dim oHost As My.MyApplication = My.Application
 
@@ -67,7 +67,7 @@ Partial Public Class RegistrationWizard
   ''' <param name="sender">The sender.</param>
   ''' <param name="e">The <see cref="System.ComponentModel.CancelEventArgs"/> instance containing the event data.</param>
   ''' <remarks></remarks>
-  Private Sub OnRegistrationPageValidating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles wzRegistration.FinishClick
+  Private Sub OnWizardFinishClick(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles wzRegistration.FinishClick
 
     Dim lsUserName As String
 
@@ -75,9 +75,9 @@ Partial Public Class RegistrationWizard
     Try
 
       errPassword.ClearErrors()
-      ' Registration runs only while _isLoading is False and at least one of name, surname or
+      ' Registration runs only while _userRegistered is False and at least one of name, surname or
       ' alternate PC username has text. Leaving all three blank skips this block entirely.
-      If Not _isLoading And (txtFirstName.Text.Trim <> String.Empty Or txtSurname.Text.Trim <> String.Empty Or txtAlternatePC.Text.Trim <> String.Empty) Then
+      If Not _userRegistered And (txtFirstName.Text.Trim <> String.Empty Or txtSurname.Text.Trim <> String.Empty Or txtAlternatePC.Text.Trim <> String.Empty) Then
         If txtFirstName.Text.Trim = String.Empty Then
           errPassword.SetError(txtFirstName, "Name must be entered.")
         End If
@@ -102,9 +102,9 @@ Partial Public Class RegistrationWizard
             MyFamilyData.Instance.SetDefaultName(lsUserName)
 
             My.Application.GetMainForm().SelectedName = lsUserName
-            ' Setting _isLoading here stops this registration block from running again on a later
+            ' Setting _userRegistered here stops this registration block from running again on a later
             ' validation of the page.
-            _isLoading = True
+            _userRegistered = True
             Framework.ELNEDORServices.MessageBox("User Added Successfully.  Please check EMAIL for MAIN USERNAME & PASSWORD.", "User Added Successfully", MessageBoxButtons.OK, MessageBoxIcon.Information)
           Else
             ' The outer Catch logs and shows this and cancels the finish, so the password and save
@@ -154,15 +154,15 @@ Partial Public Class RegistrationWizard
   End Sub
 
   Private Sub OnWizardCommandButtonClick(sender As System.Object, e As DevExpress.XtraWizard.WizardCommandButtonClickEventArgs)
-    Dim WizardName As String = CType(sender, DevExpress.XtraWizard.WizardControl).SelectedPage.Name
+    Dim pageName As String = CType(sender, DevExpress.XtraWizard.WizardControl).SelectedPage.Name
 
     ''have we finished
-    If WizardName = "Finish" Then
+    If pageName = "Finish" Then
     End If
 
   End Sub
 
-  Private Function RegisterUser(ByVal lsName As String, ByVal lsSurname As String, ByVal sADPC As String, ByVal lsMainUser As Boolean) As Boolean
+  Private Function RegisterUser(ByVal firstName As String, ByVal surname As String, ByVal alternatePCUserName As String, ByVal isMainUser As Boolean) As Boolean
     Return True
   End Function
 
@@ -171,8 +171,8 @@ Partial Public Class RegistrationWizard
 
       ' Skins are appended on every load. The list is filled before EditValue is set from the
       ' stored SkinName.
-      For Each scTemp As DevExpress.Skins.SkinContainer In DevExpress.Skins.SkinManager.Default.Skins
-        cboSkin.Properties.Items.Add(scTemp.SkinName)
+      For Each skin As DevExpress.Skins.SkinContainer In DevExpress.Skins.SkinManager.Default.Skins
+        cboSkin.Properties.Items.Add(skin.SkinName)
       Next
 
       With My.Application.GetUserData()
