@@ -15,11 +15,11 @@ Partial Public Class NewUserWizard
     ''' Height of a collapsed page group. The designer sizes every group but the introduction to
     ''' this height, and the group click handlers test for it to tell whether a group is collapsed.
     ''' </summary>
-    Const threshold_groupbox As Integer = 27
+    Const CollapsedGroupHeight As Integer = 27
     ''' <summary>
     ''' Height of the one expanded page group, matching the introduction group's designed height.
     ''' </summary>
-    Const threshold_groupbox_other As Integer = 268
+    Const ExpandedGroupHeight As Integer = 268
     Public Sub New()
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
@@ -46,12 +46,12 @@ Partial Public Class NewUserWizard
     ''' </summary>
     Private Sub LoadCountryList()
         Try
-            Dim p_XmlDocument As System.Xml.XmlDocument
-            Dim p_ApplicationDoc As System.Xml.XmlDocument
-            p_ApplicationDoc = UserStorage.Storage.GetXMLDocument(UserStorage.Storage.StorageName.PIMData)
-            p_XmlDocument = Framework.ELNEDORServices.XMLEncryptDecrypt(p_ApplicationDoc, Framework.ELNEDORServices.CryptoAction.Decrypt)
+            Dim decryptedDoc As System.Xml.XmlDocument
+            Dim encryptedDoc As System.Xml.XmlDocument
+            encryptedDoc = UserStorage.Storage.GetXMLDocument(UserStorage.Storage.StorageName.PIMData)
+            decryptedDoc = Framework.ELNEDORServices.XMLEncryptDecrypt(encryptedDoc, Framework.ELNEDORServices.CryptoAction.Decrypt)
 
-            Dim xtr As New System.Xml.XmlTextReader(p_XmlDocument.OuterXml, System.Xml.XmlNodeType.Document, Nothing)
+            Dim xtr As New System.Xml.XmlTextReader(decryptedDoc.OuterXml, System.Xml.XmlNodeType.Document, Nothing)
             ' With DTD processing prohibited, stored data that contains a DOCTYPE throws here, and
             ' the country list stays empty.
             xtr.DtdProcessing = System.Xml.DtdProcessing.Prohibit
@@ -83,7 +83,7 @@ Partial Public Class NewUserWizard
     ''' </summary>
     Private Sub SaveNewAccount()
         Dim documentPimData As System.Xml.XmlDocument = New System.Xml.XmlDocument
-        Dim stringAccountID As String
+        Dim accountID As String
 
         '===== Add Account Holder ===========================
         Dim iteminfoAttributeUserName As DataRow() = xmlData.ItemAttributeDefinition.Select("SourceColumnName = " & Chr(39) & My.Resources.User_Name & Chr(39))
@@ -132,21 +132,21 @@ Partial Public Class NewUserWizard
         End If
         '===========================================================================================
 
-        stringAccountID = txtFirstName.Text & "|" & txtLastName.Text
+        accountID = txtFirstName.Text & "|" & txtLastName.Text
         MyFamilyData.Instance.SetData(xmlData)
-        MyFamilyData.Instance.SetDefaultName(stringAccountID)
+        MyFamilyData.Instance.SetDefaultName(accountID)
 
         'Save the new data to Storage
         xmlData.InformationItem.AcceptChanges()
         xmlData.ItemAttribute.AcceptChanges()
 
         documentPimData.LoadXml(xmlData.GetXml)
-        Dim myXml As System.Xml.XmlDocument
+        Dim encryptedDoc As System.Xml.XmlDocument
         ' Only the encrypted copy is written to storage. If the write fails it is logged, and the
         ' settings below are still saved.
-        myXml = Framework.ELNEDORServices.XMLEncryptDecrypt(documentPimData, Framework.ELNEDORServices.CryptoAction.Encrypt)
+        encryptedDoc = Framework.ELNEDORServices.XMLEncryptDecrypt(documentPimData, Framework.ELNEDORServices.CryptoAction.Encrypt)
         Try
-            UserStorage.Storage.SaveXMLDocument(UserStorage.Storage.StorageName.PIMData, myXml)
+            UserStorage.Storage.SaveXMLDocument(UserStorage.Storage.StorageName.PIMData, encryptedDoc)
         Catch ex As Exception
             Framework.ELNEDORServices.WriteEvent(My.Resources.FileWriteError & ex.Message, EventLogEntryType.Error)
             Framework.ELNEDORServices.MessageBox(My.Resources.FileWriteError & ex.Message, My.Application.GetMainForm().Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -156,7 +156,7 @@ Partial Public Class NewUserWizard
             ' The password is stored exactly as typed. Validation rejects whitespace-only input
             ' but does not trim it.
             .Password = txtPassword.EditValue.ToString
-            .UserName = stringAccountID
+            .UserName = accountID
             ' Without a chosen picture, ImageFile keeps whatever value the row already had.
             If loginImage IsNot Nothing Then
                 .ImageFile = loginImage.File
@@ -227,7 +227,7 @@ Partial Public Class NewUserWizard
                 End If
 
                 Framework.ELNEDORServices.MessageBox(My.Resources.RegSuc_Account, My.Resources.Licensing_RegSuc, MessageBoxButtons.OK, MessageBoxIcon.Information)
-                ' butFinished is enabled only after a successful registration.
+                ' butAccountFinish is enabled again after a successful registration.
                 Me.butAccountFinish.Enabled = True
 
             Catch ex As Exception
@@ -255,9 +255,9 @@ Partial Public Class NewUserWizard
             If String.IsNullOrEmpty(txtEmailAddress.Text) Then
                 Dim frmPopupEmailConfirm As New frmPopupEmailConfirm
                 frmPopupEmailConfirm.ShowDialog()
-                Dim SaveOptions As DialogResult = frmPopupEmailConfirm.HasAccepted
+                Dim emailAnswer As DialogResult = frmPopupEmailConfirm.HasAccepted
                 ' Accepting the popup lets the step pass with no e-mail address at all.
-                If SaveOptions = DialogResult.OK Then
+                If emailAnswer = DialogResult.OK Then
                     Return True
                 Else
                     txtEmailAddress.Focus()
@@ -277,18 +277,18 @@ Partial Public Class NewUserWizard
             If txtPassword.EditValue Is Nothing OrElse txtPassword.EditValue.ToString.Trim = String.Empty Then
                 wizardError.SetError(txtPassword, My.Resources.password_usermessage)
             End If
-            Dim l_Password1 As String = String.Empty
-            Dim l_Password2 As String = String.Empty
+            Dim enteredPassword As String = String.Empty
+            Dim repeatedPassword As String = String.Empty
 
             If txtPassword.EditValue IsNot Nothing Then
-                l_Password1 = txtPassword.EditValue.ToString
+                enteredPassword = txtPassword.EditValue.ToString
             End If
             If txtPasswordTwo.EditValue IsNot Nothing Then
-                l_Password2 = txtPasswordTwo.EditValue.ToString
+                repeatedPassword = txtPasswordTwo.EditValue.ToString
             End If
             ' A null value counts as empty here, so two blank fields match. The empty-password
             ' error above still blocks them.
-            If l_Password1 <> l_Password2 Then
+            If enteredPassword <> repeatedPassword Then
                 wizardError.SetError(txtPassword, My.Resources.password_confirm_usermessage)
                 wizardError.SetError(txtPasswordTwo, My.Resources.password_confirm_usermessage)
                 ' On a mismatch the user gets a message box on top of the error icons.
@@ -334,17 +334,17 @@ Partial Public Class NewUserWizard
     End Sub
     Private Sub grpAboutYou_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles grpAboutYou.Click
         ' Only a collapsed group expands when clicked, so clicking the open page has no effect.
-        If grpAboutYou.Height = threshold_groupbox Then
+        If grpAboutYou.Height = CollapsedGroupHeight Then
             ShowGroup(grpAboutYou)
         End If
     End Sub
     Private Sub grpIntroduction_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles grpIntroduction.Click
-        If grpIntroduction.Height = threshold_groupbox Then
+        If grpIntroduction.Height = CollapsedGroupHeight Then
             ShowGroup(grpIntroduction)
         End If
     End Sub
     Private Sub grpAboutAccount_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles grpAboutAccount.Click
-        If grpAboutAccount.Height = threshold_groupbox Then
+        If grpAboutAccount.Height = CollapsedGroupHeight Then
             ShowGroup(grpAboutAccount)
         End If
 
@@ -358,19 +358,19 @@ Partial Public Class NewUserWizard
         Try
             Dim url As String = ""
             ' A missing Tag throws on ToLower. The error is only logged and no page opens.
-            Dim Selected As String = CType(e.Item.Tag, String).ToLower
+            Dim linkTag As String = CType(e.Item.Tag, String).ToLower
 
-            If Selected = "intro_firsttimeuser" Then
+            If linkTag = "intro_firsttimeuser" Then
                 url = My.Settings.WebURL_FirstTimeUser
-            ElseIf Selected = "intro_support" Then
+            ElseIf linkTag = "intro_support" Then
                 url = My.Settings.WebURL_Support
-            ElseIf Selected = "intro_myinfosafewebsite" Then
+            ElseIf linkTag = "intro_myinfosafewebsite" Then
                 url = My.Settings.WebUrl_myINFOSAFE
-            ElseIf Selected = "intro_purchase" Then
+            ElseIf linkTag = "intro_purchase" Then
                 url = My.Settings.WebURL_Purchase
-            ElseIf Selected = "store_visit" Then
+            ElseIf linkTag = "store_visit" Then
                 url = My.Settings.WebURL_MemberArea
-            ElseIf Selected = "register_online_reg" Then
+            ElseIf linkTag = "register_online_reg" Then
                 url = My.Settings.WebURL_Register
             End If
             browserLink.EditValue = url
@@ -433,11 +433,11 @@ Partial Public Class NewUserWizard
     ''' </summary>
     Private Sub ShowGroup(ByVal group As DevExpress.XtraEditors.GroupControl)
         If Not group Is Nothing Then
-            grpAboutAccount.Height = threshold_groupbox
-            grpAboutYou.Height = threshold_groupbox
-            grpIntroduction.Height = threshold_groupbox
-            grpPersonalize.Height = threshold_groupbox
-            group.Height = threshold_groupbox_other
+            grpAboutAccount.Height = CollapsedGroupHeight
+            grpAboutYou.Height = CollapsedGroupHeight
+            grpIntroduction.Height = CollapsedGroupHeight
+            grpPersonalize.Height = CollapsedGroupHeight
+            group.Height = ExpandedGroupHeight
         End If
     End Sub
     ''' <summary>
