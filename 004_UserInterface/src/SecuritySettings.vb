@@ -13,7 +13,7 @@ Public Class SecuritySettings
 #Region "Members / Properties"
     Private _settingsRow As DataDictionary.SecurityData.SecuritySettingsRow
     Private _sidebarRestricted As SideBarRestrictedHandler
-    Private _dsxml As DataDictionary.XMLData
+    Private _xmlData As DataDictionary.XMLData
 #End Region
 #Region "Contructors"
     Sub New()
@@ -26,7 +26,7 @@ Public Class SecuritySettings
 
     Sub New(ByVal dsxml As DataDictionary.XMLData)
         Me.New()
-        _dsxml = dsxml
+        _xmlData = dsxml
     End Sub
 #End Region
 #Region "Methods"
@@ -75,8 +75,8 @@ Public Class SecuritySettings
                 txtUsername.Text = _settingsRow.UserName
                 pnlSettings.Dock = DockStyle.Fill
                 pnlSettings.Visible = True
-                If _dsxml IsNot Nothing Then
-                    LoadBar()
+                If _xmlData IsNot Nothing Then
+                    LoadRestrictedItems()
                 End If
                 pnlValidate.Visible = False
                 txtPassword.Focus()
@@ -166,11 +166,11 @@ Public Class SecuritySettings
 
     End Sub
 
-    Private Sub LoadBar()
-        _sidebarRestricted = New SideBarRestrictedHandler(_dsxml.SideBarRestricted)
-        Dim _tmpItem As SideBarItem
-        For Each _tmpItem In _sidebarRestricted
-            clbRestrictedAccess.Items.Add(_tmpItem, _tmpItem.Restricted)
+    Private Sub LoadRestrictedItems()
+        _sidebarRestricted = New SideBarRestrictedHandler(_xmlData.SideBarRestricted)
+        Dim item As SideBarItem
+        For Each item In _sidebarRestricted
+            clbRestrictedAccess.Items.Add(item, item.Restricted)
         Next
     End Sub
 End Class

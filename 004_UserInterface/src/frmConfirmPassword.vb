@@ -48,7 +48,7 @@ Public Class frmConfirmPassword
     ''' Runs on every close, including Cancel, Escape and the title bar, and overrides the result:
     ''' OK whenever the box holds the matching password, Cancel otherwise.
     ''' </summary>
-    Private Sub frmLogin_FormClosing(ByVal sender As Object, _
+    Private Sub frmConfirmPassword_FormClosing(ByVal sender As Object, _
                                     ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         If Me.oldPasswordMatches Then
             Me.DialogResult = Windows.Forms.DialogResult.OK

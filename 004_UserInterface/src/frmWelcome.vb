@@ -11,11 +11,11 @@ Public Class frmWelcome
         InitializeComponent()
     End Sub
     Private Sub butWatchVideo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butWatchVideo.Click
-        Dim Player As New DevExpress.XtraEditors.HyperLinkEdit
+        Dim videoLink As New DevExpress.XtraEditors.HyperLinkEdit
 
-        Player.EditValue = My.Settings.VideoURL_Intro
+        videoLink.EditValue = My.Settings.VideoURL_Intro
 
-        Player.ShowBrowser()
+        videoLink.ShowBrowser()
 
         ' Watching the video also runs the Continue path, so it closes the window and resets the
         ' password too.
