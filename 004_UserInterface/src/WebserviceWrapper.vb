@@ -113,74 +113,74 @@ Public Class WebserviceWrapper
     End Function
 
     Public Function UpdateData(ByVal Columns As List(Of String), ByVal Values As List(Of String), ByVal ID As Integer) As Integer
-        Dim _rows As Integer = 0
+        Dim rowsAffected As Integer = 0
         Me.cert = New IntegratedCertificatePolicy()
         Try
-            _rows = Me.mosts.Update(Me.DATABASE_ID, Me.TABLE_ID, Columns.ToArray(), Values.ToArray(), ID)
+            rowsAffected = Me.mosts.Update(Me.DATABASE_ID, Me.TABLE_ID, Columns.ToArray(), Values.ToArray(), ID)
         Catch ex As Exception
             ' Failures here are wrapped rather than logged, so callers find the service error in
             ' InnerException.
             Throw New Exception("Update Data Caught & Threw", ex)
         End Try
-        Return _rows
+        Return rowsAffected
     End Function
 
     Public Function InsertData(ByVal columns As List(Of String), ByVal Values As List(Of String)) As Integer
-        Dim _rows As Integer = 0
+        Dim rowsAffected As Integer = 0
         Me.cert = New IntegratedCertificatePolicy()
         Try
 
-            _rows = Me.mosts.Insert(Me.DATABASE_ID, Me.TABLE_ID, columns.ToArray(), Values.ToArray())
+            rowsAffected = Me.mosts.Insert(Me.DATABASE_ID, Me.TABLE_ID, columns.ToArray(), Values.ToArray())
         Catch ex As Exception
             ELNEDORServices.WriteEvent(ex, "")
             Throw
         End Try
-        Return _rows
+        Return rowsAffected
     End Function
 
     Public Function GetData(ByVal Criteria As String) As DataSet
-        Dim _schema As New List(Of String)
-        Dim _retval As DataSet = Nothing
+        Dim columns As New List(Of String)
+        Dim result As DataSet = Nothing
         Try
-            _schema = Me.getColumns()
-            _retval = Me.GetData(_schema, Criteria)
+            columns = Me.getColumns()
+            result = Me.GetData(columns, Criteria)
         Catch ex As Exception
             Throw
         End Try
-        Return _retval
+        Return result
     End Function
 
     Public Function UpdateData(ByVal ID As Integer, ByVal Data As DataRow) As Integer
-        Dim _schema As New List(Of String)
-        Dim _rows As Integer = 0
+        Dim columns As New List(Of String)
+        Dim rowsAffected As Integer = 0
         Try
-            _schema = getColumns()
-            _rows = UpdateData(_schema, mapValuesToColumns(Data), ID)
+            columns = getColumns()
+            rowsAffected = UpdateData(columns, mapValuesToColumns(Data), ID)
         Catch ex As Exception
             Throw
         End Try
-        Return _rows
+        Return rowsAffected
     End Function
 
     Public Function InsertData(ByVal Data As DataRow) As Integer
 
-        Dim _rows As Integer = 0
-        Dim _schema As New List(Of String)
-        Dim _values As New List(Of String)
+        Dim rowsAffected As Integer = 0
+        Dim columns As New List(Of String)
+        Dim values As New List(Of String)
         Try
-            _schema = getColumns()
+            columns = getColumns()
 
-            _values = mapValuesToColumns(Data)
+            values = mapValuesToColumns(Data)
             ' Both lists drop index 0 together, so the first column and its value are left out of
             ' the insert while the remaining names and values stay paired by position.
-            _schema.RemoveAt(0)
-            _values.RemoveAt(0)
+            columns.RemoveAt(0)
+            values.RemoveAt(0)
 
-            _rows = InsertData(_schema, _values)
+            rowsAffected = InsertData(columns, values)
         Catch ex As Exception
             Throw
         End Try
-        Return _rows
+        Return rowsAffected
     End Function
 
     Public Function Test() As DataSet
@@ -188,17 +188,17 @@ Public Class WebserviceWrapper
     End Function
 
     Public Function TestAll() As DataSet
-        Dim _retval As DataSet
-        Dim _schema As DataSet
-        _schema = GetSchema()
-        Dim _cols As New List(Of String)
+        Dim result As DataSet
+        Dim schemaSet As DataSet
+        schemaSet = GetSchema()
+        Dim columnNames As New List(Of String)
         Dim col As DataRow
         ' Column names come from the service's schema rows rather than the Schema property, so
         ' this works even when Schema was never set.
-        For Each col In _schema.Tables(0).Rows
-            _cols.Add(col("ColumnName").ToString())
+        For Each col In schemaSet.Tables(0).Rows
+            columnNames.Add(col("ColumnName").ToString())
         Next
-        _retval = Me.GetData(_cols, "")
-        Return _retval
+        result = Me.GetData(columnNames, "")
+        Return result
     End Function
 End Class
