@@ -108,7 +108,7 @@ Partial Public Class NewUserWizard
         '--- Add Iteminfo
         Dim iteminfoAccountHolder As DataDictionary.XMLData.InformationItemRow
         iteminfoAccountHolder = xmlData.InformationItem.NewInformationItemRow
-        iteminfoAccountHolder.FamilyMemberID = 1 'Set Fixed Value here
+        iteminfoAccountHolder.FamilyMemberID = MyFamilyData.DefaultMemberID
         iteminfoAccountHolder.InformationItemDefinitionID = CInt(iteminfoDefinitionAccountHolder(0)(My.Resources.InformationItemID))
         xmlData.InformationItem.AddInformationItemRow(iteminfoAccountHolder)
 
@@ -190,7 +190,6 @@ Partial Public Class NewUserWizard
         ' The designer creates this box checked and hidden, so registration runs unless something
         ' clears it.
         If chkRegisterProduct.Checked Then
-            Dim retVal As DataSet = Nothing
             Try
                 Dim newClient As DataDictionary.dsWebserviceData.ClientsRow = webserviceData.Clients.NewClientsRow
                 ' The username is the address as typed, untrimmed. Email is left empty when the
@@ -453,8 +452,7 @@ Partial Public Class NewUserWizard
             If picLoginPicture.Image IsNot Nothing Then ' New Image has been introduced
                 ' The previous file name is passed along with the new image each time the picture
                 ' changes.
-                Dim anImage As SecureData.SecureItem.EncryptedItem = UserStorage.Storage.SaveFileSystemEncryptedImage(picLoginPicture.Image, previousFile)
-                loginImage = anImage
+                loginImage = UserStorage.Storage.SaveFileSystemEncryptedImage(picLoginPicture.Image, previousFile)
             Else ' Image should be deleted
                 ' Clearing the picture deletes the encrypted file. SaveNewAccount then leaves
                 ' ImageFile untouched.

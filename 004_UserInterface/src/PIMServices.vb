@@ -80,7 +80,7 @@ Public Class PIMServices
                 Else
                     regKey = UserInterface.PimCommon.SecurityInfo.Instance.SettingsRow.RegistrationKey.ToString
                 End If
-                e.EditValue = CStr(e.EditValue.ToString) & "&RegistrationKey=" & regKey
+                e.EditValue = e.EditValue.ToString & "&RegistrationKey=" & regKey
             Catch ex As Exception
                 ELNEDORServices.WriteEvent(ex, "")
             End Try

@@ -107,7 +107,7 @@ Partial Public Class RegistrationWizard
                                 Using picked As Image = Image.FromFile(fileName)
                                     Dim storedImage As SecureData.SecureItem.EncryptedItem = UserInterface.UserStorage.Storage.SaveFileSystemEncryptedImage(picked, "")
 
-                                    imgLogonPicture.Image = CType(storedImage.GetImage, Image)
+                                    imgLogonPicture.Image = storedImage.GetImage
 
                                     imgLogonPicture.Tag = storedImage
                                 End Using
