@@ -1,42 +1,7 @@
 #Region "Imports"
 
-Imports DevExpress
-Imports DevExpress.XtraRichEdit
 Imports DevExpress.XtraEditors
-Imports DevExpress.XtraEditors.Controls
-Imports DevExpress.XtraLayout
-Imports DevExpress.XtraTreeList
-Imports DevExpress.XtraTreeList.Nodes
-Imports DevExpress.XtraBars
-Imports DevExpress.XtraGrid
-Imports DevExpress.XtraGrid.Columns
-Imports DevExpress.XtraGrid.Views.Base
-Imports DevExpress.XtraGrid.Views.Grid
-Imports DevExpress.XtraGrid.Views.Card
-Imports DevExpress.XtraGrid.Views.BandedGrid
-Imports DevExpress.Utils
-Imports DevExpress.Utils.Drawing
-
-Imports DevExpress.XtraScheduler
-Imports DevExpress.XtraScheduler.Drawing
-Imports DevExpress.XtraScheduler.Services
-Imports DevExpress.XtraScheduler.Services.Implementation
-Imports DevExpress.XtraScheduler.Native
-
-Imports SecureData
 Imports Framework
-Imports DataDictionary
-Imports DataAccess
-Imports System
-Imports System.Drawing
-Imports System.Drawing.Drawing2D
-Imports System.IO
-Imports System.ServiceModel
-Imports System.Windows.Forms
-Imports System.Xml.Serialization
-
-Imports System.ComponentModel
-
 
 #End Region
 

@@ -4,7 +4,6 @@ Imports DevExpress.XtraEditors
 Imports UserInterface.PimCommon
 Imports UserInterface.PimView
 Imports Framework
-Imports ClientApp
 
 Public Class SecuritySettings
     Inherits DevExpress.XtraEditors.XtraUserControl

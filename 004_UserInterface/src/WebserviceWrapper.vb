@@ -1,6 +1,3 @@
-Imports DataDictionary
-Imports System.Web.Services.Protocols
-Imports Microsoft.VisualBasic
 Imports Framework
 
 Public Class WebserviceWrapper
