@@ -33,16 +33,16 @@ Partial Public Class RegistrationWizard
 
             Else
 
-                Dim Val As String = CType(e.Button.Tag, String)
+                Dim buttonTag As String = CType(e.Button.Tag, String)
 
-                If Val = "None" Then
+                If buttonTag = "None" Then
 
                     ' Both the picture and Tag are cleared, so a blank picture never keeps an
                     ' encrypted item from an earlier choice.
                     imgLogonPicture.EditValue = Nothing
                     imgLogonPicture.Tag = Nothing
 
-                ElseIf Val = "File" Then
+                ElseIf buttonTag = "File" Then
 
                     Dim sOpenFile As OpenFileDialog
 
@@ -529,11 +529,11 @@ Partial Public Class RegistrationWizard
         ' Each sidebar item is added with its check mark set from its Restricted value.
         _sideBarRestrictedHandler = New SideBarRestrictedHandler(_xmlData.SideBarRestricted)
 
-        Dim Val As SideBarItem
+        Dim item As SideBarItem
 
-        For Each Val In _sideBarRestrictedHandler
+        For Each item In _sideBarRestrictedHandler
 
-            clbRestrictedAccess.Items.Add(Val, Val.Restricted)
+            clbRestrictedAccess.Items.Add(item, item.Restricted)
 
         Next
 
