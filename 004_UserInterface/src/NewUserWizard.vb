@@ -254,7 +254,7 @@ Partial Public Class NewUserWizard
             If String.IsNullOrEmpty(txtEmailAddress.Text) Then
                 Dim frmPopupEmailConfirm As New frmPopupEmailConfirm
                 frmPopupEmailConfirm.ShowDialog()
-                Dim emailAnswer As DialogResult = frmPopupEmailConfirm.HasAccepted
+                Dim emailAnswer As DialogResult = frmPopupEmailConfirm.Answer
                 ' Accepting the popup lets the step pass with no e-mail address at all.
                 If emailAnswer = DialogResult.OK Then
                     Return True
