@@ -1,6 +1,3 @@
-Imports UserInterface.PimCommon
-Imports DevExpress.XtraEditors
-
 Partial Public Class RegistrationWizard
   Inherits DevExpress.XtraEditors.XtraUserControl
   Implements PimView.IView

@@ -1,8 +1,5 @@
 Option Explicit On
 Option Strict On
-Imports DevExpress.XtraEditors
-Imports UserInterface.PimCommon
-Imports UserInterface.PimView
 Imports Framework
 
 Public Class SecuritySettings
