@@ -63,8 +63,8 @@ Public Class DiaryLink
     Protected Overrides Sub CreateMarginalHeader(ByVal gr As DevExpress.XtraPrinting.BrickGraphics)
         ' Bricks drawn after this go into the marginal header, which repeats on every page.
         gr.Modifier = BrickModifier.MarginalHeader
-        gr.Font = New Font(My.Resources.Wiki_search_for, 10, FontStyle.Bold)
-        Dim s As String = My.Resources.Date_1 + Me._Diary.DateEdit1.DateTime.ToShortDateString
+        gr.Font = New Font(My.Resources.DiaryHeaderFontName, 10, FontStyle.Bold)
+        Dim s As String = My.Resources.DateCaption + Me._Diary.DateEdit1.DateTime.ToShortDateString
         ' The zero width is fine because AutoWidth below sizes the brick to its text.
         Dim pi As PageInfoBrick = gr.DrawPageInfo(PageInfo.DateTime, s, Color.Black, New RectangleF(0, 0, 0, 20), BorderSide.None)
         pi.Alignment = BrickAlignment.Near

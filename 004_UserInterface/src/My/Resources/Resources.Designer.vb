@@ -220,18 +220,18 @@ Namespace My.Resources
         '''<summary>
         '''  Looks up a localized string.
         '''</summary>
-        Friend ReadOnly Property Wiki_search_for() As String
+        Friend ReadOnly Property DiaryHeaderFontName() As String
             Get
-                Return ResourceManager.GetString("Wiki_search_for", resourceCulture)
+                Return ResourceManager.GetString("DiaryHeaderFontName", resourceCulture)
             End Get
         End Property
 
         '''<summary>
         '''  Looks up a localized string.
         '''</summary>
-        Friend ReadOnly Property Date_1() As String
+        Friend ReadOnly Property DateCaption() As String
             Get
-                Return ResourceManager.GetString("Date_1", resourceCulture)
+                Return ResourceManager.GetString("DateCaption", resourceCulture)
             End Get
         End Property
 
