@@ -108,7 +108,7 @@ Public Class SystemSettingsTests
         Assert.Equal("Caramel", saved.SkinName)
         Assert.True(saved.LogoutActive)
         Assert.Equal(7, saved.LogOutDelay)
-        Assert.True(saved.MenuOnLHS)
+        Assert.True(saved.MenuOnRHS)
         Assert.Equal(11.25F, saved.FontSize)
         Assert.Equal(Color.Blue.ToArgb, saved.ReminderOverDueColour.ToArgb)
         Assert.True(saved.AutoStart)

@@ -177,7 +177,7 @@ Partial Public Class RegistrationWizard
         cboSkin.EditValue = .SkinName
         EnableAutoLogoffCheckEdit.EditValue = .LogoutActive
         AutoLogoutTimeSpinEdit.EditValue = .LogOutDelay
-        chkMenuPosition.EditValue = .MenuOnLHS
+        chkMenuPosition.EditValue = .MenuOnRHS
 
         ' These are point sizes. SaveSettingsFromControls reads the choice back with CSng.
         cboFontSize.Properties.Items.AddRange(New Object() {8.25, 9.0, 9.75, 11.25, 12.0, 14.25, 15.75})
@@ -254,7 +254,7 @@ Partial Public Class RegistrationWizard
         .LogoutActive = EnableAutoLogoffCheckEdit.Checked
         ' Value is Decimal and CInt rounds halves to even, so 2.5 gives 2 and 3.5 gives 4.
         .LogOutDelay = CInt(AutoLogoutTimeSpinEdit.Value)
-        .MenuOnLHS = chkMenuPosition.Checked
+        .MenuOnRHS = chkMenuPosition.Checked
         .FontSize = CSng(cboFontSize.EditValue)
         .AutoBackupOnExit = chkAutoBackup.Checked
         .BackupDataPath = beBackupDataFilePath.Text

@@ -80,7 +80,7 @@ Partial Public Class frmMain
             If Not (My.Computer.Screen.WorkingArea.Contains(Me.Location.X, Me.Location.Y)) Then
                 Me.Location = New System.Drawing.Point(0, 0)
             End If
-            MenuOnRight = My.Application.GetUserData().MenuOnLHS
+            MenuOnRight = My.Application.GetUserData().MenuOnRHS
             RearrangeMainPanels(Nothing, Nothing)
             Me.tlstNavigation.Visible = False
             SetLogOffEnabled(False)

@@ -146,7 +146,7 @@ Namespace UserStorage
             End Set
         End Property
 
-        Public Property MenuOnLHS() As Boolean
+        Public Property MenuOnRHS() As Boolean
             Get
                 Return (_menuOnRHS)
             End Get

@@ -22,7 +22,6 @@ Namespace DevExpress.XtraBars.Docking
         Visible
         Hidden
         AutoHide
-        Unknown
     End Enum
 
     Public Class EndSizingEventArgs
