@@ -113,12 +113,17 @@ Public Class MainWindowTests
             Dim videos As New TutorialVideos
             videos.butRecords.PerformClick()
             UserInterface.My.MyProject.Application.OpenDataFolder("/tmp/My data\")
+            ' The new-user wizard's Register link, clicked: its item raises ItemClick on the wizard's bar manager.
+            Program.Start(True)
+            Dim main As frmMain = Program.ShowMainWindow()
+            GetType(DevExpress.XtraBars.BarItem).GetMethod("PerformClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Program.Panel(Of NewUserWizard)(main).BarButtonItem_Register, {Nothing})
+            main.Dispose()
             Dim waited As Integer = 0
-            While (Not IO.File.Exists(opened) OrElse IO.File.ReadAllLines(opened).Length < 2) AndAlso waited < 50
+            While (Not IO.File.Exists(opened) OrElse IO.File.ReadAllLines(opened).Length < 3) AndAlso waited < 50
                 Threading.Thread.Sleep(100)
                 waited += 1
             End While
-            Assert.Equal({"/tmp/My data/", UserInterface.My.MySettings.Default.VideoURL_Records}, IO.File.ReadAllLines(opened).OrderBy(Function(line) line))
+            Assert.Equal({"/tmp/My data/", UserInterface.My.MySettings.Default.WebURL_Register, UserInterface.My.MySettings.Default.VideoURL_Records}, IO.File.ReadAllLines(opened).OrderBy(Function(line) line))
 
             Environment.SetEnvironmentVariable("PATH", IO.Path.GetTempPath())
             Dim logged As Long = If(log.Exists, log.Length, 0)

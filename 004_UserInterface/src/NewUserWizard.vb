@@ -369,7 +369,7 @@ Partial Public Class NewUserWizard
                 url = My.Settings.WebURL_Purchase
             ElseIf linkTag = "store_visit" Then
                 url = My.Settings.WebURL_MemberArea
-            ElseIf linkTag = "register_online_reg" Then
+            ElseIf linkTag = "intro_register" Then
                 url = My.Settings.WebURL_Register
             End If
             browserLink.EditValue = url
